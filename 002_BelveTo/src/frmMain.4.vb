@@ -1,0 +1,120 @@
+Imports System.Windows.Forms
+Imports System.Drawing
+Imports System.IO.Ports
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+#Region " Ricezione "
+
+    ''' <summary>
+    ''' Asks the register for the chosen sections, receives the setup, removes the tables the model
+    ''' does not support, shows the rest in the grid and saves.
+    ''' </summary>
+    Public Sub Ricezione()
+
+        'Dichiaro le variabili locali
+        Dim myTransmission As String
+
+        'Inizializzo variabili globali
+        indiceOpzione = 0
+        dgElencoFile.Visible = False
+        progressBar1.Maximum = NumeroRecord(True)
+        numMesRx = 0
+        'Inizializzo variabili locali
+        DatiGlobali.pntMyDatiRx = 1
+        DatiGlobali.MyDatiRx.Clear()
+        Dim txArticoli As Object
+
+        'Apro la porta
+        If OpenCom2(1) = False Then Exit Sub
+
+        Timer1.Start()
+        System.Threading.Thread.Sleep(200)
+
+        txArticoli = DatiGlobali.ConvTF(DatiGlobali.serialP.txArticoli.ToString())
+        myTransmission = "XD" & DatiGlobali.matricolaCript & "04"
+
+        ' For these models and revisions the articles flag is forced to "0", so articles are never
+        ' requested there, whatever the user chose.
+        If DatiGlobali.ModelloSelezionato.Modello = 4 And DatiGlobali.revApp >= 112 Then
+            txArticoli = "0"
+        End If
+        If DatiGlobali.ModelloSelezionato.Modello = 5 And DatiGlobali.revApp >= 109 Then
+            txArticoli = "0"
+        End If
+        If DatiGlobali.ModelloSelezionato.Modello = 7 Then
+            txArticoli = "0"
+        End If
+
+        If DatiGlobali.ModelloSelezionato.Modello = 8 And DatiGlobali.oldHW Then
+            txArticoli = "0"
+        End If
+
+        If DatiGlobali.ModelloSelezionato.Modello = 3 And DatiGlobali.oldHW Then
+            txArticoli = "0"
+        End If
+
+        'Invio la trasmissione
+        If DatiGlobali.ModelloSelezionato.OpzioniTrasferimento Then
+            ' The order of the flags is the request format: header, courtesy, departments,
+            ' modifiers, payments, VAT, articles, options, authorizations, customers, company
+            ' name, advertising message, keyboard, cashiers, invoice, others. Only this branch
+            ' also adds the 24- and 60-key keyboard flags.
+            myTransmission = myTransmission & DatiGlobali.ConvTF(DatiGlobali.serialP.txIntestazione.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCortesia.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txReparti.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txModificatori.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txPagamenti.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txIva.ToString()) & txArticoli & DatiGlobali.ConvTF(DatiGlobali.serialP.txOpzioni.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txAutorizzazioni.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txClienti.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txRagioneSociale.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txMesPub.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txTastiera.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCassieri.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txFattura.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txVarie.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txTastiera24.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txTastiera60.ToString())
+        Else
+            ' Without transfer options, only model 1 from revision 191 and model 3 from revision
+            ' 117 get section flags. Any other register gets just the "XD" prefix, the serial and
+            ' "04". The two conditions need different models, so the flags are never appended
+            ' twice.
+            If DatiGlobali.revApp >= 191 And DatiGlobali.ModelloSelezionato.Modello = 1 Then
+                myTransmission = myTransmission & DatiGlobali.ConvTF(DatiGlobali.serialP.txIntestazione.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCortesia.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txReparti.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txModificatori.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txPagamenti.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txIva.ToString()) & txArticoli & DatiGlobali.ConvTF(DatiGlobali.serialP.txOpzioni.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txAutorizzazioni.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txClienti.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txRagioneSociale.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txMesPub.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txTastiera.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCassieri.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txFattura.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txVarie.ToString())
+            End If
+            If DatiGlobali.revApp >= 117 And DatiGlobali.ModelloSelezionato.Modello = 3 Then
+                myTransmission = myTransmission & DatiGlobali.ConvTF(DatiGlobali.serialP.txIntestazione.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCortesia.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txReparti.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txModificatori.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txPagamenti.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txIva.ToString()) & txArticoli & DatiGlobali.ConvTF(DatiGlobali.serialP.txOpzioni.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txAutorizzazioni.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txClienti.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txRagioneSociale.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txMesPub.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txTastiera.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCassieri.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txFattura.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txVarie.ToString())
+            End If
+        End If
+
+        If DatiGlobali.com.Trasmetti(myTransmission) Then
+            If DatiGlobali.com.RiceviCfg() Then
+                '***************************************************************************************
+                progressBar1.Value = 0
+                ' The setup can be Nothing even after a successful receive. The grid then stays
+                ' hidden, but the save still runs.
+                If DatiGlobali.cfg IsNot Nothing Then
+                    If DatiGlobali.ModelloSelezionato.MessaggioPubblicitario = False Then
+                        DatiGlobali.cfg.MesPub = Nothing
+                        DatiGlobali.cfg.TabDati(10) = Nothing
+                    End If
+
+                    If DatiGlobali.ModelloSelezionato.ConfigurazioneTastiera = False Then
+                        DatiGlobali.cfg.Tastiera = Nothing
+                        DatiGlobali.cfg.TabDati(11) = Nothing
+                    End If
+
+                    If DatiGlobali.ModelloSelezionato.Cassieri = False Then
+                        DatiGlobali.cfg.Cassieri = Nothing
+                        ' Any error while clearing table 12 is ignored, so the grid is still
+                        ' filled and the setup still saved.
+                        Try
+                            DatiGlobali.cfg.TabDati(12) = Nothing
+                        Catch
+                        End Try
+                    End If
+
+                    dgElencoFile.DataSource = TabDatiBindingSource
+                    dgElencoFile.DataSource = DatiGlobali.cfg.TabDati
+                    dgElencoFile.Visible = True
+                End If
+                '***************************************************************************************
+                SalvaConfigurazione()
+            End If
+        End If
+
+        ' This runs after a failed send or receive too, but not after a failed port opening.
+        lblUltimoRecord.Text = ""
+
+    End Sub
+#End Region
+
+End Class

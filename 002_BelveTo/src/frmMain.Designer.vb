@@ -1,0 +1,53 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents TrasmissioneToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConfigurazioneToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents InfoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ApriToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SalvaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents EsciToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ModificaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents SalvaConNomeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MessaggioDiCortesiaToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MessaggioPubblicitarioToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RepartiToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ModificatoriToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PagamentiToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ArticoliToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OpzioniGeneraliToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TastieraToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AutorizzazioniToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents OpenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RicezioneToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TrasferimentoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IvaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TrasferimentoDisegniToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents toolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents progressBar1 As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents TabDatiBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents lblMatricola As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents openFile As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents saveFile As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents cmbCOMPorts As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdApri As System.Windows.Forms.ToolStripButton
+    Friend WithEvents cmdSalva As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents lblRevSW As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+End Class
