@@ -1,6 +1,8 @@
 ' Stand-in for the cash register (a device, not rebuilt): it runs under Mono on the far end of the
 ' socat pty pair and answers the protocol that DraviFen and BelveTo use, from a memory kept in a
 ' plain text file, one record a line as the register sends it (PL items, PT totals, and so on).
+' A drawing (a raw BMP, alone or after "DS0"/"DS1") is kept beside the memory file as
+' disegno.bmp, disegno0.bmp or disegno1.bmp.
 ' Registratore <port> <memory file> <serial> <revision> [S|N old hardware] [n: answer ER;n to OP]
 Imports System.IO
 Imports System.IO.Ports
@@ -22,6 +24,7 @@ Module Registratore
     Dim revisione As String
     Dim vecchioHW As String = "N"
     Dim errore As String = ""
+    Dim disegno As String = ""
 
     Sub Main(ByVal args() As String)
         porta.PortName = args(0)
@@ -40,7 +43,8 @@ Module Registratore
         Loop
     End Sub
 
-    ' Reads one STX...EOT frame, skipping anything before STX; waits as long as it takes.
+    ' Reads one STX...EOT frame, skipping anything before STX and taking in any drawing on the
+    ' way; waits as long as it takes.
     Function LeggiFrame() As String
         Dim testo As New System.Text.StringBuilder
         Dim c As Integer
@@ -48,6 +52,7 @@ Module Registratore
         porta.ReadTimeout = SerialPort.InfiniteTimeout
         Do
             c = porta.ReadByte()
+            If c = AscW("B"c) Then LeggiDisegno()
         Loop Until c = AscW(STX)
         porta.ReadTimeout = 2000
         Do
@@ -56,6 +61,19 @@ Module Registratore
             testo.Append(ChrW(c))
         Loop
     End Function
+
+    ' A BMP whose "B" has been read: the rest, to the file size in bytes 2-5 of its header.
+    Sub LeggiDisegno()
+        Dim bmp As New List(Of Byte)
+        bmp.Add(AscW("B"c))
+        porta.ReadTimeout = 2000
+        Do While bmp.Count < 6 OrElse bmp.Count < BitConverter.ToInt32(bmp.ToArray, 2)
+            bmp.Add(CByte(porta.ReadByte()))
+        Loop
+        File.WriteAllBytes(Path.Combine(Path.GetDirectoryName(Path.GetFullPath(fileMemoria)), "disegno" & disegno & ".bmp"), bmp.ToArray)
+        disegno = ""
+        porta.ReadTimeout = SerialPort.InfiniteTimeout
+    End Sub
 
     Sub Rispondi(ByVal testo As String)
         porta.Write(testo)
@@ -109,11 +127,17 @@ Module Registratore
                 memoria.RemoveAll(Function(r) r.StartsWith("PL;") Or r.StartsWith("PT;"))
                 Salva()
                 Rispondi(ACK)
+            Case "DS"
+                disegno = msg.Substring(2)
+                Rispondi(ACK)
             Case "CL"
                 Rispondi(ACK)
             Case Else
                 ' A record: it takes the place of the one with the same type and number.
+                ' Items end with ";" as the register sends them; a courtesy line without its
+                ' number (single-line models) is sent back without the ";" after its text.
                 If comando = "PL" And Not msg.EndsWith(";") Then msg &= ";"
+                If comando = "TR" And campi.Length = 3 Then msg = msg.TrimEnd(";"c)
                 Memorizza(msg)
                 Rispondi(ACK)
         End Select
@@ -168,10 +192,13 @@ Module Registratore
         End If
     End Sub
 
+    ' A record takes the place of the one with the same type and number: the number is the
+    ' second field, the third for a courtesy line ("TR;text;n;mode").
     Sub Memorizza(ByVal record As String)
-        Dim campi() As String = record.Split(";"c)
-        Dim chiave As String = campi(0) & ";" & If(campi.Length > 1, campi(1), "") & ";"
-        Dim i As Integer = memoria.FindIndex(Function(x) (x & ";").StartsWith(chiave))
+        Dim tipo As String = Left(record, 3)
+        Dim n As Integer = If(tipo = "TR;", 2, 1)
+        Dim numero As String = (record & ";;").Split(";"c)(n)
+        Dim i As Integer = memoria.FindIndex(Function(x) x.StartsWith(tipo) And (x & ";;").Split(";"c)(n) = numero)
         If i >= 0 Then memoria(i) = record Else memoria.Add(record)
         Salva()
     End Sub
