@@ -30,7 +30,7 @@ Public Class frmCortesiaN
         Try
             ' Entry 12 holds the message-printing option. If the entry is missing or unreadable,
             ' the checkbox keeps its default.
-            Me.CheckBox2.Checked = arrayOpzioniGenerali.Item(12)
+            Me.CheckBox2.Checked = arrayOpzioniGenerali(12)
         Catch ex As Exception
 
         End Try
@@ -58,7 +58,7 @@ Public Class frmCortesiaN
         Next
 
         Try
-            arrayOpzioniGenerali.Item(12) = Me.CheckBox2.Checked
+            arrayOpzioniGenerali(12) = Me.CheckBox2.Checked
         Catch ex As Exception
 
         End Try
