@@ -7,7 +7,9 @@ dotnet build Progetto.slnx -nologo -v q || exit 1
 runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 passed=0 failed=0
 for t in */tests/bin/Debug/net48/*.Tests.dll; do
-  out=$(xvfb-run -a mono "$runner" "$t" -parallel none 2>&1 | tee /dev/stderr | grep -E "^=== TEST EXECUTION SUMMARY|Total: [0-9]+" | tail -1)
+  log=$(xvfb-run -a mono "$runner" "$t" -parallel none -noappdomain 2>&1)
+  echo "$log"
+  out=$(grep -aE "Total: [0-9]+" <<<"$log" | tail -1)
   total=$(sed -n 's/.*Total: \([0-9]*\).*/\1/p' <<<"$out")
   bad=$(sed -n 's/.*Errors: \([0-9]*\), Failed: \([0-9]*\).*/\1 \2/p' <<<"$out")
   [ -n "$total" ] || { echo "no result from $t"; failed=$((failed + 1)); continue; }

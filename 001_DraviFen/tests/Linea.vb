@@ -16,7 +16,7 @@ Public Class Linea
     End Sub
 
     Private Shared Function CercaRadice() As String
-        Dim d As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim d As String = Path.GetDirectoryName(GetType(Linea).Assembly.Location)
         Do Until Directory.Exists(Path.Combine(d, "stubs"))
             d = Path.GetDirectoryName(d.TrimEnd("/"c))
         Loop
