@@ -221,8 +221,6 @@ Partial Public Class frmMain
     ''' transfer flags when n is not 0), and shows its serial number and revision.
     ''' </summary>
     Public Function OpenCom2(ByVal n As Integer) As Boolean
-        DatiGlobali.portaSeriale = cmbCOMPorts.Text
-        DatiGlobali.baudRate = cmbBaudRate.Text
         lblMatricola.Text = ""
         lblRevSW.Text = ""
 
@@ -256,6 +254,57 @@ Partial Public Class frmMain
         Catch
             MsgBox("Errore nel salvataggio dei parametri di comunicazione!")
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Connection test: opens the link and shows the register's serial number and revision.
+    ''' </summary>
+    Private Sub OpenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenToolStripMenuItem.Click
+        OpenCom2(0)
+    End Sub
+
+    Private Sub CloseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseToolStripMenuItem.Click
+        DatiGlobali.com.FineLD()
+    End Sub
+
+    Private Sub RicezioneToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RicezioneToolStripMenuItem1.Click
+        Ricezione()
+    End Sub
+
+    Private Sub TrasferimentoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrasferimentoToolStripMenuItem.Click
+        Trasmissione()
+    End Sub
+
+#End Region
+
+#Region " Menu Modifica "
+
+    Private Sub IntestazioneToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IntestazioneToolStripMenuItem1.Click
+        frmIntestazione.Show()
+    End Sub
+
+    Private Sub MessaggioDiCortesiaToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MessaggioDiCortesiaToolStripMenuItem1.Click
+        frmCortesiaN.Show()
+    End Sub
+
+    Private Sub MessaggioPubblicitarioToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MessaggioPubblicitarioToolStripMenuItem1.Click
+        frmMesPub.Show()
+    End Sub
+
+    Private Sub RepartiToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RepartiToolStripMenuItem1.Click
+        frmReparti.Show()
+    End Sub
+
+    Private Sub ModificatoriToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ModificatoriToolStripMenuItem1.Click
+        frmModificatori.Show()
+    End Sub
+
+    Private Sub PagamentiToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PagamentiToolStripMenuItem1.Click
+        frmPagamenti.Show()
+    End Sub
+
+    Private Sub ClientiToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClientiToolStripMenuItem.Click
+        frmClienti.Show()
     End Sub
 
 #End Region

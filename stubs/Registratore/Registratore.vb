@@ -3,6 +3,9 @@
 ' plain text file, one record a line as the register sends it (PL items, PT totals, and so on).
 ' A drawing (a raw BMP, alone or after "DS0"/"DS1") is kept beside the memory file as
 ' disegno.bmp, disegno0.bmp or disegno1.bmp.
+' A sale (frmVendita) is kept as it comes, one frame a line added at the end: under Xon-Xoff its
+' "VE" lines and the closing "FD"; under keyboard simulation each key ("2PER", "800123PLU",
+' "[1-TEN]").
 ' Registratore <port> <memory file> <serial> <revision> [S|N old hardware] [n: answer ER;n to OP]
 Imports System.IO
 Imports System.IO.Ports
@@ -132,7 +135,14 @@ Module Registratore
                 Rispondi(ACK)
             Case "CL"
                 Rispondi(ACK)
+            Case "VE", "FD"
+                Vendita(msg)
             Case Else
+                ' Not a record ("XX;..."): a key of the simulated keyboard.
+                If Mid(msg, 3, 1) <> ";" Then
+                    Vendita(msg)
+                    Return
+                End If
                 ' A record: it takes the place of the one with the same type and number.
                 ' Items end with ";" as the register sends them; a courtesy line without its
                 ' number (single-line models) is sent back without the ";" after its text.
@@ -201,6 +211,13 @@ Module Registratore
         Dim i As Integer = memoria.FindIndex(Function(x) x.StartsWith(tipo) And (x & ";;").Split(";"c)(n) = numero)
         If i >= 0 Then memoria(i) = record Else memoria.Add(record)
         Salva()
+    End Sub
+
+    ' What a sale sends is added as it comes, in order.
+    Sub Vendita(ByVal frame As String)
+        memoria.Add(frame)
+        Salva()
+        Rispondi(ACK)
     End Sub
 
     Sub Salva()

@@ -1,0 +1,115 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmIva
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
+        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
+        Me.dgIva = New System.Windows.Forms.DataGridView
+        Me.colDescrizione = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.colValore = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.IvaBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip
+        Me.tsbSalva = New System.Windows.Forms.ToolStripButton
+        CType(Me.dgIva, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.IvaBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ToolStrip1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'dgIva
+        '
+        Me.dgIva.AllowUserToAddRows = False
+        Me.dgIva.AllowUserToDeleteRows = False
+        Me.dgIva.AutoGenerateColumns = False
+        Me.dgIva.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgIva.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colDescrizione, Me.colValore})
+        Me.dgIva.DataSource = Me.IvaBindingSource
+        DataGridViewCellStyle1.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        Me.dgIva.RowsDefaultCellStyle = DataGridViewCellStyle1
+        Me.dgIva.Location = New System.Drawing.Point(12, 35)
+        Me.dgIva.Name = "dgIva"
+        Me.dgIva.RowHeadersWidth = 45
+        Me.dgIva.Size = New System.Drawing.Size(346, 173)
+        Me.dgIva.TabIndex = 1
+        '
+        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        '
+        'colDescrizione
+        '
+        Me.colDescrizione.DataPropertyName = "Descrizione"
+        Me.colDescrizione.HeaderText = "Descrizione"
+        Me.colDescrizione.Name = "colDescrizione"
+        Me.colDescrizione.Width = 200
+        '
+        'colValore
+        '
+        Me.colValore.DataPropertyName = "Valore"
+        Me.colValore.DefaultCellStyle = DataGridViewCellStyle2
+        Me.colValore.HeaderText = "Aliquota"
+        Me.colValore.Name = "colValore"
+        Me.colValore.Width = 80
+        '
+        'IvaBindingSource
+        '
+        Me.IvaBindingSource.DataSource = GetType(Iva)
+        '
+        'ToolStrip1
+        '
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsbSalva})
+        Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.ToolStrip1.Name = "ToolStrip1"
+        Me.ToolStrip1.Size = New System.Drawing.Size(370, 25)
+        Me.ToolStrip1.TabIndex = 0
+        '
+        'tsbSalva
+        '
+        Me.tsbSalva.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Text
+        Me.tsbSalva.Name = "tsbSalva"
+        Me.tsbSalva.Size = New System.Drawing.Size(60, 22)
+        Me.tsbSalva.Text = "Salva dati"
+        '
+        'frmIva
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(370, 220)
+        Me.Controls.Add(Me.dgIva)
+        Me.Controls.Add(Me.ToolStrip1)
+        Me.Name = "frmIva"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Aliquote IVA"
+        CType(Me.dgIva, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.IvaBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ToolStrip1.ResumeLayout(False)
+        Me.ToolStrip1.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents dgIva As System.Windows.Forms.DataGridView
+    Friend WithEvents colDescrizione As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents colValore As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents IvaBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbSalva As System.Windows.Forms.ToolStripButton
+End Class

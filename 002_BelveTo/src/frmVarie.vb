@@ -1,0 +1,24 @@
+Public Class frmVarie
+
+    Private Sub frmVarie_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' VR record 1: automatic zeroing.
+        chkAbilitato.Checked = cfg.azzeramentoAutomatico.abilitato
+        numModalitaAzz.Value = cfg.azzeramentoAutomatico.modalità
+        numOre.Value = cfg.azzeramentoAutomatico.ore
+        numMinuti.Value = cfg.azzeramentoAutomatico.minuti
+        ' VR record 2: automatic switch-off.
+        numModalitaSpegn.Value = cfg.spegnimentoAutomatico.modalita
+        numTempo.Value = cfg.spegnimentoAutomatico.tempo
+    End Sub
+
+    Private Sub cmdSalva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSalva.Click
+        cfg.azzeramentoAutomatico.abilitato = chkAbilitato.Checked
+        cfg.azzeramentoAutomatico.modalità = numModalitaAzz.Value
+        cfg.azzeramentoAutomatico.ore = numOre.Value
+        cfg.azzeramentoAutomatico.minuti = numMinuti.Value
+        cfg.spegnimentoAutomatico.modalita = numModalitaSpegn.Value
+        cfg.spegnimentoAutomatico.tempo = numTempo.Value
+        Serial(fileTemporaneo, cfg)
+    End Sub
+
+End Class
