@@ -4,10 +4,11 @@
 set -o pipefail
 cd "$(dirname "$0")"
 dotnet build Progetto.slnx -nologo -v q || exit 1
+mkdir -p stubs/bin && gcc -shared -fPIC -O2 -o stubs/bin/ttyfix.so stubs/ttyfix.c -ldl || exit 1
 runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
 passed=0 failed=0
 for t in */tests/bin/Debug/net48/*.Tests.dll; do
-  log=$(xvfb-run -a mono "$runner" "$t" -parallel none -noappdomain 2>&1)
+  log=$(LD_PRELOAD=$PWD/stubs/bin/ttyfix.so xvfb-run -a mono "$runner" "$t" -parallel none -noappdomain 2>&1)
   echo "$log"
   out=$(grep -aE "Total: [0-9]+" <<<"$log" | tail -1)
   total=$(sed -n 's/.*Total: \([0-9]*\).*/\1/p' <<<"$out")
