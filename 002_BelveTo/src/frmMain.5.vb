@@ -320,7 +320,7 @@ Partial Public Class frmMain
 
     Private Sub AggiornaModificatori(ByRef obj As Modificatori, ByVal sing() As String)
         obj.Descrizione = sing(2)
-        If sing(3) = "S" Then obj.Autorizzazione = False
+        If sing(3) = "S" Then obj.Autorizzazione = True
         obj.Valore = sing(4)
         obj.Max = sing(5)
     End Sub

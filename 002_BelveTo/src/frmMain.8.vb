@@ -60,8 +60,7 @@ Partial Public Class frmMain
                 .MesPub(i) = New MesPub
             Next
             For i = 0 To maxRec(FILE_TASTIERA) - 1
-                .Tastiera(i) = New Tastiera
-                .Tastiera(i).Indice = "TASTO " & (i + 1).ToString
+                .Tastiera(i) = NuovoTasto(i)
             Next
             For i = 0 To maxRec(FILE_CASSIERI) - 1
                 .Cassieri(i) = New Cassieri
@@ -69,12 +68,10 @@ Partial Public Class frmMain
             ' Only SF has the 24 and 60 key keyboards.
             If DatiGlobali.ModelloSelezionato.Modello = DatiModelli.SF Then
                 For i = 0 To .Tastiera24.Length - 1
-                    .Tastiera24(i) = New Tastiera
-                    .Tastiera24(i).Indice = "TASTO " & (i + 1).ToString
+                    .Tastiera24(i) = NuovoTasto(i)
                 Next
                 For i = 0 To .Tastiera60.Length - 1
-                    .Tastiera60(i) = New Tastiera
-                    .Tastiera60(i).Indice = "TASTO " & (i + 1).ToString
+                    .Tastiera60(i) = NuovoTasto(i)
                 Next
             End If
         End With
@@ -83,6 +80,15 @@ Partial Public Class frmMain
         AbilitaMenu()
         SalvaConfigurazione()
     End Sub
+
+    ''' <summary>
+    ''' A key not programmed yet: "NUL", the register's key with no function.
+    ''' </summary>
+    Private Function NuovoTasto(ByVal i As Short) As Tastiera
+        NuovoTasto = New Tastiera
+        NuovoTasto.Indice = "TASTO " & (i + 1).ToString
+        NuovoTasto.Tasto = "NUL"
+    End Function
 
     ''' <summary>
     ''' Enables the editors once a configuration exists, and shows only those the model has.
