@@ -102,6 +102,17 @@ Public Class DraviFenTests
         End Using
     End Sub
 
+    ' Mono's Environment.Exit then waits for the timer thread still blocked in ReadByte, so the
+    ' process is ended once its message is out.
+    <Fact>
+    Public Sub NessunaRispostaDallaCassa()
+        Using l As New Linea({})
+            Process.GetProcessById(CInt(File.ReadAllLines(Path.Combine(l.Cartella, "pid"))(1))).Kill()
+            l.DraviFen("/CLEAR", 5)
+            Assert.Contains("Errore nel collegamento con la cassa:", l.Uscita)
+        End Using
+    End Sub
+
     ' The published XTEA vector (key and block of zeros: dee9d4d8 f7131ed9), as little-endian
     ' words.
     <Fact>

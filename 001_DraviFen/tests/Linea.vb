@@ -29,15 +29,16 @@ Public Class Linea
     End Function
 
     ' Runs DraviFen with these switches, the port being the pty unless other switches are given;
-    ' returns its exit code and sets Uscita.
+    ' returns its exit code and sets Uscita. A DraviFen still running after that many seconds is
+    ' ended.
     Public Uscita As String
-    Public Function DraviFen(ByVal switch As String) As Integer
+    Public Function DraviFen(ByVal switch As String, Optional ByVal secondi As Integer = 20) As Integer
         Dim exe As String = Path.Combine(Radice, "001_DraviFen", "src", "bin", "Debug", "net48", "DraviFen.exe")
         If switch <> "" And Not switch.StartsWith("/P:") Then switch = "/P:" & Path.Combine(Cartella, "ttyPC") & " " & switch
-        Return Esegui("mono", exe & " " & switch, Uscita)
+        Return Esegui("mono", exe & " " & switch, Uscita, secondi)
     End Function
 
-    Private Function Esegui(ByVal programma As String, ByVal argomenti As String, ByRef uscita As String) As Integer
+    Private Function Esegui(ByVal programma As String, ByVal argomenti As String, ByRef uscita As String, Optional ByVal secondi As Integer = 20) As Integer
         Dim info As New ProcessStartInfo(programma, argomenti)
         info.UseShellExecute = False
         info.RedirectStandardInput = True
@@ -47,7 +48,7 @@ Public Class Linea
         Using p As Process = Process.Start(info)
             p.StandardInput.Close()
             Dim lettura = p.StandardOutput.ReadToEndAsync()
-            If Not p.WaitForExit(20000) Then p.Kill()
+            If Not p.WaitForExit(secondi * 1000) Then p.Kill()
             uscita = lettura.Result
             Return p.ExitCode
         End Using
