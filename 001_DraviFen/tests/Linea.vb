@@ -48,7 +48,10 @@ Public Class Linea
         Using p As Process = Process.Start(info)
             p.StandardInput.Close()
             Dim lettura = p.StandardOutput.ReadToEndAsync()
-            If Not p.WaitForExit(secondi * 1000) Then p.Kill()
+            If Not p.WaitForExit(secondi * 1000) Then
+                p.Kill()
+                p.WaitForExit()
+            End If
             uscita = lettura.Result
             Return p.ExitCode
         End Using
