@@ -21,8 +21,8 @@ Public Class frmDisegni2
         End If
 
 
-        RidimensionaImmagine(fileDisegno)
         Try
+            RidimensionaImmagine(fileDisegno)
             disegno.Load(fileDisegno)
             QualeDisegno = "0"
             ' Model 7 takes a wider logo than the others.
