@@ -29,6 +29,19 @@ Public Module Interfaccia
         Return f
     End Function
 
+    ' Runs a stand-in's script of stubs/ (which starts its processes and returns) without the
+    ' preloaded library, which only the program's own serial ports need.
+    Public Sub AvviaStandIn(ByVal script As String, ByVal argomenti As String)
+        Dim radice As String = Path.GetDirectoryName(GetType(Interfaccia).Assembly.Location)
+        Do Until Directory.Exists(Path.Combine(radice, "stubs"))
+            radice = Path.GetDirectoryName(radice)
+        Loop
+        Dim info As New ProcessStartInfo(Path.Combine(radice, "stubs", script), argomenti)
+        info.UseShellExecute = False
+        info.EnvironmentVariables.Remove("LD_PRELOAD")
+        Process.Start(info).WaitForExit()
+    End Sub
+
     ' Runs the action on the UI thread and waits for it.
     Public Sub Esegui(ByVal azione As Action)
         ui.Invoke(azione)

@@ -14,14 +14,7 @@ Public Class Registro
     Public Sub New(ByVal memoriaIniziale() As String, ParamArray argomentiRegistratore() As String)
         Directory.CreateDirectory(Cartella)
         File.WriteAllLines(Memoria, memoriaIniziale)
-        Dim radice As String = Path.GetDirectoryName(GetType(Registro).Assembly.Location)
-        Do Until Directory.Exists(Path.Combine(radice, "stubs"))
-            radice = Path.GetDirectoryName(radice)
-        Loop
-        Dim info As New ProcessStartInfo(Path.Combine(radice, "stubs", "linea.sh"), Cartella & " " & String.Join(" ", argomentiRegistratore))
-        info.UseShellExecute = False
-        info.EnvironmentVariables.Remove("LD_PRELOAD")
-        Process.Start(info).WaitForExit()
+        AvviaStandIn("linea.sh", Cartella & " " & String.Join(" ", argomentiRegistratore))
         Esegui(Sub() Forms.frmMain.cmbCOMPorts.Text = Porta)
     End Sub
 
