@@ -34,7 +34,7 @@ Public Class frmArticoli
         If e.ColumnIndex = 1 AndAlso Val(dgArticoli(e.ColumnIndex, e.RowIndex).Value) > 20 Then
             MsgBox("Il Reparto di riferimento associabile deve essere un valore compreso tra 1 e " _
                    & ModelloSelezionato.maxRecord(2).ToString & ".")
-            dgArticoli(e.ColumnIndex, e.RowIndex).Value = "1"
+            dgArticoli(e.ColumnIndex, e.RowIndex).Value = 1S
         End If
         If e.ColumnIndex = 3 AndAlso Len(dgArticoli(e.ColumnIndex, e.RowIndex).Value) > 13 Then
             MsgBox("Il codice EAN non può avere più di 13 cifre")
