@@ -544,30 +544,34 @@ Partial Module DraviFen
             Dim autoEvt As System.Threading.AutoResetEvent = _
                 DirectCast(stateInfo, System.Threading.AutoResetEvent)
 
-            ' After ACK no more bytes are read, so later data stays in the port for the next
-            ' reader.
-            If Not ackRicevuto Then
+            ' Ticks can overlap when one is slow to start: one at a time reads, so a late tick
+            ' sees the ACK that an earlier one took instead of waiting for a byte of its own.
+            SyncLock Me
+                ' After ACK no more bytes are read, so later data stays in the port for the next
+                ' reader.
+                If Not ackRicevuto Then
 
-                byteRx = CType(Dravifen.sp.ReadByte, Byte)
+                    byteRx = CType(Dravifen.sp.ReadByte, Byte)
 
-                If byteRx = AscW(ACK) Then
-                    ackRicevuto = True
-                    autoEvt.Set()
-                Else
-                    ' Non-ACK bytes build a frame; at EOT the STX and EOT are stripped, so STX
-                    ' "ER;3" EOT becomes "ER;3".
-                    dataReceived = dataReceived + Chr(byteRx)
-                    If byteRx = AscW(EOT) Then
-                        If dataReceived.EndsWith(EOT) Then
-                            dataReceived = dataReceived.Remove(dataReceived.Length - 1, 1)
-                        End If
-                        If dataReceived.StartsWith(STX) Then
-                            dataReceived = dataReceived.Remove(0, 1)
-                        End If
+                    If byteRx = AscW(ACK) Then
+                        ackRicevuto = True
                         autoEvt.Set()
+                    Else
+                        ' Non-ACK bytes build a frame; at EOT the STX and EOT are stripped, so STX
+                        ' "ER;3" EOT becomes "ER;3".
+                        dataReceived = dataReceived + Chr(byteRx)
+                        If byteRx = AscW(EOT) Then
+                            If dataReceived.EndsWith(EOT) Then
+                                dataReceived = dataReceived.Remove(dataReceived.Length - 1, 1)
+                            End If
+                            If dataReceived.StartsWith(STX) Then
+                                dataReceived = dataReceived.Remove(0, 1)
+                            End If
+                            autoEvt.Set()
+                        End If
                     End If
                 End If
-            End If
+            End SyncLock
         End Sub
     End Class
     ''' <summary>
