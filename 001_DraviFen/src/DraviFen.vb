@@ -116,6 +116,9 @@ Partial Module DraviFen
 
             ' Rimozione della cassa dal monitoraggio
             ris = Trasmetti("CL")
+            ' Ends at once: under Mono a plain return from Main can wait up to a minute for an
+            ' idle thread-pool thread that the timers used.
+            Environment.Exit(0)
 
         Else
 
