@@ -5,7 +5,7 @@ set -o pipefail
 cd "$(dirname "$0")"
 dotnet build Progetto.slnx -nologo -v q || exit 1
 mkdir -p stubs/bin && gcc -shared -fPIC -O2 -o stubs/bin/ttyfix.so stubs/ttyfix.c -ldl || exit 1
-runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe)
+runner=$(dotnet nuget locals global-packages -l | sed "s/^global-packages: //")xunit.runner.console/2.9.3/tools/net472/xunit.console.exe
 passed=0 failed=0
 for t in */tests/bin/Debug/net48/*.Tests.dll; do
   log=$(LD_PRELOAD=$PWD/stubs/bin/ttyfix.so xvfb-run -a mono "$runner" "$t" -parallel none -noappdomain 2>&1)
