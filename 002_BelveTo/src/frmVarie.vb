@@ -12,13 +12,20 @@ Public Class frmVarie
     End Sub
 
     Private Sub cmdSalva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSalva.Click
+        LeggiCampi()
+        Serial(fileTemporaneo, cfg)
+    End Sub
+
+    ''' <summary>
+    ''' Puts the fields into cfg; frmVarieSmarty adds its own.
+    ''' </summary>
+    Protected Overridable Sub LeggiCampi()
         cfg.azzeramentoAutomatico.abilitato = chkAbilitato.Checked
         cfg.azzeramentoAutomatico.modalità = numModalitaAzz.Value
         cfg.azzeramentoAutomatico.ore = numOre.Value
         cfg.azzeramentoAutomatico.minuti = numMinuti.Value
         cfg.spegnimentoAutomatico.modalita = numModalitaSpegn.Value
         cfg.spegnimentoAutomatico.tempo = numTempo.Value
-        Serial(fileTemporaneo, cfg)
     End Sub
 
 End Class
