@@ -453,7 +453,7 @@ Public Class frmArticoliEsp
                 ' Only the upper bound is checked, and a value above it is reset to 1.
                 If Val(dgArticoli.Item(e.ColumnIndex, e.RowIndex).Value) > ModelloSelezionato.maxRecord(2) Then
                     MsgBox("Il Reparto di riferimento associabile deve essere un valore compreso tra 1 e " & ModelloSelezionato.maxRecord(2).ToString & ".")
-                    dgArticoli.Item(e.ColumnIndex, e.RowIndex).Value = "1"
+                    dgArticoli.Item(e.ColumnIndex, e.RowIndex).Value = 1S
                 End If
             End If
 

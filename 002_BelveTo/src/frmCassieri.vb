@@ -23,10 +23,6 @@ Public Class frmCassieri
                 End If
                 dgClienti(e.ColumnIndex, e.RowIndex).Value = dato.ToUpper
             End If
-            If e.ColumnIndex = 1 Then
-                appo = dgClienti(e.ColumnIndex, e.RowIndex).Value
-                dgClienti(e.ColumnIndex, e.RowIndex).Value = FormattaImporto(FormattaLimite(appo))
-            End If
             If e.ColumnIndex = 2 Then
                 ' An empty cell has length 0, so it also fails this check and gets the message.
                 If Len(dgClienti(e.ColumnIndex, e.RowIndex).Value) <> 11 Then

@@ -389,6 +389,14 @@ Partial Public Class frmMain
         End
     End Sub
 
+    ''' <summary>
+    ''' Closing the window (its close box, Alt+F4) ends the program as Esci does: the model
+    ''' picker, the application's main form, is only hidden.
+    ''' </summary>
+    Private Sub frmMain_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        EsciToolStripMenuItem_Click(sender, e)
+    End Sub
+
     Private Sub InfoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InfoToolStripMenuItem.Click
         MsgBox(My.Application.Info.Title & " - versione " & My.Application.Info.Version.ToString, MsgBoxStyle.Information, "Info")
     End Sub

@@ -139,6 +139,23 @@ Public Class ArticoliTests
         End Using
     End Sub
 
+    ' A department that the model does not have is answered with the code's message and set back
+    ' to 1, and the grid goes on taking what is typed.
+    <Fact>
+    Public Sub UnRepartoFuoriLimiteTornaAUno()
+        AvvioTests.ScegliModello(7)
+        Dim f = ApriArchivio()
+        Dim modifica = Avvia(Sub() Scrivi(f.dgArticoli, 0, 4, "99"))
+        Assert.Equal("Il Reparto di riferimento associabile deve essere un valore compreso tra 1 e 40.", Rispondi())
+        Attendi(modifica)
+        Esegui(Sub()
+                   Scrivi(f.dgArticoli, 0, 2, "latte")
+                   Assert.Equal(1S, cfgArt.ArticoliEsp(0).Reparto)
+                   Assert.Equal("LATTE", cfgArt.ArticoliEsp(0).Descrizione)
+                   f.Close()
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub EliminaTuttiCancellaGliArticoliNellaCassa()
         AvvioTests.ScegliModello(7)

@@ -188,7 +188,10 @@ Public Class EditoriTests
     Private Shared Sub ModificaCassieri()
         Esegui(Sub()
                    Forms.frmMain.CassieriToolStripMenuItem.PerformClick()
-                   Scrivi(Forms.frmCassieri.dgClienti, 0, 1, "mario")
+                   Dim dg = Forms.frmCassieri.dgClienti
+                   Scrivi(dg, 0, 1, "mario")
+                   Clicca(dg, 1, 1)
+                   dg.CurrentCell = dg(0, 1)
                    Forms.frmCassieri.RepartoBindingNavigatorSaveItem.PerformClick()
                    Forms.frmCassieri.Close()
                End Sub)
@@ -338,10 +341,11 @@ Public Class EditoriTests
     End Sub
 
     <Fact>
-    Public Sub CassieriSalvaIlCassiere()
+    Public Sub CassieriSalvaIlCassiereDisabilitato()
         AvvioTests.ScegliModello(7)
         ModificaCassieri()
         Assert.Equal("MARIO", Salvato("Cassieri", 2).Element("Descrizione").Value)
+        Assert.Equal("false", Salvato("Cassieri", 2).Element("Abilitato").Value)
     End Sub
 
     <Fact>
@@ -442,7 +446,7 @@ Public Class EditoriTests
             Assert.Contains("PZ;3;S;", righe)
             Assert.Contains("PL;2;" & "CORNETTO".PadRight(16) & ";2;120;8001234567890;;", righe)
             Assert.Contains("AU;2;S;12345;", righe)
-            Assert.Contains("CS;2;" & "MARIO".PadRight(16) & ";S;;", righe)
+            Assert.Contains("CS;2;" & "MARIO".PadRight(16) & ";N;;", righe)
             Assert.Contains("CN;2;" & "ROSSI".PadRight(16) & ";4000;01234567890;RSSMRA80A01H501U;", righe)
             Assert.Contains("RS;2;" & "VIA ROMA 1".PadRight(24) & ";" & Space(24) & ";" & Space(24) & ";", righe)
             Assert.Contains("VR;1;S;1;23;30;", righe)
