@@ -51,4 +51,17 @@ Friend Module GriglieEditori
         e.Value = dg(e.ColumnIndex, e.RowIndex).Value
     End Sub
 
+    ''' <summary>
+    ''' The numbers that the boxes of a form (frmVarie, frmMesPub, frmFattura) show go into their
+    ''' Value, kept between Minimum and Maximum, as Return puts them: Mono's NumericUpDown can show
+    ''' a number typed and left with Tab while its Value keeps the one before.
+    ''' </summary>
+    Public Sub PrendiNumeriScritti(ByVal contenitore As Control)
+        For Each c As Control In contenitore.Controls
+            Dim n As NumericUpDown = TryCast(c, NumericUpDown)
+            If n IsNot Nothing AndAlso IsNumeric(n.Text) Then n.Value = Math.Min(Math.Max(CDec(n.Text), n.Minimum), n.Maximum)
+            PrendiNumeriScritti(c)
+        Next
+    End Sub
+
 End Module

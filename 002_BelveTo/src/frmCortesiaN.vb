@@ -25,6 +25,8 @@ Public Class frmCortesiaN
         If ModelloSelezionato.QuantiCharHeader > 24 Then
             dgIntestazione.Columns(0).DefaultCellStyle.Font = New Drawing.Font("Courier New", 10)
         End If
+        ' Rows as tall as their font: Mono draws no text that is taller than its row.
+        dgIntestazione.RowTemplate.Height = dgIntestazione.Columns(0).InheritedStyle.Font.Height + 4
         CortesiaBindingSource.DataSource = cfg.Cortesia
         CaricaArrayOpzioniGenerali()
         Try

@@ -31,6 +31,7 @@ Public Class frmFattura
     End Sub
 
     Private Sub cmdSalva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSalva.Click
+        PrendiNumeriScritti(Me)
         cfg.tipoStampanteEsterna = txtTipoStampante.Text
         cfg.fattura.numero = numNumero.Value
         ' numAlfa is one character; an empty box keeps the blank it starts with.

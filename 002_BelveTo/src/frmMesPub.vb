@@ -19,6 +19,7 @@ Public Class frmMesPub
     End Sub
 
     Private Sub tsbSalva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbSalva.Click
+        PrendiNumeriScritti(Me)
         dgMesPub.EndEdit()
         cfg.MesPubOre(0) = nudOra1.Value
         cfg.MesPubOre(1) = nudOra2.Value

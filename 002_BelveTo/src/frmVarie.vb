@@ -12,6 +12,7 @@ Public Class frmVarie
     End Sub
 
     Private Sub cmdSalva_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSalva.Click
+        PrendiNumeriScritti(Me)
         LeggiCampi()
         Serial(fileTemporaneo, cfg)
     End Sub

@@ -132,7 +132,7 @@ Public Class EditoriTests
                    Forms.frmMain.MessaggioPubblicitarioToolStripMenuItem1.PerformClick()
                    Dim f = Forms.frmMesPub
                    Scrivi(f.dgMesPub, f.colCodice.Index, 1, "saldi")
-                   f.nudOra1.Value = 9
+                   f.nudOra1.Text = "9"
                    f.tsbSalva.PerformClick()
                    f.Close()
                End Sub)
@@ -216,11 +216,13 @@ Public Class EditoriTests
                    Forms.frmMain.VarieToolStripMenuItem.PerformClick()
                    Dim f = Forms.frmVarie
                    f.chkAbilitato.Checked = True
-                   f.numModalitaAzz.Value = 1
-                   f.numOre.Value = 23
-                   f.numMinuti.Value = 30
-                   f.numModalitaSpegn.Value = 2
-                   f.numTempo.Value = 15
+                   ' Numbers typed and left with Tab, as in frmMesPub and frmFattura: the boxes
+                   ' show them, their Value has not taken them.
+                   f.numModalitaAzz.Text = "1"
+                   f.numOre.Text = "23"
+                   f.numMinuti.Text = "30"
+                   f.numModalitaSpegn.Text = "2"
+                   f.numTempo.Text = "15"
                    f.cmdSalva.PerformClick()
                    f.Close()
                End Sub)
@@ -231,12 +233,12 @@ Public Class EditoriTests
                    Forms.frmMain.FatturaToolStripMenuItem.PerformClick()
                    Dim f = Forms.frmFattura
                    f.txtTipoStampante.Text = "1"
-                   f.numNumero.Value = 15
+                   f.numNumero.Text = "15"
                    f.txtNumAlfa.Text = "A"
                    f.chkFatDoppiaCopia.Checked = True
-                   f.numFatIniHeader.Value = 3
+                   f.numFatIniHeader.Text = "3"
                    f.chkRicStampaIntestazione.Checked = True
-                   f.numRicIniItem.Value = 5
+                   f.numRicIniItem.Text = "5"
                    f.cmdSalva.PerformClick()
                    f.Close()
                End Sub)
@@ -533,6 +535,22 @@ Public Class EditoriTests
         Dim cortesia = Leggi(Function() Forms.frmCortesiaN.dgIntestazione)
         Assert.Equal(avviso, ScriviConAvviso(cortesia, 0, 0, "grazie e arrivederci, a presto da noi"))
         Assert.Equal("GRAZIE E ARRIVEDERCI, A PRESTO D", Leggi(Function() cortesia(0, 0).Value))
+    End Sub
+
+    ' The models with 24-character lines keep the header and courtesy grids' Courier New 14.25:
+    ' their rows are as tall as that font, or Mono draws none of their text.
+    <Fact>
+    Public Sub LeRigheDiStampaSonoAlteQuantoIlLoroCarattere()
+        AvvioTests.ScegliModello(3)
+        Esegui(Sub()
+                   Forms.frmMain.IntestazioneToolStripMenuItem1.PerformClick()
+                   Forms.frmMain.MessaggioDiCortesiaToolStripMenuItem1.PerformClick()
+                   For Each dg In {Forms.frmIntestazione.dgIntestazione, Forms.frmCortesiaN.dgIntestazione}
+                       Dim carattere = dg.Columns(0).InheritedStyle.Font
+                       Assert.Equal(14.25F, carattere.Size)
+                       Assert.True(dg.Rows(0).Height > carattere.Height, dg.Rows(0).Height & " <= " & carattere.Height)
+                   Next
+               End Sub)
     End Sub
 
     ' A client's description is cut to 16, a VAT number that is not 11 digits or a tax code that
