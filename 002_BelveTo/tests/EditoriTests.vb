@@ -412,6 +412,37 @@ Public Class EditoriTests
         End Using
     End Sub
 
+    ' SMARTY has no invoice section: its invoice type, number and letter go to the register with
+    ' Varie and come back with Varie.
+    <Fact>
+    Public Sub SmartyRiceveConLeVarieLaFatturaInviataConEsse()
+        AvvioTests.ScegliModello(4)
+        Esegui(Sub()
+                   Forms.frmMain.FatturaToolStripMenuItem.PerformClick()
+                   Dim f = Forms.frmFattura
+                   f.txtTipoStampante.Text = "SM"
+                   f.numNumero.Text = "7"
+                   f.txtNumAlfa.Text = "B"
+                   f.cmdSalva.PerformClick()
+                   f.Close()
+               End Sub)
+        Dim varie As New SerialParam With {.txIntestazione = False, .txCortesia = False, .txReparti = False, .txModificatori = False,
+                                           .txPagamenti = False, .txIva = False, .txAutorizzazioni = False, .txOpzioni = False, .txVarie = True}
+        Using r As New Registro({}, "SM0012345678", "REV#0215110")
+            Assert.Contains("FR;1;SM;6;B;", Trasferisci(r, varie))
+            AvvioTests.ScegliModello(4)
+            Dim prima As SerialParam = Leggi(Function() serialP)
+            Esegui(Sub()
+                       serialP = varie
+                       Forms.frmMain.RicezioneToolStripMenuItem1.PerformClick()
+                       serialP = prima
+                       Assert.Equal("SM", cfg.tipoStampanteEsterna)
+                       Assert.Equal(7, cfg.fattura.numero)
+                       Assert.Equal("B"c, cfg.fattura.numAlfa)
+                   End Sub)
+        End Using
+    End Sub
+
 #End Region
 
     ' One transfer for every editor: each record edited above, as the register stores it.

@@ -171,10 +171,12 @@ Module Registratore
     End Function
 
     ' Sends the records of each flagged section (every section when no flag is given), the
-    ' revision, then FD.
+    ' revision, then FD. A SMARTY or a ONE-LE (serial "SM", "LE") has no invoice section: its FR
+    ' records go with Varie, as the PC sends them to it.
     Sub InviaSezioni(ByVal flag As String)
         For Each r As String In memoria.ToArray
             Dim i As Integer = Array.IndexOf(sezioni, Left(r, 2))
+            If i = Array.IndexOf(sezioni, "FR") And (matricola.StartsWith("SM") Or matricola.StartsWith("LE")) Then i = Array.IndexOf(sezioni, "VR")
             If i >= 0 AndAlso (flag = "" OrElse (i < flag.Length AndAlso flag(i) = "1"c)) Then
                 If Not Invia(r) Then Return
             End If
