@@ -103,6 +103,9 @@ Public Class AvvioTests
         info.UseShellExecute = False
         info.WorkingDirectory = lavoro
         Dim belveto As Process = Process.Start(info)
+        ' This process's own main window, the other tests', is hidden: the one on the display is
+        ' the started program's.
+        Esegui(Sub() Forms.frmMain.Hide())
         Try
             Xdotool("search --sync --onlyvisible --name ""BelveTo - Modello"" mousemove --window %1 60 41 click --repeat 2 --delay 100 1")
             ChiudiFinestra(CLng(Xdotool("search --sync --onlyvisible --name MenuStrip1").Trim()))

@@ -387,9 +387,10 @@ Public Class EditoriTests
     End Sub
 
     ' SMARTY's Varie editor adds the backlight, which only model 4 sends in VR record 2; its
-    ' firmware (characters 9-11 of the revision, 110) takes the Varie records.
+    ' firmware (characters 9-11 of the revision, 110) takes the Varie records. SMARTY has no
+    ' invoice section: its invoice type, number and letter go with Varie and come back with it.
     <Fact>
-    Public Sub VarieSmartySalvaEInviaLaRetroilluminazione()
+    Public Sub VarieSmartyInvianoERicevonoRetroilluminazioneEFattura()
         AvvioTests.ScegliModello(4)
         Esegui(Sub()
                    Forms.frmMain.VarieToolStripMenuItem.PerformClick()
@@ -401,41 +402,30 @@ Public Class EditoriTests
                    f.numTempoIll.Value = 30
                    f.cmdSalva.PerformClick()
                    f.Close()
+                   Forms.frmMain.FatturaToolStripMenuItem.PerformClick()
+                   Forms.frmFattura.txtTipoStampante.Text = "SM"
+                   Forms.frmFattura.numNumero.Value = 7
+                   Forms.frmFattura.txtNumAlfa.Text = "B"
+                   Forms.frmFattura.cmdSalva.PerformClick()
+                   Forms.frmFattura.Close()
                End Sub)
         Dim spegnimento = XDocument.Load(fileTemporaneo).Root.Element("spegnimentoAutomatico")
         Assert.Equal({"2", "15", "1", "30"}, spegnimento.Elements.Select(Function(x) x.Value))
 
-        Using r As New Registro({}, "SM0012345678", "REV#0215110")
-            Dim righe = Trasferisci(r, New SerialParam With {.txIntestazione = False, .txCortesia = False, .txReparti = False, .txModificatori = False,
-                                                              .txPagamenti = False, .txIva = False, .txAutorizzazioni = False, .txOpzioni = False, .txVarie = True})
-            Assert.Contains("VR;2;2;15;1;30;", righe)
-        End Using
-    End Sub
-
-    ' SMARTY has no invoice section: its invoice type, number and letter go to the register with
-    ' Varie and come back with Varie.
-    <Fact>
-    Public Sub SmartyRiceveConLeVarieLaFatturaInviataConEsse()
-        AvvioTests.ScegliModello(4)
-        Esegui(Sub()
-                   Forms.frmMain.FatturaToolStripMenuItem.PerformClick()
-                   Dim f = Forms.frmFattura
-                   f.txtTipoStampante.Text = "SM"
-                   f.numNumero.Text = "7"
-                   f.txtNumAlfa.Text = "B"
-                   f.cmdSalva.PerformClick()
-                   f.Close()
-               End Sub)
         Dim varie As New SerialParam With {.txIntestazione = False, .txCortesia = False, .txReparti = False, .txModificatori = False,
                                            .txPagamenti = False, .txIva = False, .txAutorizzazioni = False, .txOpzioni = False, .txVarie = True}
         Using r As New Registro({}, "SM0012345678", "REV#0215110")
-            Assert.Contains("FR;1;SM;6;B;", Trasferisci(r, varie))
+            Dim righe = Trasferisci(r, varie)
+            Assert.Contains("VR;2;2;15;1;30;", righe)
+            Assert.Contains("FR;1;SM;6;B;", righe)
+
             AvvioTests.ScegliModello(4)
             Dim prima As SerialParam = Leggi(Function() serialP)
             Esegui(Sub()
                        serialP = varie
                        Forms.frmMain.RicezioneToolStripMenuItem1.PerformClick()
                        serialP = prima
+                       Assert.Equal(30, cfg.spegnimentoAutomatico.tempo_ill)
                        Assert.Equal("SM", cfg.tipoStampanteEsterna)
                        Assert.Equal(7, cfg.fattura.numero)
                        Assert.Equal("B"c, cfg.fattura.numAlfa)

@@ -6,14 +6,15 @@ Imports System.Runtime.InteropServices
 ' window.
 Public Module Finestre
 
-    ' Runs xdotool with those arguments and returns what it prints.
+    ' Runs xdotool with those arguments and returns what it prints; a search that finds nothing
+    ' in 30 s is stopped.
     Public Function Xdotool(ByVal argomenti As String) As String
         Dim info As New ProcessStartInfo("xdotool", argomenti)
         info.UseShellExecute = False
         info.RedirectStandardOutput = True
         Using p As Process = Process.Start(info)
-            Xdotool = p.StandardOutput.ReadToEnd()
-            p.WaitForExit()
+            If Not p.WaitForExit(30000) Then p.Kill()
+            Return p.StandardOutput.ReadToEnd()
         End Using
     End Function
 
