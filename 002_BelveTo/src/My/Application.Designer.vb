@@ -5,7 +5,7 @@ Namespace My
 
     ''' <summary>
     ''' Application framework settings. The model picker is the main form: it stays hidden while
-    ''' frmMain is open, and frmMain ends the program with End (Esci, toolbar exit).
+    ''' frmMain is open, and frmMain ends the program with End (Esci, toolbar exit, close box).
     ''' </summary>
     Partial Friend Class MyApplication
 
