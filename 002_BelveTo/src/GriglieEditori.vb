@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Cell handling shared by the grid editors frmReparti, frmModificatori, frmPagamenti, frmMesPub
-''' and frmIva: the same checks as frmArticoli and frmClienti, on whichever grid and column.
+''' and frmIva: the same checks as frmArticoli and frmClienti, on whichever grid and column;
+''' and the number boxes of frmVarie, frmMesPub and frmFattura.
 ''' </summary>
 Friend Module GriglieEditori
 

@@ -86,6 +86,7 @@ Public Class AvvioTests
                    prossimo.Show()
                    Assert.Equal("/dev/ttyPROVA", prossimo.cmbCOMPorts.Text)
                    Assert.Equal("19200", prossimo.cmbBaudRate.Text)
+                   ' Disposed, not closed: closing frmMain ends the program.
                    prossimo.Dispose()
                End Sub)
     End Sub
@@ -94,28 +95,25 @@ Public Class AvvioTests
     ' close box: the program ends, as Esci ends it, having written the link settings.
     <Fact>
     Public Sub ChiudereLaFinestraPrincipaleTerminaIlProgramma()
-        Dim lavoro As String = Path.Combine(Cartella, Guid.NewGuid().ToString("N"))
-        Dim parametri As String = Path.Combine(lavoro, "C:\BelveTo\SerialParam.xml")
-        AvviaStandIn("linea.sh", Path.Combine(lavoro, "registro"))
-        File.WriteAllText(parametri, "<SerialParam><SerialPort>" & Path.Combine(lavoro, "registro", "ttyPC") & "</SerialPort><Baudrate>9600</Baudrate></SerialParam>")
-        File.SetLastWriteTime(parametri, New Date(2000, 1, 1))
-        Dim info As New ProcessStartInfo("mono", """" & GetType(frmMain).Assembly.Location & """")
-        info.UseShellExecute = False
-        info.WorkingDirectory = lavoro
-        Dim belveto As Process = Process.Start(info)
-        ' This process's own main window, the other tests', is hidden: the one on the display is
-        ' the started program's.
-        Esegui(Sub() Forms.frmMain.Hide())
-        Try
-            Xdotool("search --sync --onlyvisible --name ""BelveTo - Modello"" mousemove --window %1 60 41 click --repeat 2 --delay 100 1")
-            ChiudiFinestra(CLng(Xdotool("search --sync --onlyvisible --name MenuStrip1").Trim()))
-            Assert.True(belveto.WaitForExit(30000), "BelveTo did not end")
-            Assert.True(File.GetLastWriteTime(parametri) > New Date(2000, 1, 1))
-        Finally
-            If Not belveto.HasExited Then belveto.Kill()
-            For Each pid As String In File.ReadAllLines(Path.Combine(lavoro, "registro", "pid"))
-                Process.GetProcessById(CInt(pid)).Kill()
-            Next
-        End Try
+        Using r As New Registro({})
+            Dim parametri As String = Path.Combine(r.Cartella, "C:\BelveTo\SerialParam.xml")
+            File.WriteAllText(parametri, "<SerialParam><SerialPort>" & r.Porta & "</SerialPort><Baudrate>9600</Baudrate></SerialParam>")
+            File.SetLastWriteTime(parametri, New Date(2000, 1, 1))
+            Dim info As New ProcessStartInfo("mono", """" & GetType(frmMain).Assembly.Location & """")
+            info.UseShellExecute = False
+            info.WorkingDirectory = r.Cartella
+            Dim belveto As Process = Process.Start(info)
+            ' This process's own main window, the other tests', is hidden: the one on the display
+            ' is the started program's.
+            Esegui(Sub() Forms.frmMain.Hide())
+            Try
+                Xdotool("search --sync --onlyvisible --name ""BelveTo - Modello"" mousemove --window %1 60 41 click --repeat 2 --delay 100 1")
+                ChiudiFinestra(CLng(Xdotool("search --sync --onlyvisible --name MenuStrip1").Trim()))
+                Assert.True(belveto.WaitForExit(30000), "BelveTo did not end")
+                Assert.True(File.GetLastWriteTime(parametri) > New Date(2000, 1, 1))
+            Finally
+                If Not belveto.HasExited Then belveto.Kill()
+            End Try
+        End Using
     End Sub
 End Class
