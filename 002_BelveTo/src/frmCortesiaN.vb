@@ -7,7 +7,7 @@ Public Class frmCortesiaN
         If cfg.Cortesia.Length = 1 Then
             ' A single stored line means the other lines were never created: the array is grown,
             ' the new entries are built, and the first line is enabled.
-            ReDim Preserve cfg.Cortesia(ModelloSelezionato.QuanteRigheCortesia)
+            ReDim Preserve cfg.Cortesia(ModelloSelezionato.QuanteRigheCortesia - 1)
             For i = 1 To ModelloSelezionato.QuanteRigheCortesia - 1
                 cfg.Cortesia(i) = New Cortesia
             Next

@@ -268,6 +268,23 @@ Public Class EditoriTests
         Assert.Equal("true", Salvato("OpzioniGenerali", 12).Element("Valore").Value)
     End Sub
 
+    ' A ONE prints one courtesy line: its grid has that one row, whose text is saved and sent.
+    <Fact>
+    Public Sub CortesiaDiUnaRigaHaUnaRigaSalvataEInviata()
+        AvvioTests.ScegliModello(3)
+        Esegui(Sub()
+                   Forms.frmMain.MessaggioDiCortesiaToolStripMenuItem1.PerformClick()
+                   Assert.Equal(1, Forms.frmCortesiaN.dgIntestazione.Rows.Count)
+                   Scrivi(Forms.frmCortesiaN.dgIntestazione, 0, 0, "grazie")
+                   Forms.frmCortesiaN.IntestazioneBindingNavigatorSaveItem.PerformClick()
+               End Sub)
+        Using r As New Registro({}, "EP0012345678")
+            Dim righe = Trasferisci(r, New SerialParam With {.txIntestazione = False, .txReparti = False, .txModificatori = False,
+                                                              .txPagamenti = False, .txIva = False, .txAutorizzazioni = False, .txOpzioni = False})
+            Assert.Contains("TR;" & "GRAZIE".PadRight(24), righe)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub RepartiSalvaDescrizionePrezzoIvaELimite()
         AvvioTests.ScegliModello(7)
