@@ -113,11 +113,15 @@ Public Class DraviFenTests
         End Using
     End Sub
 
-    ' The published XTEA vector (key and block of zeros: dee9d4d8 f7131ed9), as little-endian
-    ' words.
+    ' The published XTEA vectors (key and block of zeros: dee9d4d8 f7131ed9; key 00010203 ..
+    ' 0c0d0e0f, block "ABCDEFGH": 497df3d0 72612cb5), as little-endian words: the key is four
+    ' 32-bit words, not four bytes.
     <Fact>
     Public Sub CriptaDaIlVettoreXtea()
         Dim risultato() As Byte = New Criptazione.Cript().Cripta(New Byte(7) {}, New Byte(15) {})
         Assert.Equal("D8D4E9DED91E13F7", BitConverter.ToString(risultato).Replace("-", ""))
+        risultato = New Criptazione.Cript().Cripta(System.Text.Encoding.ASCII.GetBytes("DCBAHGFE"),
+            New Byte() {3, 2, 1, 0, 7, 6, 5, 4, 11, 10, 9, 8, 15, 14, 13, 12})
+        Assert.Equal("D0F37D49B52C6172", BitConverter.ToString(risultato).Replace("-", ""))
     End Sub
 End Class

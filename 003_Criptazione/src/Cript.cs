@@ -15,7 +15,7 @@ namespace Criptazione
         { }
 
         /// <summary>
-        /// inp needs at least 8 bytes, and k at least 4, since only k[0] to k[3] are read.
+        /// inp needs at least 8 bytes, and k 16: four little-endian 32-bit key words.
         /// </summary>
         public byte[] Cripta(byte[] inp, byte[] k)
         {
@@ -28,9 +28,9 @@ namespace Criptazione
             b = BitConverter.ToUInt32(inp, 4);
             while (n-- > 0)
             {
-                a += (((b << 4) ^ (b >> 5)) + b) ^ (sum + k[sum & 3]);
+                a += (((b << 4) ^ (b >> 5)) + b) ^ (sum + BitConverter.ToUInt32(k, (int)(sum & 3) * 4));
                 sum += delta;
-                b += (((a << 4) ^ (a >> 5)) + a) ^ (sum + k[(sum >> 11) & 3]);
+                b += (((a << 4) ^ (a >> 5)) + a) ^ (sum + BitConverter.ToUInt32(k, (int)((sum >> 11) & 3) * 4));
 
             }
             BitConverter.GetBytes(a).CopyTo(output, 0);
