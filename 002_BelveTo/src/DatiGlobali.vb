@@ -328,6 +328,7 @@ Friend Module DatiGlobali
             obj = xmlSer.Deserialize(sr)
             sr.Close()
         Catch
+            sr.Close()
             MsgBox("Il file XML selezionato non contiene una configurazione ECR corretta!", MsgBoxStyle.Critical, "Attenzione!")
             Return Nothing
         End Try
@@ -583,7 +584,7 @@ Friend Module DatiGlobali
             ret.Descrizione = ret.ParteNumerica & " " & tipoTastiPC(ret.IndiceTerminatore) & ret.NumeroTastoDiretto
             Return ret
         Else
-            ret.CodificaPC = tipoTastiECR(i)
+            ret.CodificaPC = tipoTastiECR(CercaTasto(cod))
             ret.IndiceTerminatore = CercaTasto(cod)
             ret.Descrizione = ret.ParteNumerica & " " & tipoTastiPC(ret.IndiceTerminatore)
             ret.Tipo = T_MACRO
@@ -737,6 +738,7 @@ Friend Module DatiGlobali
             ResGraphics = Graphics.FromImage(newImage)
             ' Stretches the image to the exact target size without keeping the aspect ratio.
             ResGraphics.DrawImage(original, New Rectangle(0, 0, size.Width, size.Height))
+            original.Dispose()
 
             ResGraphics.Dispose()
             Dim sourceImg(size.Width * size.Height - 1) As Integer
@@ -747,11 +749,13 @@ Friend Module DatiGlobali
             Dim bmpData As Drawing.Imaging.BitmapData = newImage.LockBits(rect, Drawing.Imaging.ImageLockMode.ReadOnly, Drawing.Imaging.PixelFormat.Format32bppArgb)
             System.Runtime.InteropServices.Marshal.Copy(bmpData.Scan0, sourceImg, 0, sourceImg.Length)
             newImage.UnlockBits(bmpData)
+            newImage.Dispose()
 
 
             Dim newBmp As Bitmap = CreateBitmap(sourceImg, size)
 
             newBmp.Save(fileConvertito, Imaging.ImageFormat.Bmp)
+            newBmp.Dispose()
 
             ' The caller's path now points to the converted file.
             fileOriginale = fileConvertito

@@ -13,7 +13,7 @@ Public Class OpzioniGenerali
             ' afterwards.
             mIndice = value
             'Estrapolazione della stringa
-            If value >= listaOpzioni.Length Then
+            If value > listaOpzioni.Length OrElse value < 1 Then
                 mDescrizione = "OPZIONE N. " + value.ToString
             Else
                 mDescrizione = listaOpzioni(value - 1)

@@ -79,8 +79,9 @@ Public Class comSeriale
             ElaboraMatricola()
 
             ' The first two characters of the serial number must equal the selected model's code.
-            ' On a mismatch the session is closed with CL before returning.
-            If ModelloSelezionato.Matricola <> matricolaECR.Substring(0, 2) Then
+            ' On a mismatch, or with no serial number in time, the session is closed with CL
+            ' before returning.
+            If msgMatricola = "" OrElse ModelloSelezionato.Matricola <> matricolaECR.Substring(0, 2) Then
                 SegnalaErrore("La macchina collegata è incompatibile con il modello selezionato!!!")
                 FineLD()
                 Return False

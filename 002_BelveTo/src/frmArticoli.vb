@@ -21,7 +21,7 @@ Public Class frmArticoli
         ' barcode.
         If e.ColumnIndex = 0 Then
             'descrizione
-            st = dgArticoli(e.ColumnIndex, e.RowIndex).Value
+            st = dgArticoli(e.ColumnIndex, e.RowIndex).Value & ""
             If Len(dgArticoli(e.ColumnIndex, e.RowIndex).Value) > ModelloSelezionato.LunghDescrRepPlu Then
                 MsgBox("La descrizione dell'articolo non può essere più lunga di " _
                        & ModelloSelezionato.LunghDescrRepPlu.ToString & " caratteri.")
@@ -30,8 +30,8 @@ Public Class frmArticoli
             End If
             dgArticoli(e.ColumnIndex, e.RowIndex).Value = st.ToUpper
         End If
-        ' Any department above 20 is reset to 1.
-        If e.ColumnIndex = 1 AndAlso Val(dgArticoli(e.ColumnIndex, e.RowIndex).Value) > 20 Then
+        ' A department outside 1 to the model's maximum is reset to 1.
+        If e.ColumnIndex = 1 AndAlso (Val(dgArticoli(e.ColumnIndex, e.RowIndex).Value) > ModelloSelezionato.maxRecord(2) OrElse Val(dgArticoli(e.ColumnIndex, e.RowIndex).Value) < 1) Then
             MsgBox("Il Reparto di riferimento associabile deve essere un valore compreso tra 1 e " _
                    & ModelloSelezionato.maxRecord(2).ToString & ".")
             dgArticoli(e.ColumnIndex, e.RowIndex).Value = 1S

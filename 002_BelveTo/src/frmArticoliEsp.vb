@@ -55,6 +55,7 @@ Public Class frmArticoliEsp
             scan = CType(serializer.Deserialize(reader), Scanner)
             reader.Close()
         Catch
+            reader.Close()
         End Try
         lblStatoInserimento.Text = ""
         flagInserimentoCodici = True
@@ -139,6 +140,7 @@ Public Class frmArticoliEsp
                                 currRecord = currRecord + 1
                             Catch
                                 MsgBox("errore")
+                                result = False
                             End Try
                             ' The first failed send stops the loop, and the link is then closed
                             ' instead of ended normally.
@@ -251,6 +253,7 @@ Public Class frmArticoliEsp
                 End If
 
             Loop While Not msgPLU.StartsWith("FD")
+            Return True
         End If
 
     End Function
@@ -384,7 +387,9 @@ Public Class frmArticoliEsp
             'CHIUDO IL FILE
             reader.Close()
         Catch
+            reader.Close()
             MsgBox("Il file XML selezionato non contiene una configurazione ECR corretta!", MsgBoxStyle.Exclamation, "Attenzione!")
+            NuovoArchivioArticoli()
             Exit Sub
         End Try
 
@@ -441,7 +446,7 @@ Public Class frmArticoliEsp
         If e.RowIndex >= 0 Then
             'Controllo inserimento caratteri oltre la dimensione massima per il campo Descrizione
             If e.ColumnIndex = 2 Then
-                appo = CStr(dgArticoli.Item(e.ColumnIndex, e.RowIndex).Value)
+                appo = dgArticoli.Item(e.ColumnIndex, e.RowIndex).Value & ""
                 If Len(dgArticoli.Item(e.ColumnIndex, e.RowIndex).Value) > ModelloSelezionato.LunghDescrRepPlu Then
                     MsgBox("La descrizione del Reparto non può essere più lunga di " & ModelloSelezionato.LunghDescrRepPlu.ToString & " caratteri.")
                     appo = appo.Substring(0, ModelloSelezionato.LunghDescrRepPlu)
@@ -450,8 +455,8 @@ Public Class frmArticoliEsp
             End If
 
             If e.ColumnIndex = 4 Then
-                ' Only the upper bound is checked, and a value above it is reset to 1.
-                If Val(dgArticoli.Item(e.ColumnIndex, e.RowIndex).Value) > ModelloSelezionato.maxRecord(2) Then
+                ' A value outside 1 to the model's maximum is reset to 1.
+                If Val(dgArticoli.Item(e.ColumnIndex, e.RowIndex).Value) > ModelloSelezionato.maxRecord(2) OrElse Val(dgArticoli.Item(e.ColumnIndex, e.RowIndex).Value) < 1 Then
                     MsgBox("Il Reparto di riferimento associabile deve essere un valore compreso tra 1 e " & ModelloSelezionato.maxRecord(2).ToString & ".")
                     dgArticoli.Item(e.ColumnIndex, e.RowIndex).Value = 1S
                 End If
@@ -533,8 +538,8 @@ Public Class frmArticoliEsp
             Articolo = ArticoliEspBindingSource.Position
             For ii = 1 To dgArticoli.SelectedRows.Count
                 ' A deleted article is cleared rather than removed, so the list length and slot
-                ' numbers stay fixed. One slot is cleared per selected row, moving backwards from
-                ' the current position.
+                ' numbers stay fixed. The slot of each selected row is cleared.
+                Articolo = dgArticoli.SelectedRows(ii - 1).Index
                 cfgArt.ArticoliEsp(Articolo).Codice = ""
                 cfgArt.ArticoliEsp(Articolo).Abilitato = False
                 cfgArt.ArticoliEsp(Articolo).Modificato = True
@@ -549,7 +554,7 @@ Public Class frmArticoliEsp
 
     Private Sub ToolStripSaveAs_Click_1(sender As Object, e As EventArgs) Handles ToolStripSaveAs.Click
         saveFile.Filter = "XML files (*.xml)| *.xml"
-        saveFile.ShowDialog()
+        If saveFile.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         If saveFile.FileName <> "" Then
             fileArticoli = saveFile.FileName
             Serial(fileArticoli, cfgArt)
@@ -699,8 +704,9 @@ Public Class frmArticoliEsp
 
                 Try
 
-                    ' The INCROCIO value in column 0 is used directly as the list index.
-                    cfgArt.ArticoliEsp(i).Indice = CShort(i)
+                    ' The INCROCIO value in column 0 is used directly as the list index, and the
+                    ' slot number is one more.
+                    cfgArt.ArticoliEsp(i).Indice = CShort(i + 1)
                     cfgArt.ArticoliEsp(i).Reparto = CShort(dgArtPro.Item(1, iartpro - 1).Value)
                     cfgArt.ArticoliEsp(i).Descrizione = CStr(dgArtPro.Item(2, iartpro - 1).Value)
 
@@ -710,7 +716,7 @@ Public Class frmArticoliEsp
 
                     ' A price with one decimal digit gets a trailing zero, so "12,5" becomes
                     ' "12,50". A price without a comma, such as "12", is kept as it is.
-                    If (prz - appo) < 3 Then
+                    If appo >= 0 AndAlso (prz - appo) < 3 Then
                         cfgArt.ArticoliEsp(i).Prezzo = prezzo & "0"
                     Else
                         cfgArt.ArticoliEsp(i).Prezzo = prezzo

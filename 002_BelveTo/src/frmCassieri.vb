@@ -14,7 +14,7 @@ Public Class frmCassieri
             Dim appo As String
             Dim dato As String
             If e.ColumnIndex = 0 Then
-                dato = dgClienti(e.ColumnIndex, e.RowIndex).Value
+                dato = dgClienti(e.ColumnIndex, e.RowIndex).Value & ""
                 ' Descriptions longer than 16 characters are cut to the first 16 and stored in
                 ' upper case, so a 20-character entry keeps its first 16.
                 If Len(dgClienti(e.ColumnIndex, e.RowIndex).Value) > 16 Then

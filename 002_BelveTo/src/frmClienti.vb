@@ -12,7 +12,7 @@ Public Class frmClienti
         If e.RowIndex >= 0 Then
             If e.ColumnIndex = 0 Then
                 Dim d As String
-                d = dgClienti(e.ColumnIndex, e.RowIndex).Value
+                d = dgClienti(e.ColumnIndex, e.RowIndex).Value & ""
                 ' Descriptions longer than 16 characters are cut to 16 and then uppercased.
                 If Len(dgClienti(e.ColumnIndex, e.RowIndex).Value) > 16 Then
                     MsgBox("La descrizione del Reparto non può essere più lunga di 16 caratteri.")

@@ -36,7 +36,7 @@ Public Class frmConfiguraScanner
             cmbBaudRate.Text = sc.BaudRate
             cmbCOMPorts.Text = sc.PortaSeriale
         Catch
-
+            XTR.Close()
             ' If the file is missing or unreadable, whatever the lists show becomes the
             ' configuration.
             sc.BaudRate = cmbBaudRate.Text
@@ -90,6 +90,11 @@ Public Class frmConfiguraScanner
         cmdTest.Enabled = True
     End Sub
 
+    ' The port opened by the test is released however the window is closed.
+    Private Sub frmConfiguraScanner_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        sc.Close()
+    End Sub
+
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         sc.Close()
         Me.Close()
@@ -107,7 +112,8 @@ Public Class frmConfiguraScanner
         ' Port and speed are taken from the lists, so saved or unsaved values can be tested.
         ris = sc.Open()
         If ris <> 0 Then
-
+            MsgBox("Impossibile aprire la porta " & sc.PortaSeriale)
+            Exit Sub
         End If
         Timer1.Enabled = True
 

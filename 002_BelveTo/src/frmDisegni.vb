@@ -43,11 +43,15 @@ Public Class frmDisegni
             datoLetto = binaryReader.ReadByte
             acquisizione(i) = datoLetto
 
-            ' A failed write is skipped; that byte is not resent.
+            ' A failed write ends the transfer with its message.
             Try
                 ingresso(0) = datoLetto
                 spDEV.Write(ingresso, 0, 1)
             Catch
+                MsgBox(Err.Description)
+                a.Close()
+                spDEV.Close()
+                Exit Sub
             End Try
 
             i += 1
@@ -64,6 +68,10 @@ Public Class frmDisegni
                 ingresso(0) = datoLetto
                 spDEV.Write(ingresso, 0, 1)
             Catch
+                MsgBox(Err.Description)
+                a.Close()
+                spDEV.Close()
+                Exit Sub
             End Try
             i += 1
             progressBar1.Value = ((i * 100) / a.Length)
@@ -79,6 +87,10 @@ Public Class frmDisegni
                 ingresso(0) = datoLetto
                 spDEV.Write(ingresso, 0, 1)
             Catch
+                MsgBox(Err.Description)
+                a.Close()
+                spDEV.Close()
+                Exit Sub
             End Try
 
             i += 1

@@ -86,7 +86,7 @@ Public Class frmIntestazione
 
             If myString Is Nothing Then
                 myString = ""
-                myString.PadLeft(DatiGlobali.ModelloSelezionato.QuantiCharHeader)
+                myString = myString.PadLeft(DatiGlobali.ModelloSelezionato.QuantiCharHeader)
 
             End If
 

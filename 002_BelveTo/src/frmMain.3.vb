@@ -74,6 +74,7 @@ Partial Public Class frmMain
             cmbCOMPorts.Text = DatiGlobali.serialP.SerialPort
 
         Catch
+            Reader.Close()
         End Try
 
         ' Taken from the combo boxes, so these hold the saved values when the file loaded and the

@@ -181,9 +181,7 @@ Partial Public Class frmMain
                 ' types.
                 i = Val(sing(1))
                 If i = 1 Then
-                    ' Flags received here are only ever set, never cleared. A True already in cfg
-                    ' stays True when "N" arrives.
-                    If sing(2) = "S" Then cfg.azzeramentoAutomatico.abilitato = True
+                    cfg.azzeramentoAutomatico.abilitato = (sing(2) = "S")
                     cfg.azzeramentoAutomatico.modalità = sing(3)
                     cfg.azzeramentoAutomatico.ore = sing(4)
                     cfg.azzeramentoAutomatico.minuti = sing(5)
@@ -215,9 +213,9 @@ Partial Public Class frmMain
                     cfg.fattura.numAlfa = sing(4)
                 End If
                 If i = 2 Then  'configurazione fattura
-                    If sing(2) = "S" Then cfg.fattura.stampaIntestazione = True
-                    If sing(3) = "S" Then cfg.fattura.doppiaCopia = True
-                    If sing(4) = "S" Then cfg.fattura.richiestaFruitore = True
+                    cfg.fattura.stampaIntestazione = (sing(2) = "S")
+                    cfg.fattura.doppiaCopia = (sing(3) = "S")
+                    cfg.fattura.richiestaFruitore = (sing(4) = "S")
                     cfg.fattura.iniHeader = sing(5)
                     cfg.fattura.iniCliente = sing(6)
                     cfg.fattura.iniData = sing(7)
@@ -226,8 +224,8 @@ Partial Public Class frmMain
                     cfg.fattura.iniDetIva = sing(10)
                 End If
                 If i = 3 Then  'configurazione ricevuta fiscale
-                    If sing(2) = "S" Then cfg.ricevuta.stampaIntestazione = True
-                    If sing(3) = "S" Then cfg.ricevuta.doppiaCopia = True
+                    cfg.ricevuta.stampaIntestazione = (sing(2) = "S")
+                    cfg.ricevuta.doppiaCopia = (sing(3) = "S")
                     cfg.ricevuta.iniHeader = sing(4)
                     cfg.ricevuta.iniItem = sing(5)
                     cfg.ricevuta.fineItem = sing(6)

@@ -208,7 +208,7 @@ Partial Public Class frmMain
                     ' numMesRx is the bar value, so Maximum must be at least the number of records
                     ' sent.
                     ProgressBar1.Value = numMesRx  ' la progress bar sarà messa a 100% 
-                    lblUltimoRecord.Text = ("Trasmissione:  Reparto n: " + i.ToString + "  " + cfg.Reparti(i - 1).Descrizione.PadRight(24))
+                    lblUltimoRecord.Text = ("Trasmissione:  Reparto n: " + i.ToString + "  " + cfg.Reparti(i - 1)?.Descrizione.PadRight(24))
                     Application.DoEvents()
                 Next
             Catch
@@ -251,7 +251,7 @@ Partial Public Class frmMain
                         numMesRx = numMesRx + 1
                     End If
                     ProgressBar1.Value = numMesRx  ' la progress bar sarà messa a 100% 
-                    lblUltimoRecord.Text = ("Trasmissione:  Cassiere n: " + i.ToString + "  " + cfg.Cassieri(i - 1).Descrizione)
+                    lblUltimoRecord.Text = ("Trasmissione:  Cassiere n: " + i.ToString + "  " + cfg.Cassieri(i - 1)?.Descrizione)
                 Next
             Catch
             End Try
@@ -274,7 +274,7 @@ Partial Public Class frmMain
                         numMesRx = numMesRx + 1
                     End If
                     ProgressBar1.Value = numMesRx  ' la progress bar sarà messa a 100% 
-                    lblUltimoRecord.Text = ("Trasmissione:  Pagamento n: " + i.ToString + "  " + cfg.Pagamenti(i - 1).Descrizione)
+                    lblUltimoRecord.Text = ("Trasmissione:  Pagamento n: " + i.ToString + "  " + cfg.Pagamenti(i - 1)?.Descrizione)
                     Application.DoEvents()
                 Next
             Catch
@@ -349,11 +349,11 @@ Partial Public Class frmMain
                     If cfg.Iva(i - 1) IsNot Nothing Then
                         buffTX = TxCmd("IV") : buffTX = buffTX + i.ToString + ";" + cfg.Iva(i - 1).Descrizione.PadRight(24) + ";" + PulisciCampo(cfg.Iva(i - 1).Valore) + ";"
                         e = com.Trasmetti(buffTX)
-                        If com.Trasmetti(buffTX) = False Then Exit Sub
+                        If e = False Then Exit Sub
                         numMesRx = numMesRx + 1
                     End If
                     ProgressBar1.Value = numMesRx  ' la progress bar sarà messa a 100% 
-                    lblUltimoRecord.Text = ("Trasmissione:  Aliquota Iva n: " + i.ToString + "  " + cfg.Iva(i - 1).Descrizione)
+                    lblUltimoRecord.Text = ("Trasmissione:  Aliquota Iva n: " + i.ToString + "  " + cfg.Iva(i - 1)?.Descrizione)
                 Next
 
             Catch : End Try
@@ -377,7 +377,7 @@ Partial Public Class frmMain
                         numMesRx = numMesRx + 1
                     End If
                     ProgressBar1.Value = numMesRx  ' la progress bar sarà messa a 100% 
-                    lblUltimoRecord.Text = ("Trasmissione:  Messaggio Pubblicitario n: " + i.ToString + "  " + cfg.MesPub(i - 1).Codice)
+                    lblUltimoRecord.Text = ("Trasmissione:  Messaggio Pubblicitario n: " + i.ToString + "  " + cfg.MesPub(i - 1)?.Codice)
                     Application.DoEvents()
                 Next
             Catch : End Try
@@ -487,7 +487,7 @@ Partial Public Class frmMain
                         ProgressBar1.Value = numMesRx  ' la progress bar sarà messa a 100% 
                     Catch
                     End Try
-                    lblUltimoRecord.Text = ("Trasmissione:  Articolo n: " + i.ToString + "  " + cfg.Articoli(i - 1).Descrizione)
+                    lblUltimoRecord.Text = ("Trasmissione:  Articolo n: " + i.ToString + "  " + cfg.Articoli(i - 1)?.Descrizione)
                     Application.DoEvents()
                 Next
             End If

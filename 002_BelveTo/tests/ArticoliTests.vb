@@ -58,6 +58,12 @@ Public Class ArticoliTests
                           "<AfterPosition>0</AfterPosition><InsPosition>1</InsPosition></Scanner>")
     End Sub
 
+    ' Whether BelveTo's port to the register is still open: a session ended with CL closes it.
+    Private Shared Function LinkAperto() As Boolean
+        Dim porta = GetType(comSeriale).GetField("_serialPort", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Return CType(porta.GetValue(com), IO.Ports.SerialPort).IsOpen
+    End Function
+
     Private Shared Sub Aspetta(ByVal condizione As Func(Of Boolean))
         For i = 1 To 100
             If Leggi(condizione) Then Return
@@ -121,6 +127,7 @@ Public Class ArticoliTests
             Esegui(Sub()
                        f.chkRxConfig.Checked = True
                        f.cmdRicevi.PerformClick()
+                       Assert.False(LinkAperto())
                        Assert.Equal("LATTE           |800123       |2|150|True||False||0", Campi(cfgArt.ArticoliEsp(0)))
                        f.chkRxMovimentati.Checked = True
                        f.cmdRicevi.PerformClick()
@@ -153,6 +160,45 @@ Public Class ArticoliTests
                    Assert.Equal(1S, cfgArt.ArticoliEsp(0).Reparto)
                    Assert.Equal("LATTE", cfgArt.ArticoliEsp(0).Descrizione)
                    f.Close()
+               End Sub)
+    End Sub
+
+    ' Elimina clears the slots of the rows selected, whichever of them is the current one.
+    <Fact>
+    Public Sub EliminaSvuotaLeRigheSelezionate()
+        AvvioTests.ScegliModello(7)
+        Dim f = ApriArchivio()
+        Esegui(Sub()
+                   ScriviDueArticoli(f.dgArticoli)
+                   f.dgArticoli.CurrentCell = f.dgArticoli(2, 0)
+                   f.dgArticoli.Rows(0).Selected = True
+                   f.dgArticoli.Rows(1).Selected = True
+               End Sub)
+        Dim elimina = Avvia(Sub() f.tsbElimina.PerformClick())
+        Assert.Equal("Sicuro di voler eliminare l'Articolo selezionato?", Rispondi(DialogResult.OK))
+        Attendi(elimina)
+        Esegui(Sub()
+                   Assert.Equal({"", ""}, {cfgArt.ArticoliEsp(0).Descrizione, cfgArt.ArticoliEsp(1).Descrizione})
+                   f.Close()
+               End Sub)
+    End Sub
+
+    ' An archive that cannot be read gives its message and leaves an empty archive of the model's
+    ' slots.
+    <Fact>
+    Public Sub UnArchivioIlleggibileLasciaUnArchivioVuoto()
+        AvvioTests.ScegliModello(7)
+        File.WriteAllText(cartellaLavoro & "\Articoli.xml", "<ConfigurazioneArticoli>")
+        Try
+            Dim apri = Avvia(Sub() Forms.frmMain.tsbArticoliEsp.PerformClick())
+            Assert.Equal("Il file XML selezionato non contiene una configurazione ECR corretta!", Rispondi())
+            Attendi(apri)
+        Finally
+            File.Delete(cartellaLavoro & "\Articoli.xml")
+        End Try
+        Esegui(Sub()
+                   Assert.Equal(ModelloSelezionato.maxArticoliEsp, cfgArt.ArticoliEsp.Count)
+                   Forms.frmArticoliEsp.Close()
                End Sub)
     End Sub
 
@@ -248,7 +294,11 @@ Public Class ArticoliTests
                    End Sub)
             p.Leggi("8001234567890")
             Aspetta(Function() f.txtCodiceBarre.Visible AndAlso f.txtCodiceBarre.Text = "8001234567890")
-            Esegui(Sub() f.Button2.PerformClick())
+            ' Closed with the close box, the window no longer reads the scanner.
+            Esegui(Sub() f.Close())
+            p.Leggi("800123")
+            Thread.Sleep(1000)
+            Assert.Equal("", Leggi(Function() codiceBarreLetto))
         End Using
     End Sub
 

@@ -34,15 +34,23 @@ Public Class CollegamentoTests
         End Using
     End Sub
 
+    ' Options switched off in the register are switched off in the configuration received too.
     <Fact>
     Public Sub RicezioneRiempieConfigurazioneEGriglia()
         AvvioTests.ScegliModello(7)
-        Using r As New Registro(Memoria)
+        Using r As New Registro(Memoria.Concat({"VR;1;N;0;0;0;", "FR;2;N;N;N;3;0;0;0;0;0;"}).ToArray)
             Esegui(Sub()
                        serialP.txIntestazione = True
                        serialP.txReparti = True
                        serialP.txIva = True
+                       serialP.txVarie = True
+                       serialP.txFattura = True
+                       cfg.azzeramentoAutomatico.abilitato = True
+                       cfg.fattura.doppiaCopia = True
                        Forms.frmMain.RicezioneToolStripMenuItem1.PerformClick()
+                       serialP.txVarie = False
+                       serialP.txFattura = False
+                       Assert.False(cfg.azzeramentoAutomatico.abilitato Or cfg.fattura.doppiaCopia)
                        Assert.Equal("PANE", cfg.Reparti(1).Descrizione)
                        Assert.Equal("BAR SPORT               ", cfg.Intestazione(0).Descrizione)
                        Assert.True(Forms.frmMain.dgElencoFile.Visible)

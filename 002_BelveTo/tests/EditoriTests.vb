@@ -497,6 +497,27 @@ Public Class EditoriTests
         End Using
     End Sub
 
+    ' A slot left empty in the file is skipped, and the slots after it still go.
+    <Fact>
+    Public Sub UnPostoVuotoNonFermaIlTrasferimento()
+        AvvioTests.ScegliModello(7)
+        Esegui(Sub()
+                   cfg.Reparti(0) = Nothing
+                   cfg.Cassieri(0) = Nothing
+                   cfg.Pagamenti(0) = Nothing
+                   cfg.Iva(0) = Nothing
+                   cfg.MesPub(0) = Nothing
+                   cfg.Articoli(0) = Nothing
+                   Serial(fileTemporaneo, cfg)
+               End Sub)
+        Using r As New Registro({})
+            Dim righe = Trasferisci(r, New SerialParam With {.txMesPub = True, .txArticoli = True, .txCassieri = True})
+            For Each tipo In {"RP", "CS", "PG", "IV", "MS", "PL"}
+                Assert.Contains(righe, Function(x) x.StartsWith(tipo & ";2;"))
+            Next
+        End Using
+    End Sub
+
 #Region " I controlli degli editori "
 
     ' The grid editors cut a description to what the register takes (the SF's 24 characters for
@@ -612,7 +633,7 @@ Public Class EditoriTests
     End Sub
 
     ' An item's description is cut to the SF's 24 characters, its EAN code to 13 digits, and a
-    ' department that the model does not have is refused.
+    ' department that the model does not have (41, or 0) is refused.
     <Fact>
     Public Sub ArticoliControllaDescrizioneRepartoECodice()
         AvvioTests.ScegliModello(7)
@@ -622,6 +643,7 @@ Public Class EditoriTests
         Assert.Equal("CORNETTO ALLA CREMA PAST", Leggi(Function() dg(0, 0).Value))
         Assert.Equal("Il Reparto di riferimento associabile deve essere un valore compreso tra 1 e 40.", ScriviConAvviso(dg, 1, 0, "41"))
         Assert.Equal("1", Leggi(Function() CStr(dg(1, 0).Value)))
+        Assert.Equal("Il Reparto di riferimento associabile deve essere un valore compreso tra 1 e 40.", ScriviConAvviso(dg, 1, 0, "0"))
         Assert.Equal("Il codice EAN non può avere più di 13 cifre", ScriviConAvviso(dg, 3, 0, "80012345678901"))
         Assert.Equal("8001234567890", Leggi(Function() dg(3, 0).Value))
     End Sub
