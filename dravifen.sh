@@ -3,7 +3,7 @@
 # and starts the register stand-in (its memory in ./registro/memoria.txt, kept between runs),
 # then DraviFen runs in this folder with the switches given and the pty as its port.
 here=$(cd "$(dirname "$0")" && pwd)
-exe="$here/001_DraviFen/src/bin/Debug/net48/DraviFen.exe"
+exe="$here/DraviFen/src/bin/Debug/net48/DraviFen.exe"
 [ -e "$exe" ] || dotnet build "$here/Progetto.slnx" -nologo -v q || exit 1
 [ $# -gt 0 ] || exec mono "$exe"
 "$here/stubs/linea.sh" registro || exit 1

@@ -33,7 +33,7 @@ Public Class Linea
     ' ended.
     Public Uscita As String
     Public Function DraviFen(ByVal switch As String, Optional ByVal secondi As Integer = 20) As Integer
-        Dim exe As String = Path.Combine(Radice, "001_DraviFen", "src", "bin", "Debug", "net48", "DraviFen.exe")
+        Dim exe As String = Path.Combine(Radice, "DraviFen", "src", "bin", "Debug", "net48", "DraviFen.exe")
         If switch <> "" And Not switch.StartsWith("/P:") Then switch = "/P:" & Path.Combine(Cartella, "ttyPC") & " " & switch
         Return Esegui("mono", exe & " " & switch, Uscita, secondi)
     End Function
