@@ -1,5 +1,4 @@
 Imports System.Text
-Imports DraviFen.Criptazione
 
 Partial Module DraviFen
 
@@ -17,7 +16,7 @@ Partial Module DraviFen
     Dim cartellaLavoro As String
     Dim comando As String
 
-    Dim msgChecker As New Dravifen.waitMessage
+    Dim msgChecker As New waitMessage
 
     ' Opzioni
     Dim fileArticoli = "Articoli.txt"
@@ -132,11 +131,11 @@ Partial Module DraviFen
     ''' acknowledged.
     ''' </summary>
     Private Sub TrasmissioneArticoli()
-        Dim myLine As Object
+        Dim myLine As String
         Dim miaSplit() As String
         Dim w As System.IO.StreamReader
-        Dim buffer
-        Dim msg
+        Dim buffer As String
+        Dim msg As String
         Dim ris As Integer
 
         myLine = ""
@@ -172,13 +171,13 @@ Partial Module DraviFen
                 End If
 
                 ' descrizione
-                If miaSplit(2).Length < 16 Then
+                If miaSplit(2).Length < LUNGHEZZA_DESCRIZIONE Then
                     ' The description is always 16 characters: "Latte" gains 11 spaces, and longer
                     ' text is cut.
-                    miaSplit(2) = miaSplit(2).PadRight(16)
+                    miaSplit(2) = miaSplit(2).PadRight(LUNGHEZZA_DESCRIZIONE)
                 End If
-                If miaSplit(2).Length > 16 Then
-                    miaSplit(2) = miaSplit(2).Substring(0, 16)
+                If miaSplit(2).Length > LUNGHEZZA_DESCRIZIONE Then
+                    miaSplit(2) = miaSplit(2).Substring(0, LUNGHEZZA_DESCRIZIONE)
                 End If
 
                 ' reparto 
@@ -197,13 +196,13 @@ Partial Module DraviFen
                 End If
 
                 ' Codice articolo
-                If miaSplit(5).Length > 13 Then
+                If miaSplit(5).Length > LUNGHEZZA_CODICE Then
                     ' The product code is always exactly 13 characters, cut or padded with spaces
                     ' on the right.
-                    miaSplit(5) = miaSplit(5).Substring(0, 13)
+                    miaSplit(5) = miaSplit(5).Substring(0, LUNGHEZZA_CODICE)
                 End If
-                If miaSplit(5).Length < 13 Then
-                    miaSplit(5) = miaSplit(5).PadRight(13)
+                If miaSplit(5).Length < LUNGHEZZA_CODICE Then
+                    miaSplit(5) = miaSplit(5).PadRight(LUNGHEZZA_CODICE)
                 End If
 
                 ' Flag abilitazione
@@ -233,9 +232,8 @@ Partial Module DraviFen
 
         Dim miaSplit() As String
         Dim lineaMsg As String
-        Dim contArticoli As Object
+        Dim contArticoli As Integer
         Dim w As System.IO.StreamWriter
-        Dim msg = ""
 
         lineaMsg = ""
 
@@ -355,23 +353,23 @@ Partial Module DraviFen
         tmr.Dispose()
 
         If checkAckTx.dataReceived.Length > 0 Then
-            Dim mySx
+            Dim miaSplit() As String
 
-            mySx = Split(checkAckTx.dataReceived, SEP)
+            miaSplit = Split(checkAckTx.dataReceived, SEP)
 
             ' "ER;3" splits into "ER" and "3", which means wrong password.
-            If mySx(0) = "ER" Then
+            If miaSplit(0) = "ER" Then
                 ' Errore
-                If mySx(1) = "1" Then
+                If miaSplit(1) = "1" Then
                     SegnalaErrore("La cassa non è azzerata!")
                 End If
-                If mySx(1) = "2" Then
+                If miaSplit(1) = "2" Then
                     SegnalaErrore("La cassa si trova in uno stato operativo!")
                 End If
-                If mySx(1) = "3" Then
+                If miaSplit(1) = "3" Then
                     SegnalaErrore("Password errata!")
                 End If
-                If mySx(1) = "4" Then
+                If miaSplit(1) = "4" Then
                     SegnalaErrore("Matricola ECR non valida!")
                 End If
             End If
@@ -383,16 +381,13 @@ Partial Module DraviFen
     ''' Builds dataCript and the model limits from the serial-number message.
     ''' </summary>
     Private Sub ElaboraMatricola()
-        Dim mySx() As String
-        Dim dataCodificata As Long = 0
+        Dim miaSplit() As String
 
-        Dim dummy(18) As Byte
-        Dim criptata() As Byte = New Byte(9 - 1) {}
+        Dim bytesData() As Byte
+        Dim criptata() As Byte
         Dim cript16Bytes As New Criptazione.Cript
-        Dim cont As Object = 0
 
         Dim encoding As New System.Text.ASCIIEncoding()
-        Dim sKey As New StringBuilder()
         Dim sCrypted As New StringBuilder()
 
         Dim key(15) As Byte
@@ -400,13 +395,13 @@ Partial Module DraviFen
 
         If msgMatricola <> "" Then
 
-            mySx = Split(msgMatricola, SEP)
+            miaSplit = Split(msgMatricola, SEP)
 
-            matricolaECR = mySx(1)
+            matricolaECR = miaSplit(1)
             Try
                 ' Takes eight characters from position 2 of field 2; a shorter field gives eight
                 ' spaces instead.
-                dataECR = mySx(2).Substring(2, 8)
+                dataECR = miaSplit(2).Substring(2, 8)
             Catch
                 dataECR = "        "
             End Try
@@ -428,10 +423,10 @@ Partial Module DraviFen
                     maxArticoli = 5000
             End Select
 
-            dummy = encoding.GetBytes(dataECR)
+            bytesData = encoding.GetBytes(dataECR)
             ' Only the first 8 result bytes are used, as two hex digits each, giving 16
             ' characters; a byte of 10 becomes "0A".
-            criptata = cript16Bytes.Cripta(dummy, key)
+            criptata = cript16Bytes.Cripta(bytesData, key)
 
             ' Bytes cryptati
             Dim i As Byte
@@ -443,8 +438,6 @@ Partial Module DraviFen
                 sCrypted.Append(criptata(i).ToString("X2"))
 
             Next i
-
-            dataCript = ""
 
             ' dataCript follows the command letters in every "X" request.
             dataCript = sCrypted.ToString
@@ -541,8 +534,7 @@ Partial Module DraviFen
 
         End Sub
 
-        ' The print message method to be called repeatedly by the
-        ' System.Threading.Timer object.
+        ' Called by the System.Threading.Timer on every tick.
         Public Sub readByte(ByVal stateInfo As Object)
             Dim autoEvt As System.Threading.AutoResetEvent = _
                 DirectCast(stateInfo, System.Threading.AutoResetEvent)
@@ -554,7 +546,7 @@ Partial Module DraviFen
                 ' reader.
                 If Not ackRicevuto Then
 
-                    byteRx = CType(Dravifen.sp.ReadByte, Byte)
+                    byteRx = CType(sp.ReadByte, Byte)
 
                     If byteRx = AscW(ACK) Then
                         ackRicevuto = True
@@ -590,8 +582,7 @@ Partial Module DraviFen
             count = count + 1
         End Sub
 
-        ' The print message method to be called repeatedly by the
-        ' System.Threading.Timer object.
+        ' Called on every poll of AspettaMessaggio.
         Public Sub readMessaggio(ByVal stateInfo As Object)
             Dim autoEvt As System.Threading.AutoResetEvent = _
                 DirectCast(stateInfo, System.Threading.AutoResetEvent)

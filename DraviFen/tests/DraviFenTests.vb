@@ -1,7 +1,7 @@
 Imports System.IO
 Imports Xunit
 
-' Each job of DraviFen run as a process against the register stand-in (serial "SF...", so at
+' Each switch of DraviFen run as a process against the register stand-in (serial "SF...", so at
 ' most 5000 items and 40 departments).
 Public Class DraviFenTests
 
