@@ -6,7 +6,7 @@
 # register's serial (its first two letters are the model's: SF for SF-EP80, EP for ONE, CT for
 # ZERO7, ...), revision, old hardware flag and error, as linea.sh takes them.
 here=$(cd "$(dirname "$0")" && pwd)
-exe="$here/002_BelveTo/src/bin/Debug/net48/BelveTo.exe"
+exe="$here/BelveTo/src/bin/Debug/net48/BelveTo.exe"
 [ -e "$exe" ] || dotnet build "$here/Progetto.slnx" -nologo -v q || exit 1
 "$here/stubs/linea.sh" registro "$@" || exit 1
 trap 'kill $(cat registro/pid)' EXIT
