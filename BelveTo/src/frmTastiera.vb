@@ -137,7 +137,7 @@ Public MustInherit Class frmTastiera
     End Sub
 
     ''' <summary>
-    ''' Stores the code in cfg and its reading in frmMain's TipoTasto array, as frmMain.5 does for
+    ''' Stores the code in cfg and its reading in frmMain's TipoTasto array, as frmMain.RecordRicevuti does for
     ''' a received KB, K2 or K6 record.
     ''' </summary>
     Private Sub cmdConferma_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdConferma.Click
