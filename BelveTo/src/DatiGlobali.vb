@@ -1,7 +1,5 @@
 Option Strict Off
 
-Imports System.IO
-Imports System.Drawing.Drawing2D
 Imports System.Xml
 
 Friend Module DatiGlobali

@@ -1,7 +1,5 @@
 Imports System.IO.Ports
-Imports WelvazaTools
 Imports System.Text
-
 
 ''' <summary>
 ''' Serial session with the register. Each message goes out as STX + text + EOT. The peer answers

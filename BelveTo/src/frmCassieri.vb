@@ -1,5 +1,3 @@
-Imports WelvazaTools.WelvazaFunzioni
-
 Public Class frmCassieri
 
     Private Sub frmClienti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

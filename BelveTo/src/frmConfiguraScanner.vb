@@ -1,6 +1,5 @@
 Imports System.Xml
 Imports System.Xml.Serialization
-Imports WelvazaTools
 Public Class frmConfiguraScanner
 
     Public sc As New Scanner

@@ -1,13 +1,6 @@
 Imports System.IO
 Imports System.Xml
 Imports System.Xml.Serialization
-Imports System.Data.OleDb
-Imports System.Xml.XPath
-
-Imports BelveTo.Tastiera
-Imports BelveTo.LIFO
-Imports BelveTo.Utility
-
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form

@@ -1,7 +1,3 @@
-Imports System.IO.Ports
-Imports System.IO
-Imports WelvazaTools.StringLog
-
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 

@@ -1,10 +1,5 @@
 Option Strict Off
 
-Imports WelvazaTools
-Imports System.IO.Ports
-Imports System.Windows.Forms
-Imports System.Drawing.Color
-
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 

@@ -1,7 +1,3 @@
-Imports System.Windows.Forms
-Imports System.Drawing
-Imports System.IO.Ports
-
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 

@@ -1,6 +1,3 @@
-Imports WelvazaTools
-Imports ECRS
-
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 

@@ -1,7 +1,3 @@
-Imports System.IO.Ports
-Imports System.Net.Mail
-Imports System.Threading
-
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
@@ -45,11 +41,7 @@ Partial Public Class frmMain
     Friend WithEvents GraficaToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents TrasferimentoDisegniToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ConfigurazioneGraficaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    ''' <summary>
-    ''' This is written without the System.Windows.Forms prefix, so it compiles only through a
-    ''' project-wide import of that namespace. This file imports only Ports, Mail and Threading.
-    ''' </summary>
-    Friend WithEvents TrasferimentoDisegniCon740E741ToolStripMenuItem As ToolStripMenuItem
+    Friend WithEvents TrasferimentoDisegniCon740E741ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 
     'Variabili relative al ciclo di trasmissione
     Public tasti(56) As TipoTasto
