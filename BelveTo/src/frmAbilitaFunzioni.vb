@@ -42,7 +42,7 @@ Public Class frmAbilitaFunzioni
 
     End Sub
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAbilita.CheckedChanged
+    Private Sub chkAbilita_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkAbilita.CheckedChanged
         Dim obj As Control
         For Each obj In Me.Controls
             ' Controls tagged "1" (enable box, password, both buttons) stay usable; every other

@@ -60,7 +60,7 @@ Public Class frmArticoli
         Serial(fileTemporaneo, cfg)
     End Sub
 
-    Private Sub Prezzo2TextBox_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPrezzo2.Validated
+    Private Sub txtPrezzo2_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPrezzo2.Validated
         Dim importo As String = txtPrezzo2.Text
         If InStr(importo, ",") = 0 Then
             txtPrezzo2.Text = FormattaImporto(importo)

@@ -530,7 +530,7 @@ Public Class frmArticoliEsp
 
 #End Region
 
-    Private Sub ToolStripButton1_Click_1(sender As Object, e As EventArgs) Handles tsbElimina.Click
+    Private Sub tsbElimina_Click(sender As Object, e As EventArgs) Handles tsbElimina.Click
         Dim x, Articolo, ii
         x = MsgBox("Sicuro di voler eliminare l'Articolo selezionato?", MsgBoxStyle.OkCancel + MsgBoxStyle.Information)
         If x = vbOK Then
@@ -595,7 +595,7 @@ Public Class frmArticoliEsp
 
 #Region "SCANNER"
 
-    Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles tmrScanner.Tick
+    Private Sub tmrScanner_Tick(sender As Object, e As EventArgs) Handles tmrScanner.Tick
         Dim irow As Integer
         Dim appo As Object
         If codiceBarreLetto <> "" Then

@@ -1,6 +1,6 @@
 Public Class frmCassieri
 
-    Private Sub frmClienti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCassieri_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         CassieriBindingSource.DataSource = cfg.Cassieri
 
     End Sub

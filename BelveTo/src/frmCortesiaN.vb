@@ -1,7 +1,7 @@
 Public Class frmCortesiaN
 
 
-    Private Sub frmIntestazione_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCortesiaN_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cfg = DeSerial(fileTemporaneo, cfg)
         Dim i As Int16
         If cfg.Cortesia.Length = 1 Then

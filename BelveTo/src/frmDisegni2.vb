@@ -1,5 +1,5 @@
 Public Class frmDisegni2
-    Private Sub frmDisegni_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmDisegni2_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' Cleared so the next opening cannot reuse a previous file.
         fileDisegno = ""
     End Sub

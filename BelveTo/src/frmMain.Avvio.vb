@@ -9,7 +9,7 @@ Partial Public Class frmMain
     ''' Prepares the work folder, fills the port and baud lists, then overlays the saved link
     ''' settings from SerialParam.xml when that file can be read.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim Reader As XmlTextReader
 

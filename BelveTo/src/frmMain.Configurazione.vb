@@ -211,7 +211,7 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' The configuration that the first model choice made before frmMain loaded is written once
-    ''' Load (Form1_Load) has set the work folder.
+    ''' Load (frmMain_Load) has set the work folder.
     ''' </summary>
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)
         MyBase.OnLoad(e)
@@ -244,7 +244,7 @@ Partial Public Class frmMain
     End Function
 
     ''' <summary>
-    ''' Writes the link settings to SerialParam.xml in the work folder; Form1_Load reads them
+    ''' Writes the link settings to SerialParam.xml in the work folder; frmMain_Load reads them
     ''' back at the next start.
     ''' </summary>
     Public Sub SalvaParametri()

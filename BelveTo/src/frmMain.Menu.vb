@@ -11,7 +11,7 @@ Partial Public Class frmMain
     ''' cfg is replaced with what DeSerial returns for the temporary file before the cashier form
     ''' opens.
     ''' </summary>
-    Private Sub CassieriToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CassieriToolStripMenuItem.Click
+    Private Sub CassieriToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CassieriToolStripMenuItem.Click
         DatiGlobali.cfg = DatiGlobali.DeSerial(DatiGlobali.fileTemporaneo, DatiGlobali.cfg)
         frmCassieri.Show()
 
@@ -80,11 +80,11 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Toolbar buttons reuse the menu handlers so both paths behave the same.
     ''' </summary>
-    Private Sub ToolStripButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdApri.Click
+    Private Sub cmdApri_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdApri.Click
         ApriToolStripMenuItem_Click(sender, e)
     End Sub
 
-    Private Sub ToolStripButton3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSalva.Click
+    Private Sub cmdSalva_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdSalva.Click
         SalvaToolStripMenuItem_Click(sender, e)
     End Sub
 
@@ -249,7 +249,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Every text change is stored at once, including partly typed text.
     ''' </summary>
-    Private Sub cbbCOMPorts_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCOMPorts.TextChanged
+    Private Sub cmbCOMPorts_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCOMPorts.TextChanged
         portaSeriale = cmbCOMPorts.Text
     End Sub
 
