@@ -51,7 +51,7 @@ Partial Class frmArticoli
         Me.BindingNavigatorMoveNextItem = New System.Windows.Forms.ToolStripButton
         Me.BindingNavigatorMoveLastItem = New System.Windows.Forms.ToolStripButton
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator
-        Me.RepartoBindingNavigatorSaveItem = New System.Windows.Forms.ToolStripButton
+        Me.ArticoliBindingNavigatorSaveItem = New System.Windows.Forms.ToolStripButton
         Me.gpbPrezzo2 = New System.Windows.Forms.GroupBox
         Me.txtPrezzo2 = New System.Windows.Forms.TextBox
         Me.ArticoliEspBindingSource = New System.Windows.Forms.BindingSource(Me.components)
@@ -175,7 +175,7 @@ Partial Class frmArticoli
         Me.ArticoliBindingNavigator.BindingSource = Me.ArticoliBindingSource
         Me.ArticoliBindingNavigator.CountItem = Me.BindingNavigatorCountItem
         Me.ArticoliBindingNavigator.DeleteItem = Nothing
-        Me.ArticoliBindingNavigator.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BindingNavigatorMoveFirstItem, Me.BindingNavigatorMovePreviousItem, Me.BindingNavigatorSeparator, Me.BindingNavigatorPositionItem, Me.BindingNavigatorCountItem, Me.BindingNavigatorSeparator1, Me.BindingNavigatorMoveNextItem, Me.BindingNavigatorMoveLastItem, Me.BindingNavigatorSeparator2, Me.RepartoBindingNavigatorSaveItem})
+        Me.ArticoliBindingNavigator.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BindingNavigatorMoveFirstItem, Me.BindingNavigatorMovePreviousItem, Me.BindingNavigatorSeparator, Me.BindingNavigatorPositionItem, Me.BindingNavigatorCountItem, Me.BindingNavigatorSeparator1, Me.BindingNavigatorMoveNextItem, Me.BindingNavigatorMoveLastItem, Me.BindingNavigatorSeparator2, Me.ArticoliBindingNavigatorSaveItem})
         Me.ArticoliBindingNavigator.Location = New System.Drawing.Point(0, 0)
         Me.ArticoliBindingNavigator.MoveFirstItem = Me.BindingNavigatorMoveFirstItem
         Me.ArticoliBindingNavigator.MoveLastItem = Me.BindingNavigatorMoveLastItem
@@ -254,13 +254,13 @@ Partial Class frmArticoli
         Me.BindingNavigatorSeparator2.Name = "BindingNavigatorSeparator2"
         Me.BindingNavigatorSeparator2.Size = New System.Drawing.Size(6, 25)
         '
-        'RepartoBindingNavigatorSaveItem
+        'ArticoliBindingNavigatorSaveItem
         '
-        Me.RepartoBindingNavigatorSaveItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.RepartoBindingNavigatorSaveItem.Image = CType(resources.GetObject("RepartoBindingNavigatorSaveItem.Image"), System.Drawing.Image)
-        Me.RepartoBindingNavigatorSaveItem.Name = "RepartoBindingNavigatorSaveItem"
-        Me.RepartoBindingNavigatorSaveItem.Size = New System.Drawing.Size(23, 22)
-        Me.RepartoBindingNavigatorSaveItem.Text = "Salva dati"
+        Me.ArticoliBindingNavigatorSaveItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ArticoliBindingNavigatorSaveItem.Image = CType(resources.GetObject("ArticoliBindingNavigatorSaveItem.Image"), System.Drawing.Image)
+        Me.ArticoliBindingNavigatorSaveItem.Name = "ArticoliBindingNavigatorSaveItem"
+        Me.ArticoliBindingNavigatorSaveItem.Size = New System.Drawing.Size(23, 22)
+        Me.ArticoliBindingNavigatorSaveItem.Text = "Salva dati"
         '
         'gpbPrezzo2
         '
@@ -327,7 +327,7 @@ Partial Class frmArticoli
     Friend WithEvents BindingNavigatorMoveNextItem As System.Windows.Forms.ToolStripButton
     Friend WithEvents BindingNavigatorMoveLastItem As System.Windows.Forms.ToolStripButton
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents RepartoBindingNavigatorSaveItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ArticoliBindingNavigatorSaveItem As System.Windows.Forms.ToolStripButton
     Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Reparto As System.Windows.Forms.DataGridViewTextBoxColumn

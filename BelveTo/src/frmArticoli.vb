@@ -55,7 +55,7 @@ Public Class frmArticoli
         End If
     End Sub
 
-    Private Sub ArticoliBindingNavigatorSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RepartoBindingNavigatorSaveItem.Click
+    Private Sub ArticoliBindingNavigatorSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ArticoliBindingNavigatorSaveItem.Click
         ' Saves the whole configuration, departments included, not just the items.
         Serial(fileTemporaneo, cfg)
     End Sub

@@ -26,7 +26,7 @@ Partial Class frmCassieri
         Dim DataGridViewCellStyle5 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmCassieri))
         Dim DataGridViewCellStyle6 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
-        Me.dgClienti = New System.Windows.Forms.DataGridView()
+        Me.dgCassieri = New System.Windows.Forms.DataGridView()
         Me.CassieriBindingNavigator = New System.Windows.Forms.BindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorMoveFirstItem = New System.Windows.Forms.ToolStripButton()
@@ -37,23 +37,23 @@ Partial Class frmCassieri
         Me.BindingNavigatorMoveNextItem = New System.Windows.Forms.ToolStripButton()
         Me.BindingNavigatorMoveLastItem = New System.Windows.Forms.ToolStripButton()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.RepartoBindingNavigatorSaveItem = New System.Windows.Forms.ToolStripButton()
+        Me.CassieriBindingNavigatorSaveItem = New System.Windows.Forms.ToolStripButton()
         Me.Abilitato = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.Codice = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.CassieriBindingSource = New System.Windows.Forms.BindingSource(Me.components)
         Me.DescrizioneDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        CType(Me.dgClienti, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dgCassieri, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.CassieriBindingNavigator, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.CassieriBindingNavigator.SuspendLayout()
         CType(Me.CassieriBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'dgClienti
+        'dgCassieri
         '
-        Me.dgClienti.AutoGenerateColumns = False
-        Me.dgClienti.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgClienti.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DescrizioneDataGridViewTextBoxColumn, Me.Abilitato, Me.Codice})
-        Me.dgClienti.DataSource = Me.CassieriBindingSource
+        Me.dgCassieri.AutoGenerateColumns = False
+        Me.dgCassieri.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgCassieri.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DescrizioneDataGridViewTextBoxColumn, Me.Abilitato, Me.Codice})
+        Me.dgCassieri.DataSource = Me.CassieriBindingSource
         DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle5.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         DataGridViewCellStyle5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -61,12 +61,12 @@ Partial Class frmCassieri
         DataGridViewCellStyle5.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle5.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle5.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.dgClienti.DefaultCellStyle = DataGridViewCellStyle5
-        Me.dgClienti.Location = New System.Drawing.Point(12, 39)
-        Me.dgClienti.Name = "dgClienti"
-        Me.dgClienti.RowHeadersWidth = 25
-        Me.dgClienti.Size = New System.Drawing.Size(279, 388)
-        Me.dgClienti.TabIndex = 1
+        Me.dgCassieri.DefaultCellStyle = DataGridViewCellStyle5
+        Me.dgCassieri.Location = New System.Drawing.Point(12, 39)
+        Me.dgCassieri.Name = "dgCassieri"
+        Me.dgCassieri.RowHeadersWidth = 25
+        Me.dgCassieri.Size = New System.Drawing.Size(279, 388)
+        Me.dgCassieri.TabIndex = 1
         '
         'CassieriBindingNavigator
         '
@@ -74,7 +74,7 @@ Partial Class frmCassieri
         Me.CassieriBindingNavigator.BindingSource = Me.CassieriBindingSource
         Me.CassieriBindingNavigator.CountItem = Me.BindingNavigatorCountItem
         Me.CassieriBindingNavigator.DeleteItem = Nothing
-        Me.CassieriBindingNavigator.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BindingNavigatorMoveFirstItem, Me.BindingNavigatorMovePreviousItem, Me.BindingNavigatorSeparator, Me.BindingNavigatorPositionItem, Me.BindingNavigatorCountItem, Me.BindingNavigatorSeparator1, Me.BindingNavigatorMoveNextItem, Me.BindingNavigatorMoveLastItem, Me.BindingNavigatorSeparator2, Me.RepartoBindingNavigatorSaveItem})
+        Me.CassieriBindingNavigator.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BindingNavigatorMoveFirstItem, Me.BindingNavigatorMovePreviousItem, Me.BindingNavigatorSeparator, Me.BindingNavigatorPositionItem, Me.BindingNavigatorCountItem, Me.BindingNavigatorSeparator1, Me.BindingNavigatorMoveNextItem, Me.BindingNavigatorMoveLastItem, Me.BindingNavigatorSeparator2, Me.CassieriBindingNavigatorSaveItem})
         Me.CassieriBindingNavigator.Location = New System.Drawing.Point(0, 0)
         Me.CassieriBindingNavigator.MoveFirstItem = Me.BindingNavigatorMoveFirstItem
         Me.CassieriBindingNavigator.MoveLastItem = Me.BindingNavigatorMoveLastItem
@@ -153,13 +153,13 @@ Partial Class frmCassieri
         Me.BindingNavigatorSeparator2.Name = "BindingNavigatorSeparator2"
         Me.BindingNavigatorSeparator2.Size = New System.Drawing.Size(6, 25)
         '
-        'RepartoBindingNavigatorSaveItem
+        'CassieriBindingNavigatorSaveItem
         '
-        Me.RepartoBindingNavigatorSaveItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.RepartoBindingNavigatorSaveItem.Image = CType(resources.GetObject("RepartoBindingNavigatorSaveItem.Image"), System.Drawing.Image)
-        Me.RepartoBindingNavigatorSaveItem.Name = "RepartoBindingNavigatorSaveItem"
-        Me.RepartoBindingNavigatorSaveItem.Size = New System.Drawing.Size(23, 22)
-        Me.RepartoBindingNavigatorSaveItem.Text = "Salva dati"
+        Me.CassieriBindingNavigatorSaveItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.CassieriBindingNavigatorSaveItem.Image = CType(resources.GetObject("CassieriBindingNavigatorSaveItem.Image"), System.Drawing.Image)
+        Me.CassieriBindingNavigatorSaveItem.Name = "CassieriBindingNavigatorSaveItem"
+        Me.CassieriBindingNavigatorSaveItem.Size = New System.Drawing.Size(23, 22)
+        Me.CassieriBindingNavigatorSaveItem.Text = "Salva dati"
         '
         'Abilitato
         '
@@ -194,12 +194,12 @@ Partial Class frmCassieri
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(300, 432)
         Me.Controls.Add(Me.CassieriBindingNavigator)
-        Me.Controls.Add(Me.dgClienti)
+        Me.Controls.Add(Me.dgCassieri)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "frmCassieri"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Cassieri"
-        CType(Me.dgClienti, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dgCassieri, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.CassieriBindingNavigator, System.ComponentModel.ISupportInitialize).EndInit()
         Me.CassieriBindingNavigator.ResumeLayout(False)
         Me.CassieriBindingNavigator.PerformLayout()
@@ -208,7 +208,7 @@ Partial Class frmCassieri
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents dgClienti As System.Windows.Forms.DataGridView
+    Friend WithEvents dgCassieri As System.Windows.Forms.DataGridView
     Friend WithEvents CassieriBindingNavigator As System.Windows.Forms.BindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorMoveFirstItem As System.Windows.Forms.ToolStripButton
@@ -219,7 +219,7 @@ Partial Class frmCassieri
     Friend WithEvents BindingNavigatorMoveNextItem As System.Windows.Forms.ToolStripButton
     Friend WithEvents BindingNavigatorMoveLastItem As System.Windows.Forms.ToolStripButton
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents RepartoBindingNavigatorSaveItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents CassieriBindingNavigatorSaveItem As System.Windows.Forms.ToolStripButton
     Friend WithEvents CassieriBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents DescrizioneDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Abilitato As System.Windows.Forms.DataGridViewCheckBoxColumn

@@ -6,46 +6,46 @@ Public Class frmCassieri
     End Sub
 
 
-    Private Sub dgClienti_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgClienti.CellEndEdit
+    Private Sub dgCassieri_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgCassieri.CellEndEdit
         ' Clicks on the column header raise this event with row index -1, so they are skipped.
         If e.RowIndex >= 0 Then
             Dim appo As String
             Dim dato As String
             If e.ColumnIndex = 0 Then
-                dato = dgClienti(e.ColumnIndex, e.RowIndex).Value & ""
+                dato = dgCassieri(e.ColumnIndex, e.RowIndex).Value & ""
                 ' Descriptions longer than 16 characters are cut to the first 16 and stored in
                 ' upper case, so a 20-character entry keeps its first 16.
-                If Len(dgClienti(e.ColumnIndex, e.RowIndex).Value) > 16 Then
+                If Len(dgCassieri(e.ColumnIndex, e.RowIndex).Value) > 16 Then
                     MsgBox("La descrizione del Reparto non può essere più lunga di 16 caratteri.")
                     dato = dato.Substring(0, 16)
                 End If
-                dgClienti(e.ColumnIndex, e.RowIndex).Value = dato.ToUpper
+                dgCassieri(e.ColumnIndex, e.RowIndex).Value = dato.ToUpper
             End If
             If e.ColumnIndex = 2 Then
                 ' An empty cell has length 0, so it also fails this check and gets the message.
-                If Len(dgClienti(e.ColumnIndex, e.RowIndex).Value) <> 11 Then
+                If Len(dgCassieri(e.ColumnIndex, e.RowIndex).Value) <> 11 Then
                     MsgBox("La partita IVA  deve essere di 11 cifre")
-                    dgClienti(e.ColumnIndex, e.RowIndex).Value = ""
+                    dgCassieri(e.ColumnIndex, e.RowIndex).Value = ""
                 Else
-                    dato = dgClienti(e.ColumnIndex, e.RowIndex).Value
+                    dato = dgCassieri(e.ColumnIndex, e.RowIndex).Value
                     dato = dato.Substring(0, 11)
                 End If
             End If
             If e.ColumnIndex = 3 Then
-                If Len(dgClienti(e.ColumnIndex, e.RowIndex).Value) <> 16 Then
+                If Len(dgCassieri(e.ColumnIndex, e.RowIndex).Value) <> 16 Then
                     MsgBox("Il Codice Fiscale deve essere di 16 caratteri")
-                    dgClienti(e.ColumnIndex, e.RowIndex).Value = ""
+                    dgCassieri(e.ColumnIndex, e.RowIndex).Value = ""
                 Else
-                    dato = dgClienti(e.ColumnIndex, e.RowIndex).Value()
+                    dato = dgCassieri(e.ColumnIndex, e.RowIndex).Value()
                     dato = dato.Substring(0, 16)
-                    dgClienti(e.ColumnIndex, e.RowIndex).Value = dato.ToUpper
+                    dgCassieri(e.ColumnIndex, e.RowIndex).Value = dato.ToUpper
                 End If
             End If
         End If
 
     End Sub
 
-    Private Sub ClientiBindingNavigatorSaveItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RepartoBindingNavigatorSaveItem.Click
+    Private Sub CassieriBindingNavigatorSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CassieriBindingNavigatorSaveItem.Click
         ' Writes the whole cfg to the file, not just the cashier list.
         Serial(fileTemporaneo, cfg)
 

@@ -34,7 +34,7 @@ Partial Class frmClienti
         Me.PIvaDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.CFDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.ClientiBindingSource = New System.Windows.Forms.BindingSource(Me.components)
-        Me.ClientiiBindingNavigator = New System.Windows.Forms.BindingNavigator(Me.components)
+        Me.ClientiBindingNavigator = New System.Windows.Forms.BindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel
         Me.BindingNavigatorMoveFirstItem = New System.Windows.Forms.ToolStripButton
         Me.BindingNavigatorMovePreviousItem = New System.Windows.Forms.ToolStripButton
@@ -44,15 +44,15 @@ Partial Class frmClienti
         Me.BindingNavigatorMoveNextItem = New System.Windows.Forms.ToolStripButton
         Me.BindingNavigatorMoveLastItem = New System.Windows.Forms.ToolStripButton
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator
-        Me.RepartoBindingNavigatorSaveItem = New System.Windows.Forms.ToolStripButton
+        Me.ClientiBindingNavigatorSaveItem = New System.Windows.Forms.ToolStripButton
         Me.txtRiga2 = New System.Windows.Forms.TextBox
         Me.txtRiga1 = New System.Windows.Forms.TextBox
         Me.txtRiga3 = New System.Windows.Forms.TextBox
         Me.Label1 = New System.Windows.Forms.Label
         CType(Me.dgClienti, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ClientiBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ClientiiBindingNavigator, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.ClientiiBindingNavigator.SuspendLayout()
+        CType(Me.ClientiBindingNavigator, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ClientiBindingNavigator.SuspendLayout()
         Me.SuspendLayout()
         '
         'dgClienti
@@ -112,23 +112,23 @@ Partial Class frmClienti
         '
         Me.ClientiBindingSource.DataSource = GetType(BelveTo.Clienti)
         '
-        'ClientiiBindingNavigator
+        'ClientiBindingNavigator
         '
-        Me.ClientiiBindingNavigator.AddNewItem = Nothing
-        Me.ClientiiBindingNavigator.BindingSource = Me.ClientiBindingSource
-        Me.ClientiiBindingNavigator.CountItem = Me.BindingNavigatorCountItem
-        Me.ClientiiBindingNavigator.DeleteItem = Nothing
-        Me.ClientiiBindingNavigator.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BindingNavigatorMoveFirstItem, Me.BindingNavigatorMovePreviousItem, Me.BindingNavigatorSeparator, Me.BindingNavigatorPositionItem, Me.BindingNavigatorCountItem, Me.BindingNavigatorSeparator1, Me.BindingNavigatorMoveNextItem, Me.BindingNavigatorMoveLastItem, Me.BindingNavigatorSeparator2, Me.RepartoBindingNavigatorSaveItem})
-        Me.ClientiiBindingNavigator.Location = New System.Drawing.Point(0, 0)
-        Me.ClientiiBindingNavigator.MoveFirstItem = Me.BindingNavigatorMoveFirstItem
-        Me.ClientiiBindingNavigator.MoveLastItem = Me.BindingNavigatorMoveLastItem
-        Me.ClientiiBindingNavigator.MoveNextItem = Me.BindingNavigatorMoveNextItem
-        Me.ClientiiBindingNavigator.MovePreviousItem = Me.BindingNavigatorMovePreviousItem
-        Me.ClientiiBindingNavigator.Name = "ClientiiBindingNavigator"
-        Me.ClientiiBindingNavigator.PositionItem = Me.BindingNavigatorPositionItem
-        Me.ClientiiBindingNavigator.Size = New System.Drawing.Size(681, 25)
-        Me.ClientiiBindingNavigator.TabIndex = 4
-        Me.ClientiiBindingNavigator.Text = "BindingNavigator1"
+        Me.ClientiBindingNavigator.AddNewItem = Nothing
+        Me.ClientiBindingNavigator.BindingSource = Me.ClientiBindingSource
+        Me.ClientiBindingNavigator.CountItem = Me.BindingNavigatorCountItem
+        Me.ClientiBindingNavigator.DeleteItem = Nothing
+        Me.ClientiBindingNavigator.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BindingNavigatorMoveFirstItem, Me.BindingNavigatorMovePreviousItem, Me.BindingNavigatorSeparator, Me.BindingNavigatorPositionItem, Me.BindingNavigatorCountItem, Me.BindingNavigatorSeparator1, Me.BindingNavigatorMoveNextItem, Me.BindingNavigatorMoveLastItem, Me.BindingNavigatorSeparator2, Me.ClientiBindingNavigatorSaveItem})
+        Me.ClientiBindingNavigator.Location = New System.Drawing.Point(0, 0)
+        Me.ClientiBindingNavigator.MoveFirstItem = Me.BindingNavigatorMoveFirstItem
+        Me.ClientiBindingNavigator.MoveLastItem = Me.BindingNavigatorMoveLastItem
+        Me.ClientiBindingNavigator.MoveNextItem = Me.BindingNavigatorMoveNextItem
+        Me.ClientiBindingNavigator.MovePreviousItem = Me.BindingNavigatorMovePreviousItem
+        Me.ClientiBindingNavigator.Name = "ClientiBindingNavigator"
+        Me.ClientiBindingNavigator.PositionItem = Me.BindingNavigatorPositionItem
+        Me.ClientiBindingNavigator.Size = New System.Drawing.Size(681, 25)
+        Me.ClientiBindingNavigator.TabIndex = 4
+        Me.ClientiBindingNavigator.Text = "BindingNavigator1"
         '
         'BindingNavigatorCountItem
         '
@@ -197,13 +197,13 @@ Partial Class frmClienti
         Me.BindingNavigatorSeparator2.Name = "BindingNavigatorSeparator2"
         Me.BindingNavigatorSeparator2.Size = New System.Drawing.Size(6, 25)
         '
-        'RepartoBindingNavigatorSaveItem
+        'ClientiBindingNavigatorSaveItem
         '
-        Me.RepartoBindingNavigatorSaveItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.RepartoBindingNavigatorSaveItem.Image = CType(resources.GetObject("RepartoBindingNavigatorSaveItem.Image"), System.Drawing.Image)
-        Me.RepartoBindingNavigatorSaveItem.Name = "RepartoBindingNavigatorSaveItem"
-        Me.RepartoBindingNavigatorSaveItem.Size = New System.Drawing.Size(23, 22)
-        Me.RepartoBindingNavigatorSaveItem.Text = "Salva dati"
+        Me.ClientiBindingNavigatorSaveItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ClientiBindingNavigatorSaveItem.Image = CType(resources.GetObject("ClientiBindingNavigatorSaveItem.Image"), System.Drawing.Image)
+        Me.ClientiBindingNavigatorSaveItem.Name = "ClientiBindingNavigatorSaveItem"
+        Me.ClientiBindingNavigatorSaveItem.Size = New System.Drawing.Size(23, 22)
+        Me.ClientiBindingNavigatorSaveItem.Text = "Salva dati"
         '
         'txtRiga2
         '
@@ -253,7 +253,7 @@ Partial Class frmClienti
         Me.Controls.Add(Me.txtRiga3)
         Me.Controls.Add(Me.txtRiga1)
         Me.Controls.Add(Me.txtRiga2)
-        Me.Controls.Add(Me.ClientiiBindingNavigator)
+        Me.Controls.Add(Me.ClientiBindingNavigator)
         Me.Controls.Add(Me.dgClienti)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "frmClienti"
@@ -261,15 +261,15 @@ Partial Class frmClienti
         Me.Text = "Clienti"
         CType(Me.dgClienti, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ClientiBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ClientiiBindingNavigator, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.ClientiiBindingNavigator.ResumeLayout(False)
-        Me.ClientiiBindingNavigator.PerformLayout()
+        CType(Me.ClientiBindingNavigator, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ClientiBindingNavigator.ResumeLayout(False)
+        Me.ClientiBindingNavigator.PerformLayout()
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
     Friend WithEvents dgClienti As System.Windows.Forms.DataGridView
-    Friend WithEvents ClientiiBindingNavigator As System.Windows.Forms.BindingNavigator
+    Friend WithEvents ClientiBindingNavigator As System.Windows.Forms.BindingNavigator
     Friend WithEvents BindingNavigatorCountItem As System.Windows.Forms.ToolStripLabel
     Friend WithEvents BindingNavigatorMoveFirstItem As System.Windows.Forms.ToolStripButton
     Friend WithEvents BindingNavigatorMovePreviousItem As System.Windows.Forms.ToolStripButton
@@ -279,7 +279,7 @@ Partial Class frmClienti
     Friend WithEvents BindingNavigatorMoveNextItem As System.Windows.Forms.ToolStripButton
     Friend WithEvents BindingNavigatorMoveLastItem As System.Windows.Forms.ToolStripButton
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents RepartoBindingNavigatorSaveItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ClientiBindingNavigatorSaveItem As System.Windows.Forms.ToolStripButton
     Friend WithEvents ClientiBindingSource As System.Windows.Forms.BindingSource
     Friend WithEvents DescrizioneDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents MaxDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -53,7 +53,7 @@ Public Class frmClienti
         End If
     End Sub
 
-    Private Sub ClientiBindingNavigatorSaveItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RepartoBindingNavigatorSaveItem.Click
+    Private Sub ClientiBindingNavigatorSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClientiBindingNavigatorSaveItem.Click
         Serial(fileTemporaneo, cfg)
     End Sub
 

@@ -25,7 +25,7 @@ Partial Class frmCortesiaN
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmCortesiaN))
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
-        Me.IntestazioneBindingNavigator = New System.Windows.Forms.BindingNavigator(Me.components)
+        Me.CortesiaBindingNavigator = New System.Windows.Forms.BindingNavigator(Me.components)
         Me.BindingNavigatorCountItem = New System.Windows.Forms.ToolStripLabel()
         Me.BindingNavigatorMoveFirstItem = New System.Windows.Forms.ToolStripButton()
         Me.BindingNavigatorMovePreviousItem = New System.Windows.Forms.ToolStripButton()
@@ -35,37 +35,37 @@ Partial Class frmCortesiaN
         Me.BindingNavigatorMoveNextItem = New System.Windows.Forms.ToolStripButton()
         Me.BindingNavigatorMoveLastItem = New System.Windows.Forms.ToolStripButton()
         Me.BindingNavigatorSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.IntestazioneBindingNavigatorSaveItem = New System.Windows.Forms.ToolStripButton()
-        Me.dgIntestazione = New System.Windows.Forms.DataGridView()
+        Me.CortesiaBindingNavigatorSaveItem = New System.Windows.Forms.ToolStripButton()
+        Me.dgCortesia = New System.Windows.Forms.DataGridView()
         Me.Abilitata = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.Centrata = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.DoppiaAltezza = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.CheckBox2 = New System.Windows.Forms.CheckBox()
         Me.MessaggioDataGridViewTextBoxColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.CortesiaBindingSource = New System.Windows.Forms.BindingSource(Me.components)
-        CType(Me.IntestazioneBindingNavigator, System.ComponentModel.ISupportInitialize).BeginInit()
-        Me.IntestazioneBindingNavigator.SuspendLayout()
-        CType(Me.dgIntestazione, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.CortesiaBindingNavigator, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.CortesiaBindingNavigator.SuspendLayout()
+        CType(Me.dgCortesia, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.CortesiaBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'IntestazioneBindingNavigator
+        'CortesiaBindingNavigator
         '
-        Me.IntestazioneBindingNavigator.AddNewItem = Nothing
-        Me.IntestazioneBindingNavigator.BindingSource = Me.CortesiaBindingSource
-        Me.IntestazioneBindingNavigator.CountItem = Me.BindingNavigatorCountItem
-        Me.IntestazioneBindingNavigator.DeleteItem = Nothing
-        Me.IntestazioneBindingNavigator.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BindingNavigatorMoveFirstItem, Me.BindingNavigatorMovePreviousItem, Me.BindingNavigatorSeparator, Me.BindingNavigatorPositionItem, Me.BindingNavigatorCountItem, Me.BindingNavigatorSeparator1, Me.BindingNavigatorMoveNextItem, Me.BindingNavigatorMoveLastItem, Me.BindingNavigatorSeparator2, Me.IntestazioneBindingNavigatorSaveItem})
-        Me.IntestazioneBindingNavigator.Location = New System.Drawing.Point(0, 0)
-        Me.IntestazioneBindingNavigator.MoveFirstItem = Me.BindingNavigatorMoveFirstItem
-        Me.IntestazioneBindingNavigator.MoveLastItem = Me.BindingNavigatorMoveLastItem
-        Me.IntestazioneBindingNavigator.MoveNextItem = Me.BindingNavigatorMoveNextItem
-        Me.IntestazioneBindingNavigator.MovePreviousItem = Me.BindingNavigatorMovePreviousItem
-        Me.IntestazioneBindingNavigator.Name = "IntestazioneBindingNavigator"
-        Me.IntestazioneBindingNavigator.PositionItem = Me.BindingNavigatorPositionItem
-        Me.IntestazioneBindingNavigator.Size = New System.Drawing.Size(636, 25)
-        Me.IntestazioneBindingNavigator.TabIndex = 0
-        Me.IntestazioneBindingNavigator.Text = "BindingNavigator1"
+        Me.CortesiaBindingNavigator.AddNewItem = Nothing
+        Me.CortesiaBindingNavigator.BindingSource = Me.CortesiaBindingSource
+        Me.CortesiaBindingNavigator.CountItem = Me.BindingNavigatorCountItem
+        Me.CortesiaBindingNavigator.DeleteItem = Nothing
+        Me.CortesiaBindingNavigator.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.BindingNavigatorMoveFirstItem, Me.BindingNavigatorMovePreviousItem, Me.BindingNavigatorSeparator, Me.BindingNavigatorPositionItem, Me.BindingNavigatorCountItem, Me.BindingNavigatorSeparator1, Me.BindingNavigatorMoveNextItem, Me.BindingNavigatorMoveLastItem, Me.BindingNavigatorSeparator2, Me.CortesiaBindingNavigatorSaveItem})
+        Me.CortesiaBindingNavigator.Location = New System.Drawing.Point(0, 0)
+        Me.CortesiaBindingNavigator.MoveFirstItem = Me.BindingNavigatorMoveFirstItem
+        Me.CortesiaBindingNavigator.MoveLastItem = Me.BindingNavigatorMoveLastItem
+        Me.CortesiaBindingNavigator.MoveNextItem = Me.BindingNavigatorMoveNextItem
+        Me.CortesiaBindingNavigator.MovePreviousItem = Me.BindingNavigatorMovePreviousItem
+        Me.CortesiaBindingNavigator.Name = "CortesiaBindingNavigator"
+        Me.CortesiaBindingNavigator.PositionItem = Me.BindingNavigatorPositionItem
+        Me.CortesiaBindingNavigator.Size = New System.Drawing.Size(636, 25)
+        Me.CortesiaBindingNavigator.TabIndex = 0
+        Me.CortesiaBindingNavigator.Text = "BindingNavigator1"
         '
         'BindingNavigatorCountItem
         '
@@ -134,27 +134,27 @@ Partial Class frmCortesiaN
         Me.BindingNavigatorSeparator2.Name = "BindingNavigatorSeparator2"
         Me.BindingNavigatorSeparator2.Size = New System.Drawing.Size(6, 25)
         '
-        'IntestazioneBindingNavigatorSaveItem
+        'CortesiaBindingNavigatorSaveItem
         '
-        Me.IntestazioneBindingNavigatorSaveItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.IntestazioneBindingNavigatorSaveItem.Image = CType(resources.GetObject("IntestazioneBindingNavigatorSaveItem.Image"), System.Drawing.Image)
-        Me.IntestazioneBindingNavigatorSaveItem.Name = "IntestazioneBindingNavigatorSaveItem"
-        Me.IntestazioneBindingNavigatorSaveItem.Size = New System.Drawing.Size(23, 22)
-        Me.IntestazioneBindingNavigatorSaveItem.Text = "Salva dati"
+        Me.CortesiaBindingNavigatorSaveItem.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.CortesiaBindingNavigatorSaveItem.Image = CType(resources.GetObject("CortesiaBindingNavigatorSaveItem.Image"), System.Drawing.Image)
+        Me.CortesiaBindingNavigatorSaveItem.Name = "CortesiaBindingNavigatorSaveItem"
+        Me.CortesiaBindingNavigatorSaveItem.Size = New System.Drawing.Size(23, 22)
+        Me.CortesiaBindingNavigatorSaveItem.Text = "Salva dati"
         '
-        'dgIntestazione
+        'dgCortesia
         '
-        Me.dgIntestazione.AllowUserToAddRows = False
-        Me.dgIntestazione.AllowUserToDeleteRows = False
-        Me.dgIntestazione.AutoGenerateColumns = False
-        Me.dgIntestazione.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgIntestazione.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.MessaggioDataGridViewTextBoxColumn, Me.Abilitata, Me.Centrata, Me.DoppiaAltezza})
-        Me.dgIntestazione.DataSource = Me.CortesiaBindingSource
-        Me.dgIntestazione.Location = New System.Drawing.Point(14, 44)
-        Me.dgIntestazione.Name = "dgIntestazione"
-        Me.dgIntestazione.RowHeadersWidth = 25
-        Me.dgIntestazione.Size = New System.Drawing.Size(610, 112)
-        Me.dgIntestazione.TabIndex = 1
+        Me.dgCortesia.AllowUserToAddRows = False
+        Me.dgCortesia.AllowUserToDeleteRows = False
+        Me.dgCortesia.AutoGenerateColumns = False
+        Me.dgCortesia.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgCortesia.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.MessaggioDataGridViewTextBoxColumn, Me.Abilitata, Me.Centrata, Me.DoppiaAltezza})
+        Me.dgCortesia.DataSource = Me.CortesiaBindingSource
+        Me.dgCortesia.Location = New System.Drawing.Point(14, 44)
+        Me.dgCortesia.Name = "dgCortesia"
+        Me.dgCortesia.RowHeadersWidth = 25
+        Me.dgCortesia.Size = New System.Drawing.Size(610, 112)
+        Me.dgCortesia.TabIndex = 1
         '
         'Abilitata
         '
@@ -204,16 +204,16 @@ Partial Class frmCortesiaN
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(636, 203)
         Me.Controls.Add(Me.CheckBox2)
-        Me.Controls.Add(Me.dgIntestazione)
-        Me.Controls.Add(Me.IntestazioneBindingNavigator)
+        Me.Controls.Add(Me.dgCortesia)
+        Me.Controls.Add(Me.CortesiaBindingNavigator)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.Name = "frmCortesiaN"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Modifica messaggio di cortesia"
-        CType(Me.IntestazioneBindingNavigator, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.IntestazioneBindingNavigator.ResumeLayout(False)
-        Me.IntestazioneBindingNavigator.PerformLayout()
-        CType(Me.dgIntestazione, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.CortesiaBindingNavigator, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.CortesiaBindingNavigator.ResumeLayout(False)
+        Me.CortesiaBindingNavigator.PerformLayout()
+        CType(Me.dgCortesia, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.CortesiaBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
         Me.PerformLayout()
@@ -228,10 +228,10 @@ Partial Class frmCortesiaN
     Friend WithEvents BindingNavigatorMoveNextItem As System.Windows.Forms.ToolStripButton
     Friend WithEvents BindingNavigatorMoveLastItem As System.Windows.Forms.ToolStripButton
     Friend WithEvents BindingNavigatorSeparator2 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents IntestazioneBindingNavigatorSaveItem As System.Windows.Forms.ToolStripButton
+    Friend WithEvents CortesiaBindingNavigatorSaveItem As System.Windows.Forms.ToolStripButton
     Private WithEvents CortesiaBindingSource As System.Windows.Forms.BindingSource
-    Public WithEvents IntestazioneBindingNavigator As System.Windows.Forms.BindingNavigator
-    Friend WithEvents dgIntestazione As System.Windows.Forms.DataGridView
+    Public WithEvents CortesiaBindingNavigator As System.Windows.Forms.BindingNavigator
+    Friend WithEvents dgCortesia As System.Windows.Forms.DataGridView
     Friend WithEvents MessaggioDataGridViewTextBoxColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Abilitata As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents Centrata As System.Windows.Forms.DataGridViewCheckBoxColumn

@@ -23,10 +23,10 @@ Public Class frmCortesiaN
         End If
 
         If ModelloSelezionato.QuantiCharHeader > 24 Then
-            dgIntestazione.Columns(0).DefaultCellStyle.Font = New Drawing.Font("Courier New", 10)
+            dgCortesia.Columns(0).DefaultCellStyle.Font = New Drawing.Font("Courier New", 10)
         End If
         ' Rows as tall as their font: Mono draws no text that is taller than its row.
-        dgIntestazione.RowTemplate.Height = dgIntestazione.Columns(0).InheritedStyle.Font.Height + 4
+        dgCortesia.RowTemplate.Height = dgCortesia.Columns(0).InheritedStyle.Font.Height + 4
         CortesiaBindingSource.DataSource = cfg.Cortesia
         CaricaArrayOpzioniGenerali()
         Try
@@ -39,9 +39,9 @@ Public Class frmCortesiaN
 
     End Sub
 
-    Private Sub IntestazioneBindingNavigatorSaveItem_Click( _
+    Private Sub CortesiaBindingNavigatorSaveItem_Click( _
         ByVal sender As System.Object, ByVal e As System.EventArgs) _
-        Handles IntestazioneBindingNavigatorSaveItem.Click
+        Handles CortesiaBindingNavigatorSaveItem.Click
         Dim i As Int16
         ' Each line's mode is "D" for enabled at double height, "N" for enabled at normal height
         ' and "0" for disabled. Centring is not stored here; it lives in the text's own padding.
@@ -70,47 +70,47 @@ Public Class frmCortesiaN
         Serial(fileTemporaneo, cfg)
     End Sub
 
-    Private Sub dgIntestazione_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgIntestazione.CellContentClick
+    Private Sub dgCortesia_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgCortesia.CellContentClick
         ' The handler toggles the cell value itself, so each test below reads the value from
         ' before the click.
         If e.ColumnIndex = 1 Then
-            dgIntestazione.Item(1, e.RowIndex).Value = Not dgIntestazione.Item(1, e.RowIndex).Value
+            dgCortesia.Item(1, e.RowIndex).Value = Not dgCortesia.Item(1, e.RowIndex).Value
         End If
 
         If e.ColumnIndex = 2 Then
             ' Turning centring on pads the text to the left. For example, with a width of 24,
             ' "GRAZIE" gets (24-6)\2 = 9 spaces.
-            If dgIntestazione.Item(2, e.RowIndex).Value = False Then
+            If dgCortesia.Item(2, e.RowIndex).Value = False Then
                 Dim tmp As String
-                tmp = Trim(dgIntestazione.Item(0, e.RowIndex).Value)
+                tmp = Trim(dgCortesia.Item(0, e.RowIndex).Value)
                 tmp = tmp.ToUpper
                 tmp = tmp.PadLeft(tmp.Length + (ModelloSelezionato.QuantiCharHeader - tmp.Length) \ 2)
 
-                dgIntestazione.Item(0, e.RowIndex).Value = tmp
+                dgCortesia.Item(0, e.RowIndex).Value = tmp
 
             Else
                 ' Turning centring off trims that padding away.
-                dgIntestazione.Item(0, e.RowIndex).Value = Trim(dgIntestazione.Item(0, e.RowIndex).Value)
+                dgCortesia.Item(0, e.RowIndex).Value = Trim(dgCortesia.Item(0, e.RowIndex).Value)
             End If
 
-            dgIntestazione.Item(2, e.RowIndex).Value = Not dgIntestazione.Item(2, e.RowIndex).Value
+            dgCortesia.Item(2, e.RowIndex).Value = Not dgCortesia.Item(2, e.RowIndex).Value
         End If
         If e.ColumnIndex = 3 Then
-            If dgIntestazione.Item(3, e.RowIndex).Value = False Then
-                dgIntestazione.Item(0, e.RowIndex).Style.ForeColor = Color.Red
+            If dgCortesia.Item(3, e.RowIndex).Value = False Then
+                dgCortesia.Item(0, e.RowIndex).Style.ForeColor = Color.Red
             Else
-                dgIntestazione.Item(0, e.RowIndex).Style.ForeColor = Color.Black
+                dgCortesia.Item(0, e.RowIndex).Style.ForeColor = Color.Black
             End If
-            dgIntestazione.Item(3, e.RowIndex).Value = Not dgIntestazione.Item(3, e.RowIndex).Value
+            dgCortesia.Item(3, e.RowIndex).Value = Not dgCortesia.Item(3, e.RowIndex).Value
         End If
     End Sub
 
-    Private Sub dgIntestazione_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgIntestazione.CellEndEdit
+    Private Sub dgCortesia_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgCortesia.CellEndEdit
         If e.ColumnIndex = 0 Then
 
             Dim tmp As String
-            tmp = dgIntestazione.Item(0, e.RowIndex).Value
-            If Len(dgIntestazione.Item(0, e.RowIndex).Value) > ModelloSelezionato.QuantiCharHeader Then
+            tmp = dgCortesia.Item(0, e.RowIndex).Value
+            If Len(dgCortesia.Item(0, e.RowIndex).Value) > ModelloSelezionato.QuantiCharHeader Then
                 MsgBox("Il contenuto della singola riga di stampa non può essere di lungo di " & ModelloSelezionato.QuantiCharHeader.ToString & " caratteri.")
                 tmp = tmp.Substring(0, ModelloSelezionato.QuantiCharHeader)
             End If
@@ -119,7 +119,7 @@ Public Class frmCortesiaN
                 tmp = ""
                 tmp.PadLeft(ModelloSelezionato.QuantiCharHeader)
             End If
-            dgIntestazione.Item(0, e.RowIndex).Value = tmp.ToUpper
+            dgCortesia.Item(0, e.RowIndex).Value = tmp.ToUpper
 
         End If
     End Sub

@@ -49,5 +49,4 @@ Partial Class frmMain
     Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripButton8 As System.Windows.Forms.ToolStripButton
     Friend WithEvents lblRevSW As System.Windows.Forms.ToolStripStatusLabel
-    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
 End Class

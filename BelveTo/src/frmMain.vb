@@ -16,7 +16,6 @@ Partial Public Class frmMain
     Friend WithEvents imgModello As System.Windows.Forms.PictureBox
     Friend WithEvents ToolStripButton9 As System.Windows.Forms.ToolStripButton
     Friend WithEvents dgElencoFile As System.Windows.Forms.DataGridView
-    Friend WithEvents cboBaudRate As System.Windows.Forms.ToolStripComboBox
     Friend WithEvents cmbBaudRate As System.Windows.Forms.ToolStripComboBox
     Friend WithEvents NuovaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator

@@ -79,12 +79,12 @@ Public Class EditoriTests
     Private Shared Sub ModificaCortesia()
         Esegui(Sub()
                    Forms.frmMain.MessaggioDiCortesiaToolStripMenuItem1.PerformClick()
-                   Dim dg = Forms.frmCortesiaN.dgIntestazione
+                   Dim dg = Forms.frmCortesiaN.dgCortesia
                    Scrivi(dg, 0, 1, "grazie")
                    Clicca(dg, 1, 1)
                    Clicca(dg, 3, 1)
                    Forms.frmCortesiaN.CheckBox2.Checked = True
-                   Forms.frmCortesiaN.IntestazioneBindingNavigatorSaveItem.PerformClick()
+                   Forms.frmCortesiaN.CortesiaBindingNavigatorSaveItem.PerformClick()
                    Forms.frmCortesiaN.Close()
                End Sub)
     End Sub
@@ -169,7 +169,7 @@ Public Class EditoriTests
                    Scrivi(dg, 2, 1, "120")
                    Scrivi(dg, 3, 1, "8001234567890")
                    dg.Refresh()
-                   Forms.frmArticoli.RepartoBindingNavigatorSaveItem.PerformClick()
+                   Forms.frmArticoli.ArticoliBindingNavigatorSaveItem.PerformClick()
                    Forms.frmArticoli.Close()
                End Sub)
     End Sub
@@ -188,11 +188,11 @@ Public Class EditoriTests
     Private Shared Sub ModificaCassieri()
         Esegui(Sub()
                    Forms.frmMain.CassieriToolStripMenuItem.PerformClick()
-                   Dim dg = Forms.frmCassieri.dgClienti
+                   Dim dg = Forms.frmCassieri.dgCassieri
                    Scrivi(dg, 0, 1, "mario")
                    Clicca(dg, 1, 1)
                    dg.CurrentCell = dg(0, 1)
-                   Forms.frmCassieri.RepartoBindingNavigatorSaveItem.PerformClick()
+                   Forms.frmCassieri.CassieriBindingNavigatorSaveItem.PerformClick()
                    Forms.frmCassieri.Close()
                End Sub)
     End Sub
@@ -206,7 +206,7 @@ Public Class EditoriTests
                    Scrivi(f.dgClienti, 2, 1, "01234567890")
                    Scrivi(f.dgClienti, 3, 1, "rssmra80a01h501u")
                    f.txtRiga1.Text = "via roma 1"
-                   f.RepartoBindingNavigatorSaveItem.PerformClick()
+                   f.ClientiBindingNavigatorSaveItem.PerformClick()
                    f.Close()
                End Sub)
     End Sub
@@ -274,9 +274,9 @@ Public Class EditoriTests
         AvvioTests.ScegliModello(3)
         Esegui(Sub()
                    Forms.frmMain.MessaggioDiCortesiaToolStripMenuItem1.PerformClick()
-                   Assert.Equal(1, Forms.frmCortesiaN.dgIntestazione.Rows.Count)
-                   Scrivi(Forms.frmCortesiaN.dgIntestazione, 0, 0, "grazie")
-                   Forms.frmCortesiaN.IntestazioneBindingNavigatorSaveItem.PerformClick()
+                   Assert.Equal(1, Forms.frmCortesiaN.dgCortesia.Rows.Count)
+                   Scrivi(Forms.frmCortesiaN.dgCortesia, 0, 0, "grazie")
+                   Forms.frmCortesiaN.CortesiaBindingNavigatorSaveItem.PerformClick()
                End Sub)
         Using r As New Registro({}, "EP0012345678")
             Dim righe = Trasferisci(r, New SerialParam With {.txIntestazione = False, .txReparti = False, .txModificatori = False,
@@ -591,7 +591,7 @@ Public Class EditoriTests
         Assert.Equal("BAR TABACCHI SPORT DA MARIO E FI", Leggi(Function() intestazione(0, 0).Value))
 
         Esegui(Sub() Forms.frmMain.MessaggioDiCortesiaToolStripMenuItem1.PerformClick())
-        Dim cortesia = Leggi(Function() Forms.frmCortesiaN.dgIntestazione)
+        Dim cortesia = Leggi(Function() Forms.frmCortesiaN.dgCortesia)
         Assert.Equal(avviso, ScriviConAvviso(cortesia, 0, 0, "grazie e arrivederci, a presto da noi"))
         Assert.Equal("GRAZIE E ARRIVEDERCI, A PRESTO D", Leggi(Function() cortesia(0, 0).Value))
     End Sub
@@ -604,7 +604,7 @@ Public Class EditoriTests
         Esegui(Sub()
                    Forms.frmMain.IntestazioneToolStripMenuItem1.PerformClick()
                    Forms.frmMain.MessaggioDiCortesiaToolStripMenuItem1.PerformClick()
-                   For Each dg In {Forms.frmIntestazione.dgIntestazione, Forms.frmCortesiaN.dgIntestazione}
+                   For Each dg In {Forms.frmIntestazione.dgIntestazione, Forms.frmCortesiaN.dgCortesia}
                        Dim carattere = dg.Columns(0).InheritedStyle.Font
                        Assert.Equal(14.25F, carattere.Size)
                        Assert.True(dg.Rows(0).Height > carattere.Height, dg.Rows(0).Height & " <= " & carattere.Height)
@@ -627,7 +627,7 @@ Public Class EditoriTests
         Assert.Equal("", Leggi(Function() clienti(3, 0).Value))
 
         Esegui(Sub() Forms.frmMain.CassieriToolStripMenuItem.PerformClick())
-        Dim cassieri = Leggi(Function() Forms.frmCassieri.dgClienti)
+        Dim cassieri = Leggi(Function() Forms.frmCassieri.dgCassieri)
         Assert.Equal("La descrizione del Reparto non può essere più lunga di 16 caratteri.", ScriviConAvviso(cassieri, 0, 0, "giovanni battista"))
         Assert.Equal("GIOVANNI BATTIST", Leggi(Function() cassieri(0, 0).Value))
     End Sub
