@@ -13,7 +13,7 @@ Public Class Clienti
     ''' The VAT number and tax code are stored as given, with no length or format check in this
     ''' class.
     ''' </summary>
-    Private mPiva As String = ""
+    Private mPIva As String = ""
     Private mCF As String = ""
     ''' <summary>
     ''' Riga1 to Riga3 are declared without an access modifier; in a class VB makes such properties
@@ -50,10 +50,10 @@ Public Class Clienti
     ''' </summary>
     Public Property PIva() As String
         Get
-            Return mPiva
+            Return mPIva
         End Get
         Set(ByVal value As String)
-            mPiva = value
+            mPIva = value
         End Set
     End Property
     ''' <summary>

@@ -87,13 +87,13 @@ Public Class ArticoliEsp
 
   Public Property Reparto() As Short
     Get
-      Return mMajor
+      Return mReparto
     End Get
     Set(ByVal value As Short)
-      mMajor = value
+      mReparto = value
     End Set
   End Property
-  Private mMajor As Short = 1
+  Private mReparto As Short = 1
 
   Public Property Indice() As Short
     Get
@@ -487,16 +487,16 @@ Public Class Articoli
 
   Public Property Reparto() As Short
     Get
-      Return mMajor
+      Return mReparto
     End Get
     Set(ByVal value As Short)
-      mMajor = value
+      mReparto = value
     End Set
   End Property
   ''' <summary>
   ''' Department defaults to 1.
   ''' </summary>
-  Private mMajor As Short = 1
+  Private mReparto As Short = 1
 
   Public Property Prezzo() As String
     Get

@@ -31,7 +31,7 @@ Friend Module DatiGlobali
     Public scan As New Scanner
     Public codiceBarreLetto As String
     Public TrasmissioneInterrotta As Boolean
-    Public numPixelWeight As Short
+    Public numPixelWidth As Short
     Public numPixelHeight As Short
     Public pntMyDatiRx As Integer
     Public MyDatiRx As New Collection
@@ -44,7 +44,7 @@ Friend Module DatiGlobali
     Public Const PROT_SIMULAZIONE_TASTIERA = 1
     Public Const PROT_XON_XOFF = 2
 
-    Public pwdTrasmisione As String
+    Public pwdTrasmissione As String
     Public cfg As ConfigurazioneECR
     Public cfgArt As ConfigurazioneArticoli
     ''' <summary>
@@ -213,25 +213,25 @@ Friend Module DatiGlobali
     ''' The input is in thousandths: "2000" gives "2", "1500" gives "1,500", "5" gives "0,005".
     ''' Nothing gives "0".
     ''' </summary>
-    Public Function FormattaQuantita(ByVal importo As String) As String
+    Public Function FormattaQuantita(ByVal quantita As String) As String
         Try
 
 
-            If importo.Length > 3 AndAlso importo.Substring(importo.Length - 3, 3) = "000" Then
-                FormattaQuantita = importo.Substring(0, importo.Length - 3)
+            If quantita.Length > 3 AndAlso quantita.Substring(quantita.Length - 3, 3) = "000" Then
+                FormattaQuantita = quantita.Substring(0, quantita.Length - 3)
 
-            ElseIf importo = "0" Then
-                FormattaQuantita = importo
+            ElseIf quantita = "0" Then
+                FormattaQuantita = quantita
 
-            ElseIf importo.Length = 1 Then
-                FormattaQuantita = "0,00" & importo
+            ElseIf quantita.Length = 1 Then
+                FormattaQuantita = "0,00" & quantita
 
-            ElseIf importo.Length = 2 Then
-                FormattaQuantita = "0,0" & importo
-            ElseIf importo.Length = 3 Then
-                FormattaQuantita = "0," & importo
+            ElseIf quantita.Length = 2 Then
+                FormattaQuantita = "0,0" & quantita
+            ElseIf quantita.Length = 3 Then
+                FormattaQuantita = "0," & quantita
             Else
-                FormattaQuantita = importo.Insert(importo.Length - 3, ",")
+                FormattaQuantita = quantita.Insert(quantita.Length - 3, ",")
             End If
         Catch
             FormattaQuantita = "0"
@@ -387,7 +387,7 @@ Friend Module DatiGlobali
         lstPagamenti.SelectedItem = Nothing
 
     End Sub
-    Public Sub Reparti_Click(ByVal TextBox1 As Object, ByVal lstReparti As Object, ByVal lstModificatori As Object, ByVal lstPagamenti As Object, ByVal lstTeminatori As Object)
+    Public Sub Reparti_Click(ByVal TextBox1 As Object, ByVal lstReparti As Object, ByVal lstModificatori As Object, ByVal lstPagamenti As Object, ByVal lstTerminatori As Object)
 
         ' Every accepted click sets noTerm, so a second key in a row is refused here.
         If noTerm Then
@@ -407,11 +407,11 @@ Friend Module DatiGlobali
         lstReparti.SelectedItem = Nothing
         lstModificatori.SelectedItem = Nothing
         lstPagamenti.SelectedItem = Nothing
-        lstTeminatori.SelectedItem = Nothing
+        lstTerminatori.SelectedItem = Nothing
 
     End Sub
 
-    Public Sub Modificatori_Click(ByVal TextBox1 As Object, ByVal lstReparti As Object, ByVal lstModificatori As Object, ByVal lstPagamenti As Object, ByVal lstTeminatori As Object)
+    Public Sub Modificatori_Click(ByVal TextBox1 As Object, ByVal lstReparti As Object, ByVal lstModificatori As Object, ByVal lstPagamenti As Object, ByVal lstTerminatori As Object)
         If noTerm Then
             MsgBox("Sequenza errata.")
         Else
@@ -432,12 +432,12 @@ Friend Module DatiGlobali
         lstReparti.SelectedItem = Nothing
         lstModificatori.SelectedItem = Nothing
         lstPagamenti.SelectedItem = Nothing
-        lstTeminatori.SelectedItem = Nothing
+        lstTerminatori.SelectedItem = Nothing
 
 
     End Sub
 
-    Public Sub Pagamenti_Click(ByVal TextBox1 As Object, ByVal lstReparti As Object, ByVal lstModificatori As Object, ByVal lstPagamenti As Object, ByVal lstTeminatori As Object)
+    Public Sub Pagamenti_Click(ByVal TextBox1 As Object, ByVal lstReparti As Object, ByVal lstModificatori As Object, ByVal lstPagamenti As Object, ByVal lstTerminatori As Object)
 
         If noTerm Then
             MsgBox("Sequenza errata.")
@@ -455,11 +455,11 @@ Friend Module DatiGlobali
         lstReparti.SelectedItem = Nothing
         lstModificatori.SelectedItem = Nothing
         lstPagamenti.SelectedItem = Nothing
-        lstTeminatori.SelectedItem = Nothing
+        lstTerminatori.SelectedItem = Nothing
 
 
     End Sub
-    Public Sub Terminatori_Click(ByVal TextBox1 As Object, ByVal lstReparti As Object, ByVal lstModificatori As Object, ByVal lstPagamenti As Object, ByVal lstTeminatori As Object)
+    Public Sub Terminatori_Click(ByVal TextBox1 As Object, ByVal lstReparti As Object, ByVal lstModificatori As Object, ByVal lstPagamenti As Object, ByVal lstTerminatori As Object)
         If noTerm Then
             MsgBox("Sequenza errata.")
         Else
@@ -467,7 +467,7 @@ Friend Module DatiGlobali
                 TextBox1.Text = ""
             End If
             primoTasto = False
-            TextBox1.Text = TextBox1.Text + tipoTastiECR(lstTeminatori.SelectedIndex)
+            TextBox1.Text = TextBox1.Text + tipoTastiECR(lstTerminatori.SelectedIndex)
             noNum = True
             noTerm = True
         End If
@@ -476,7 +476,7 @@ Friend Module DatiGlobali
         lstReparti.SelectedItem = Nothing
         lstModificatori.SelectedItem = Nothing
         lstPagamenti.SelectedItem = Nothing
-        lstTeminatori.SelectedItem = Nothing
+        lstTerminatori.SelectedItem = Nothing
 
     End Sub
 #End Region
@@ -715,8 +715,8 @@ Friend Module DatiGlobali
         Dim fileConvertito As String
 
         ' Conversion runs only when the size or the one-bit pixel format differ from
-        ' numPixelWeight x numPixelHeight. Otherwise the path is left unchanged.
-        If Not img.Size.Height = numPixelHeight Or Not img.Size.Width = numPixelWeight Or Not img.PixelFormat = Imaging.PixelFormat.Format1bppIndexed Then
+        ' numPixelWidth x numPixelHeight. Otherwise the path is left unchanged.
+        If Not img.Size.Height = numPixelHeight Or Not img.Size.Width = numPixelWidth Or Not img.PixelFormat = Imaging.PixelFormat.Format1bppIndexed Then
             fileConvertito = cartellaLavoro & "\" & "ImgConv.bmp"
             ' Image.FromFile keeps the source file locked until it is disposed, so the converted
             ' image cannot be saved over it.
@@ -727,7 +727,7 @@ Friend Module DatiGlobali
             Dim original As Bitmap = Image.FromFile(fileOriginale)
 
 
-            Dim size As New Size(numPixelWeight, numPixelHeight)
+            Dim size As New Size(numPixelWidth, numPixelHeight)
 
 
             newImage = New Bitmap(size.Width, size.Height)
@@ -741,7 +741,7 @@ Friend Module DatiGlobali
             ResGraphics.Dispose()
             Dim sourceImg(size.Width * size.Height - 1) As Integer
 
-            Dim rect As New Drawing.Rectangle(0, 0, numPixelWeight, numPixelHeight)
+            Dim rect As New Drawing.Rectangle(0, 0, numPixelWidth, numPixelHeight)
             ' The image is read as 32bpp ARGB with no row padding, so one Integer holds one pixel
             ' and width*height fills sourceImg exactly.
             Dim bmpData As Drawing.Imaging.BitmapData = newImage.LockBits(rect, Drawing.Imaging.ImageLockMode.ReadOnly, Drawing.Imaging.PixelFormat.Format32bppArgb)
@@ -786,9 +786,9 @@ Friend Module DatiGlobali
                 byteOffset += x \ 8
                 ' The leftmost pixel is the high bit. For x = 10 the byte is 1 and the mask is
                 ' &H80 >> 2 = &H20.
-                Dim bitOffset As Byte = &H80 >> (x Mod 8)
+                Dim bitMask As Byte = &H80 >> (x Mod 8)
 
-                data(byteOffset) = CType(data(byteOffset) Or bitOffset, Byte)
+                data(byteOffset) = data(byteOffset) Or bitMask
             End If
 
         Next

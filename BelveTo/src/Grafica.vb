@@ -15,16 +15,16 @@ Public Class Grafica
     End Enum
 
     ''' <summary>
-    ''' This has no initial value, so Param1 and Indice return Nothing until set, while Param2 and
-    ''' Dis start as empty strings.
+    ''' This has no initial value, so Da and Indice return Nothing until set, while FinoA and
+    ''' NumeroDisegno start as empty strings.
     ''' </summary>
-    Private mDA As String
-    Public Property Param1() As String
+    Private mDa As String
+    Public Property Da() As String
         Get
-            Return mDA
+            Return mDa
         End Get
         Set(ByVal value As String)
-            mDA = value
+            mDa = value
         End Set
     End Property
 
@@ -39,7 +39,7 @@ Public Class Grafica
     End Property
 
     Private mFinoA As String = ""
-    Public Property Param2() As String
+    Public Property FinoA() As String
         Get
             Return mFinoA
         End Get
@@ -49,7 +49,7 @@ Public Class Grafica
     End Property
 
     Private mNumeroDisegno As String = ""
-    Public Property Dis() As String
+    Public Property NumeroDisegno() As String
         Get
             Return mNumeroDisegno
         End Get
@@ -72,35 +72,28 @@ End Class
 
 
 Public Class Disegno
-    Public Sub New()
-
+    Public Sub New(ByVal numero As Integer, ByVal nomeFile As String)
+        mNumero = numero
+        mNomeFile = nomeFile
     End Sub
 
-    ''' <summary>
-    ''' The parameterless constructor leaves ID at 0 and Name at Nothing.
-    ''' </summary>
-    Public Sub New(ByVal UserId As Integer, ByVal Username As String)
-        mID = UserId
-        mName = Username
-    End Sub
-
-    Private mID As Integer
-    Public Property ID() As Integer
+    Private mNumero As Integer
+    Public Property Numero() As Integer
         Get
-            Return mID
+            Return mNumero
         End Get
         Set(ByVal value As Integer)
-            mID = value
+            mNumero = value
         End Set
     End Property
 
-    Private mName As String
-    Public Property Name() As String
+    Private mNomeFile As String
+    Public Property NomeFile() As String
         Get
-            Return mName
+            Return mNomeFile
         End Get
         Set(ByVal value As String)
-            mName = value
+            mNomeFile = value
         End Set
     End Property
 End Class

@@ -28,7 +28,7 @@ Public Class Pagamenti
     ''' This field has no initializer, unlike the other text fields, so DescrBuoniMensa returns
     ''' Nothing, not an empty string, until it is set.
     ''' </summary>
-    Private mdescrBuoniMensa As String
+    Private mDescrBuoniMensa As String
 
     ''' <summary>
     ''' Descrizione della modalita di pagamento
@@ -143,10 +143,10 @@ Public Class Pagamenti
 
     Public Property DescrBuoniMensa() As String
         Get
-            Return mdescrBuoniMensa
+            Return mDescrBuoniMensa
         End Get
         Set(ByVal value As String)
-            mdescrBuoniMensa = value
+            mDescrBuoniMensa = value
         End Set
     End Property
 

@@ -228,10 +228,10 @@ Public Class Progetto
       ' 384 by 160 for every other model.
       If ModelloSelezionato.Modello = DatiModelli.SF Then
          numPixelHeight = 192
-         numPixelWeight = 640
+         numPixelWidth = 640
       Else
          numPixelHeight = 160
-         numPixelWeight = 384
+         numPixelWidth = 384
       End If
 
       ' This runs last so the main window reads the final flags and pixel sizes. Attiva always

@@ -8,7 +8,7 @@ Imports System.Text
 ''' </summary>
 Public Class comSeriale
     Private tmrMsg As Timer = New Timer()
-    Private timer1 As Timer = New Timer()
+    Private tmrLettura As Timer = New Timer()
     Private WithEvents serialPort As SerialPort = New SerialPort()
     Private ackRicevuto As Boolean
     Private msgRicevuto As Boolean
@@ -22,13 +22,13 @@ Public Class comSeriale
 
     ' Costruttore della classe
     Public Sub New()
-        ' timer1 polls the port every 30 ms. tmrMsg is a 2 s timeout that switches itself off on
+        ' tmrLettura polls the port every 30 ms. tmrMsg is a 2 s timeout that switches itself off on
         ' its first tick. Both are Tick timers, so they fire only while the UI thread pumps
         ' messages.
-        AddHandler timer1.Tick, AddressOf OnTimerEvent
+        AddHandler tmrLettura.Tick, AddressOf OnTimerEvent
         AddHandler tmrMsg.Tick, AddressOf OnTimerMsgEvent
-        timer1.Enabled = False
-        timer1.Interval = 30
+        tmrLettura.Enabled = False
+        tmrLettura.Interval = 30
         tmrMsg.Enabled = False
         tmrMsg.Interval = 2000
     End Sub
@@ -41,7 +41,7 @@ Public Class comSeriale
         If SeTxOpz <> 0 Then
             ' The flags are joined with no separator after the password. Their order is part of
             ' the message, so adding or moving one shifts every later position.
-            Msg = "OP" & ";" & pwdTrasmisione & ";" & ConvTF(serialP.txIntestazione.ToString) & ConvTF(serialP.txCortesia.ToString) & ConvTF(serialP.txReparti.ToString) & ConvTF(serialP.txModificatori.ToString) & ConvTF(serialP.txPagamenti.ToString) & ConvTF(serialP.txIva.ToString) & ConvTF(serialP.txArticoli.ToString) & ConvTF(serialP.txOpzioni.ToString) & ConvTF(serialP.txAutorizzazioni.ToString) & ConvTF(serialP.txClienti.ToString) & ConvTF(serialP.txRagioneSociale.ToString) & ConvTF(serialP.txMesPub.ToString) & ConvTF(serialP.txTastiera.ToString) & ConvTF(serialP.txCassieri.ToString) & ConvTF(serialP.txFattura.ToString) & ConvTF(serialP.txVarie.ToString) & ConvTF(serialP.txTastiera24.ToString) & ConvTF(serialP.txTastiera60.ToString)
+            Msg = "OP" & ";" & pwdTrasmissione & ";" & ConvTF(serialP.txIntestazione) & ConvTF(serialP.txCortesia) & ConvTF(serialP.txReparti) & ConvTF(serialP.txModificatori) & ConvTF(serialP.txPagamenti) & ConvTF(serialP.txIva) & ConvTF(serialP.txArticoli) & ConvTF(serialP.txOpzioni) & ConvTF(serialP.txAutorizzazioni) & ConvTF(serialP.txClienti) & ConvTF(serialP.txRagioneSociale) & ConvTF(serialP.txMesPub) & ConvTF(serialP.txTastiera) & ConvTF(serialP.txCassieri) & ConvTF(serialP.txFattura) & ConvTF(serialP.txVarie) & ConvTF(serialP.txTastiera24) & ConvTF(serialP.txTastiera60)
         End If
 
         dataReceived = ""
@@ -114,15 +114,15 @@ Public Class comSeriale
 
         End Try
 
-        timer1.Enabled = False
-        timer1.Interval = 30
+        tmrLettura.Enabled = False
+        tmrLettura.Interval = 30
     End Sub
 
     ' Chiude la porta seriale
     Public Sub Close()
         If serialPort.IsOpen Then serialPort.Close()
         ' Stops both timers so no further tick tries to read from the disposed port.
-        timer1.Enabled = False
+        tmrLettura.Enabled = False
         tmrMsg.Enabled = False
         serialPort.Dispose()
     End Sub
@@ -148,7 +148,7 @@ Public Class comSeriale
         ' The 2 s timeout and the 30 ms polling start before the write, so a fast reply is not
         ' missed.
         tmrMsg.Enabled = True
-        timer1.Enabled = True
+        tmrLettura.Enabled = True
 
         ackRicevuto = False
         msgRicevuto = False
@@ -168,7 +168,7 @@ Public Class comSeriale
         Loop While tmrMsg.Enabled = True And ackRicevuto = False And msgRicevuto = False
 
         tmrMsg.Enabled = False
-        timer1.Enabled = False
+        tmrLettura.Enabled = False
 
         If msgRicevuto Then
             rpt = Split(dataReceived, ";")
@@ -199,10 +199,10 @@ Public Class comSeriale
 
         ' Turning the timers off and on again restarts the 2 s timeout from now.
         tmrMsg.Enabled = False
-        timer1.Enabled = False
+        tmrLettura.Enabled = False
 
         tmrMsg.Enabled = True
-        timer1.Enabled = True
+        tmrLettura.Enabled = True
 
         msgRicevuto = False
 
@@ -258,21 +258,21 @@ Public Class comSeriale
         Try
             dataReceived += serialPort.ReadExisting
         Catch
-            timer1.Enabled = False
+            tmrLettura.Enabled = False
             MsgBox("error")
         End Try
 
         ' Se trova il carattere di EOT elimina i caratteri di controllo dalla stringa
         ' e segnala la ricezione della linea
         If dataReceived.Contains(Chr(4)) Then
-            timer1.Enabled = False
+            tmrLettura.Enabled = False
             msgRicevuto = True
 
             If TrasmissioneInterrotta = False Then
                 Try
                     serialPort.Write(Chr(6))
                 Catch
-                    timer1.Enabled = False
+                    tmrLettura.Enabled = False
                     MsgBox("error")
                 End Try
             End If
@@ -290,7 +290,7 @@ Public Class comSeriale
         If dataReceived.StartsWith(Chr(6)) Then
             dataReceived = dataReceived.Remove(0, 1)
             ackRicevuto = True
-            timer1.Enabled = False
+            tmrLettura.Enabled = False
         End If
     End Sub
 
@@ -336,26 +336,26 @@ Public Class comSeriale
     Private Sub ElaboraMatricola()
         ' Parses "x;serial;date" and the revision message. Sets the model limits, then encrypts
         ' serial and date for SERBAT.
-        Dim MessaggioDecript(18) As Byte
-        Dim MessaggioCript(8) As Byte
+        Dim MessaggioDecript() As Byte
+        Dim MessaggioCript() As Byte
         Dim oCript As New Criptazione.Cript()
         Dim i As Byte
-        Dim s() As String
-        Dim s1() As String
-        Dim v(15) As Byte
-        Dim Miei_2 As New System.Text.ASCIIEncoding
-        Dim matCrit As New StringBuilder
-        Dim dataCrit As New StringBuilder
+        Dim campiMatricola() As String
+        Dim campiRevisione() As String
+        Dim chiave(15) As Byte
+        Dim ascii As New System.Text.ASCIIEncoding
+        Dim matricolaHex As New StringBuilder
+        Dim dataHex As New StringBuilder
 
         If msgMatricola <> "" Then
-            s = Split(msgMatricola, ";")
+            campiMatricola = Split(msgMatricola, ";")
 
-            matricolaECR = s(1)
+            matricolaECR = campiMatricola(1)
 
             Try
                 ' Takes eight characters from position 2 of the third field. If the field is
                 ' missing or too short, eight spaces are used instead.
-                dataECR = s(2).Substring(2, 8)
+                dataECR = campiMatricola(2).Substring(2, 8)
             Catch
                 dataECR = "        "
             End Try
@@ -384,35 +384,33 @@ Public Class comSeriale
 
             If matricolaECR <> "" Then
                 ' Cripta la matricola per la successiva SERBAT
-                MessaggioDecript = Miei_2.GetBytes(matricolaECR.Substring(3, 8))
-                MessaggioCript = oCript.Cripta(MessaggioDecript, v)
+                MessaggioDecript = ascii.GetBytes(matricolaECR.Substring(3, 8))
+                MessaggioCript = oCript.Cripta(MessaggioDecript, chiave)
                 For i = 0 To 7
-                    matCrit.Append(MessaggioCript(i).ToString("X2"))
+                    matricolaHex.Append(MessaggioCript(i).ToString("X2"))
                 Next
-                matricolaCript = ""
-                matricolaCript = matCrit.ToString
+                matricolaCript = matricolaHex.ToString
 
                 ' Cripto la data per la successiva SERBAT
-                MessaggioDecript = Miei_2.GetBytes(dataECR)
-                MessaggioCript = oCript.Cripta(MessaggioDecript, v)
+                MessaggioDecript = ascii.GetBytes(dataECR)
+                MessaggioCript = oCript.Cripta(MessaggioDecript, chiave)
                 For i = 0 To 7
-                    dataCrit.Append(MessaggioCript(i).ToString("X2"))
+                    dataHex.Append(MessaggioCript(i).ToString("X2"))
                 Next
-                dataCript = ""
-                dataCript = dataCrit.ToString
+                dataCript = dataHex.ToString
             End If
         End If
 
         If msgRevisione <> "" Then
-            s1 = Split(msgRevisione, ";")
-            revSW = s1(1)
+            campiRevisione = Split(msgRevisione, ";")
+            revSW = campiRevisione(1)
             ' Characters 4 to 7 of the revision, with '#' read as '0'. For example, "1#23" gives
             ' 1023.
             revApp = Val(Replace(revSW.Substring(4, 4), "#", "0"))
 
             oldHW = False
-            If s1(2).Length > 0 Then
-                If s1(2) = "S" Then oldHW = True
+            If campiRevisione(2).Length > 0 Then
+                If campiRevisione(2) = "S" Then oldHW = True
             End If
         End If
     End Sub

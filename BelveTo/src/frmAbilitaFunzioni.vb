@@ -54,10 +54,10 @@ Public Class frmAbilitaFunzioni
 
     Private Sub cmdTrasmetti_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdTrasmetti.Click
         Dim sM As String
-        pwdTrasmisione = txtPwd.Text
+        pwdTrasmissione = txtPwd.Text
         ' The mask "99999" makes each digit optional, so a partly filled box gives fewer than five
         ' characters and is rejected here.
-        If pwdTrasmisione.Length <> 5 Or Not IsNumeric(pwdTrasmisione) Then
+        If pwdTrasmissione.Length <> 5 Or Not IsNumeric(pwdTrasmissione) Then
             MsgBox("La password inserita deve essere di 5 cifre numeriche")
             Exit Sub
         End If

@@ -190,7 +190,6 @@ Public Class frmArticoliEsp
     Function RichiestaArticoli() As Integer
         Dim conta As Integer
         Dim qry As String = ""
-        Dim recveFiller As String = ""
         ' Only one of the three radio buttons can be checked, so exactly one query is built.
         If chkRxTutto.Checked = True Then
             qry = "XT" & dataCript & "04;" & CaricaOpzione(chkAzzera.Checked)
@@ -199,9 +198,7 @@ Public Class frmArticoliEsp
             qry = "XM" & dataCript & "04;" & CaricaOpzione(chkAzzera.Checked)
         End If
         If chkRxConfig.Checked = True Then
-            qry = "XD" & dataCript & "04"
-            recveFiller = "0000001000000000"
-            qry = qry & recveFiller
+            qry = "XD" & dataCript & "04" & "0000001000000000"
         End If
 
         If com.Trasmetti(qry) Then
@@ -402,9 +399,9 @@ Public Class frmArticoliEsp
         If cfgArt.ArticoliEsp.Count < ModelloSelezionato.maxArticoliEsp Then
             ' Missing slots are added at the end with consecutive numbers. For example, a file
             ' with 480 items on a 500-slot model gains slots 481..500.
-            For I = cfgArt.ArticoliEsp.Count To ModelloSelezionato.maxArticoliEsp - 1
+            For i = cfgArt.ArticoliEsp.Count To ModelloSelezionato.maxArticoliEsp - 1
                 cfgArt.ArticoliEsp.Add(New ArticoliEsp)
-                cfgArt.ArticoliEsp(I).Indice = (I + 1).ToString
+                cfgArt.ArticoliEsp(i).Indice = (i + 1).ToString
             Next
         End If
 
@@ -677,9 +674,9 @@ Public Class frmArticoliEsp
 #End Region
 
     Private Sub tsbImportaDB_Click(sender As Object, e As EventArgs) Handles tsbImportaDB.Click
-        Dim FIR, i, iartpro
-        Dim prezzo, parte2 As String
-        Dim appo, prz
+        Dim risposta, i, iartpro
+        Dim prezzo, codiceEan As String
+        Dim posVirgola, lunghPrezzo
 
         fileDbExt = cartellaLavoro & "\db.mdb"
         If System.IO.File.Exists(fileDbExt) = False Then
@@ -687,8 +684,8 @@ Public Class frmArticoliEsp
             Exit Sub
         End If
 
-        FIR = MsgBox("Importa tutti gli articoli contenuti nel file DB.mdb!", MsgBoxStyle.OkCancel Or MsgBoxStyle.Information)
-        If FIR = vbOK Then
+        risposta = MsgBox("Importa tutti gli articoli contenuti nel file DB.mdb!", MsgBoxStyle.OkCancel Or MsgBoxStyle.Information)
+        If risposta = vbOK Then
             lblRecordTX.Visible = True
             cmdInterrompi.Visible = True
             lblRecordTX.Text = ""
@@ -710,12 +707,12 @@ Public Class frmArticoliEsp
                     cfgArt.ArticoliEsp(i).Descrizione = CStr(dgArtPro.Item(2, iartpro - 1).Value)
 
                     prezzo = CStr(dgArtPro.Item(3, iartpro - 1).Value)
-                    appo = prezzo.LastIndexOf(",")
-                    prz = prezzo.Length
+                    posVirgola = prezzo.LastIndexOf(",")
+                    lunghPrezzo = prezzo.Length
 
                     ' A price with one decimal digit gets a trailing zero, so "12,5" becomes
                     ' "12,50". A price without a comma, such as "12", is kept as it is.
-                    If appo >= 0 AndAlso (prz - appo) < 3 Then
+                    If posVirgola >= 0 AndAlso (lunghPrezzo - posVirgola) < 3 Then
                         cfgArt.ArticoliEsp(i).Prezzo = prezzo & "0"
                     Else
                         cfgArt.ArticoliEsp(i).Prezzo = prezzo
@@ -729,17 +726,17 @@ Public Class frmArticoliEsp
                     ' INCROCIO value selects which slot receives the code.
                     i = dgIncroci.Item(1, iartpro - 1).Value
 
-                    parte2 = dgIncroci.Item(0, iartpro - 1).Value.ToString
+                    codiceEan = dgIncroci.Item(0, iartpro - 1).Value.ToString
 
                     ' A 12-digit code starting with "2" gets a trailing "0" to reach 13 digits,
                     ' and longer codes are cut to 13.
-                    If parte2.Length = 12 And parte2.Substring(0, 1) = "2" Then
-                        parte2 = parte2 + "0"
+                    If codiceEan.Length = 12 And codiceEan.Substring(0, 1) = "2" Then
+                        codiceEan = codiceEan + "0"
                     End If
-                    If parte2.Length > 13 Then
-                        parte2 = parte2.Substring(0, 13)
+                    If codiceEan.Length > 13 Then
+                        codiceEan = codiceEan.Substring(0, 13)
                     End If
-                    cfgArt.ArticoliEsp(i).Codice = parte2
+                    cfgArt.ArticoliEsp(i).Codice = codiceEan
 
                 Catch
                 End Try

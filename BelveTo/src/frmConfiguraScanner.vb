@@ -25,17 +25,17 @@ Public Class frmConfiguraScanner
         Catch
         End Try
 
-        Dim XTR As New XmlTextReader("scanner.xml")
+        Dim reader As New XmlTextReader("scanner.xml")
         ' With no resolver, no external DTD or entity is fetched while reading the file.
-        XTR.XmlResolver = Nothing
+        reader.XmlResolver = Nothing
         Try
             Dim xmlSerial As New XmlSerializer(sc.GetType)
-            sc = xmlSerial.Deserialize(XTR)
-            XTR.Close()
+            sc = xmlSerial.Deserialize(reader)
+            reader.Close()
             cmbBaudRate.Text = sc.BaudRate
             cmbCOMPorts.Text = sc.PortaSeriale
         Catch
-            XTR.Close()
+            reader.Close()
             ' If the file is missing or unreadable, whatever the lists show becomes the
             ' configuration.
             sc.BaudRate = cmbBaudRate.Text
@@ -76,12 +76,12 @@ Public Class frmConfiguraScanner
 
         'salva il file in XML
         Try
-            Dim XTW As New XmlTextWriter("scanner.xml", System.Text.Encoding.UTF8)
-            XTW.Formatting = Formatting.Indented
-            XTW.Indentation = 4
+            Dim writer As New XmlTextWriter("scanner.xml", System.Text.Encoding.UTF8)
+            writer.Formatting = Formatting.Indented
+            writer.Indentation = 4
             Dim xmlSerial As New XmlSerializer(sc.GetType)
-            xmlSerial.Serialize(XTW, sc)
-            XTW.Close()
+            xmlSerial.Serialize(writer, sc)
+            writer.Close()
 
         Catch
             MsgBox("Errore nel salvataggio della configurazione (3)!")

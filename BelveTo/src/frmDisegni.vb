@@ -21,74 +21,74 @@ Public Class frmDisegni
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim spDEV As New SerialPort
-        Dim a As IO.Stream
-        Dim ingresso(60) As Byte
+        Dim flusso As IO.Stream
+        Dim bufferTx(60) As Byte
         Dim datoLetto As Byte
-        Dim binaryReader As System.IO.BinaryReader
+        Dim lettore As System.IO.BinaryReader
         Dim numBytePacchetto As Integer
         Dim i As Integer
-        Dim acquisizione(54) As Byte
-        Dim numBytedatiGrafici As Integer
+        Dim intestazioneBmp(54) As Byte
+        Dim inizioDati As Integer
 
-        a = File.Open(DatiGlobali.fileDisegno, FileMode.Open, FileAccess.Read)
-        binaryReader = New System.IO.BinaryReader(a)
+        flusso = File.Open(DatiGlobali.fileDisegno, FileMode.Open, FileAccess.Read)
+        lettore = New System.IO.BinaryReader(flusso)
         spDEV.PortName = DatiGlobali.portaSeriale
         spDEV.BaudRate = DatiGlobali.baudRate
 
         spDEV.Open()
         'Invio i byte dell'intestazione
         i = 0
-        ' The 54 header bytes are kept in acquisizione so the data offset can be read afterwards.
+        ' The 54 header bytes are kept in intestazioneBmp so the data offset can be read afterwards.
         Do While i < 54
-            datoLetto = binaryReader.ReadByte
-            acquisizione(i) = datoLetto
+            datoLetto = lettore.ReadByte
+            intestazioneBmp(i) = datoLetto
 
             ' A failed write ends the transfer with its message.
             Try
-                ingresso(0) = datoLetto
-                spDEV.Write(ingresso, 0, 1)
+                bufferTx(0) = datoLetto
+                spDEV.Write(bufferTx, 0, 1)
             Catch
                 MsgBox(Err.Description)
-                a.Close()
+                flusso.Close()
                 spDEV.Close()
                 Exit Sub
             End Try
 
             i += 1
             ' Percentage of the file sent, e.g. 27 of 6206 bytes shows 0.
-            progressBar1.Value = ((i * 100) / a.Length)
+            progressBar1.Value = ((i * 100) / flusso.Length)
         Loop
 
         ' Pixel data starts at the little-endian offset in header bytes 10 and 11, e.g. 62 and 0
         ' give 62.
-        numBytedatiGrafici = acquisizione(10) + (acquisizione(11) * 256)
-        Do While i < numBytedatiGrafici
-            datoLetto = binaryReader.ReadByte
+        inizioDati = intestazioneBmp(10) + (intestazioneBmp(11) * 256)
+        Do While i < inizioDati
+            datoLetto = lettore.ReadByte
             Try
-                ingresso(0) = datoLetto
-                spDEV.Write(ingresso, 0, 1)
+                bufferTx(0) = datoLetto
+                spDEV.Write(bufferTx, 0, 1)
             Catch
                 MsgBox(Err.Description)
-                a.Close()
+                flusso.Close()
                 spDEV.Close()
                 Exit Sub
             End Try
             i += 1
-            progressBar1.Value = ((i * 100) / a.Length)
+            progressBar1.Value = ((i * 100) / flusso.Length)
         Loop
 
         ' Pause before the pixel data once header and palette are sent.
         Thread.Sleep(50)
 
         numBytePacchetto = 0
-        Do While i < a.Length
-            datoLetto = binaryReader.ReadByte
+        Do While i < flusso.Length
+            datoLetto = lettore.ReadByte
             Try
-                ingresso(0) = datoLetto
-                spDEV.Write(ingresso, 0, 1)
+                bufferTx(0) = datoLetto
+                spDEV.Write(bufferTx, 0, 1)
             Catch
                 MsgBox(Err.Description)
-                a.Close()
+                flusso.Close()
                 spDEV.Close()
                 Exit Sub
             End Try
@@ -102,11 +102,11 @@ Public Class frmDisegni
                 Thread.Sleep(50)
             End If
 
-            progressBar1.Value = ((i * 100) / a.Length)
+            progressBar1.Value = ((i * 100) / flusso.Length)
         Loop
 
         Thread.Sleep(200)
-        a.Close()
+        flusso.Close()
         spDEV.Close()
         Me.Close()
     End Sub

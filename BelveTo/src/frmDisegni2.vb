@@ -50,15 +50,13 @@ Public Class frmDisegni2
     End Sub
 
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button2.Click
-        Dim aux(54) As Byte
-        Dim intero As Integer
+        Dim intestazioneBmp(54) As Byte
+        Dim inizioDati As Integer
         Dim bloccoptr As Integer
         Dim stream As System.IO.Stream
         Dim reader As System.IO.BinaryReader
         Dim car As Byte
-        Dim flusso As Integer
         Dim n As Integer
-        flusso = 0
         stream = System.IO.File.Open(fileDisegno, IO.FileMode.Open, IO.FileAccess.Read)
         reader = New System.IO.BinaryReader(stream)
         ' The file is already open, so it must be closed here when the register link cannot start.
@@ -72,7 +70,7 @@ Public Class frmDisegni2
             n = 0
             Do While n < 54
                 car = reader.ReadByte
-                aux(n) = car
+                intestazioneBmp(n) = car
                 com.TrasmettiByte(car)
                 n = n + 1
                 ' n never exceeds the stream length, so the value stays between 0 and 100.
@@ -83,8 +81,8 @@ Public Class frmDisegni2
             ' Bytes 10 and 11 hold the low 16 bits of the BMP pixel-data offset, little-endian.
             ' For example, 62 and 0 give 62, so bytes 54 to 61 (the two-colour palette) go out in
             ' the next loop.
-            intero = aux(10) + aux(11) * 256
-            Do While n < intero
+            inizioDati = intestazioneBmp(10) + intestazioneBmp(11) * 256
+            Do While n < inizioDati
                 car = reader.ReadByte
                 com.TrasmettiByte(car)
                 n = n + 1
@@ -92,8 +90,6 @@ Public Class frmDisegni2
             Loop
             System.Threading.Thread.Sleep(50)
             bloccoptr = 0
-            Dim cbk As Byte
-            cbk = 1
             Do While n < stream.Length
                 car = reader.ReadByte
                 com.TrasmettiByte(car)
@@ -110,9 +106,7 @@ Public Class frmDisegni2
 
         End If
         System.Threading.Thread.Sleep(500)
-        Dim stringaXL As String
-        stringaXL = "XL" & matricolaCript & "04000"
-        If com.Trasmetti(stringaXL) Then
+        If com.Trasmetti("XL" & matricolaCript & "04000") Then
             AggiornaOpzioniDisegno()
         End If
         com.FineLD()  'chiudi comunicazione

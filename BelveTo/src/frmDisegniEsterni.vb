@@ -7,11 +7,11 @@ Public Class frmDisegniEsterni
     ' drawings of this list are numbered from 2 on, in list order.
     Private Const PRIMO_DISEGNO = 2
 
-    ' ID is the drawing number sent after DS, Name the BMP file.
+    ' Numero is the drawing number sent after DS, NomeFile the BMP file.
     Private disegni As New List(Of Disegno)
 
     Private Sub frmDisegniEsterni_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Label2.Text = "Ogni disegno viene trasferito monocromatico di " & numPixelWeight & " x " & numPixelHeight & " pixel (BelveTo provvede al ridimensionamento)."
+        Label2.Text = "Ogni disegno viene trasferito monocromatico di " & numPixelWidth & " x " & numPixelHeight & " pixel (BelveTo provvede al ridimensionamento)."
     End Sub
 
     Private Sub cmdAggiungi_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAggiungi.Click
@@ -44,7 +44,7 @@ Public Class frmDisegniEsterni
         disegni.RemoveAt(lstDisegni.SelectedIndex)
         ' The drawings after the removed one move up a number.
         For i As Integer = 0 To disegni.Count - 1
-            disegni(i).ID = PRIMO_DISEGNO + i
+            disegni(i).Numero = PRIMO_DISEGNO + i
         Next
         disegno.Image = Nothing
         AggiornaLista()
@@ -53,14 +53,14 @@ Public Class frmDisegniEsterni
     Private Sub AggiornaLista()
         lstDisegni.Items.Clear()
         For Each d As Disegno In disegni
-            lstDisegni.Items.Add(d.ID.ToString & " - " & d.Name)
+            lstDisegni.Items.Add(d.Numero.ToString & " - " & d.NomeFile)
         Next
     End Sub
 
     Private Sub lstDisegni_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstDisegni.SelectedIndexChanged
         If lstDisegni.SelectedIndex < 0 Then Exit Sub
         Try
-            disegno.Load(disegni(lstDisegni.SelectedIndex).Name)
+            disegno.Load(disegni(lstDisegni.SelectedIndex).NomeFile)
         Catch
         End Try
     End Sub
@@ -89,7 +89,7 @@ Public Class frmDisegniEsterni
     ''' them: header and palette, a pause, then the pixel rows with a pause every 48 bytes.
     ''' </summary>
     Private Function TrasferisciDisegno(ByVal d As Disegno) As Boolean
-        Dim nomeFile As String = d.Name
+        Dim nomeFile As String = d.NomeFile
         Dim dati() As Byte
         Dim inizioDati As Integer
 
@@ -98,11 +98,11 @@ Public Class frmDisegniEsterni
             RidimensionaImmagine(nomeFile)
             dati = File.ReadAllBytes(nomeFile)
         Catch
-            MsgBox("Il file " & d.Name & " non è del formato richiesto")
+            MsgBox("Il file " & d.NomeFile & " non è del formato richiesto")
             Return False
         End Try
 
-        If com.Trasmetti("DS" & d.ID.ToString) = False Then Return False
+        If com.Trasmetti("DS" & d.Numero.ToString) = False Then Return False
         Thread.Sleep(100)
         ' Bytes 10 and 11: where the pixel data start.
         inizioDati = dati(10) + dati(11) * 256

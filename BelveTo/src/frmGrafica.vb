@@ -51,9 +51,9 @@ Public Class frmGrafica
         Dim ok As Boolean
 
         g.Indice = (cmbTipo.SelectedIndex + 1).ToString
-        g.Param1 = Trim(txtTesto1.Text)
-        g.Param2 = Trim(txtTesto2.Text)
-        g.Dis = Trim(txtTesto3.Text)
+        g.Da = Trim(txtTesto1.Text)
+        g.FinoA = Trim(txtTesto2.Text)
+        g.NumeroDisegno = Trim(txtTesto3.Text)
         My.Settings.GrafTesto1 = txtTesto1.Text
         My.Settings.GrafTest2 = txtTesto2.Text
         My.Settings.GrafTest3 = txtTesto3.Text
@@ -86,7 +86,7 @@ Public Class frmGrafica
             buffTX = TxCmd("PZ") & (PRIMA_OPZIONE + i).ToString & ";" & CaricaOpzione(opzioni(i).Checked) & ";"
             If com.Trasmetti(buffTX) = False Then Return False
         Next
-        buffTX = TxCmd("GR") & g.Indice & ";" & g.Param1 & ";" & g.Param2 & ";" & g.Dis & ";"
+        buffTX = TxCmd("GR") & g.Indice & ";" & g.Da & ";" & g.FinoA & ";" & g.NumeroDisegno & ";"
         Return com.Trasmetti(buffTX)
     End Function
 

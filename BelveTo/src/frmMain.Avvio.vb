@@ -13,7 +13,7 @@ Partial Public Class frmMain
 
         Dim Reader As XmlTextReader
 
-        Dim FileXml As XmlSerializer
+        Dim xmlSerial As XmlSerializer
 
         DatiGlobali.fileSelezionato = ""
         DatiGlobali.cartellaLavoro = "C:\BelveTo"
@@ -54,14 +54,14 @@ Partial Public Class frmMain
         Reader.XmlResolver = Nothing
 
         Try
-            FileXml = New XmlSerializer(DatiGlobali.serialP.GetType)
+            xmlSerial = New XmlSerializer(DatiGlobali.serialP.GetType)
 
             ' These defaults stay in serialP only if deserialization fails, for example on a
             ' missing or malformed file; a successful read replaces the whole object.
             DatiGlobali.serialP.Baudrate = cmbBaudRate.Text
             DatiGlobali.serialP.SerialPort = cmbCOMPorts.Text
 
-            DatiGlobali.serialP = FileXml.Deserialize(Reader)
+            DatiGlobali.serialP = xmlSerial.Deserialize(Reader)
             Reader.Close()
             cmbBaudRate.Text = DatiGlobali.serialP.Baudrate
             cmbCOMPorts.Text = DatiGlobali.serialP.SerialPort

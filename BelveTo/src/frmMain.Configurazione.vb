@@ -251,12 +251,12 @@ Partial Public Class frmMain
         DatiGlobali.serialP.SerialPort = cmbCOMPorts.Text
         DatiGlobali.serialP.Baudrate = cmbBaudRate.Text
         Try
-            Dim XTW As New XmlTextWriter(DatiGlobali.cartellaLavoro & "\SerialParam.xml", System.Text.Encoding.UTF8)
-            XTW.Formatting = Formatting.Indented
-            XTW.Indentation = 4
+            Dim writer As New XmlTextWriter(DatiGlobali.cartellaLavoro & "\SerialParam.xml", System.Text.Encoding.UTF8)
+            writer.Formatting = Formatting.Indented
+            writer.Indentation = 4
             Dim xmlSerial As New XmlSerializer(DatiGlobali.serialP.GetType)
-            xmlSerial.Serialize(XTW, DatiGlobali.serialP)
-            XTW.Close()
+            xmlSerial.Serialize(writer, DatiGlobali.serialP)
+            writer.Close()
         Catch
             MsgBox("Errore nel salvataggio dei parametri di comunicazione!")
         End Try

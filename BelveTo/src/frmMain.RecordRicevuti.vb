@@ -5,7 +5,7 @@ Partial Public Class frmMain
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim i As Short
         Dim sing() As String
-        Dim a As String
+        Dim testo As String
 
         ' cfg is reused if it already exists, so received records overwrite their own slots and
         ' every other value is kept.
@@ -22,7 +22,7 @@ Partial Public Class frmMain
             ' it.
             pntMyDatiRx += 1 'punta al prossimo record
 
-            a = ""
+            testo = ""
 
             Select Case sing(0)
                 Case "HE"
@@ -31,7 +31,7 @@ Partial Public Class frmMain
                     i = Val(sing(1)) - 1
                     cfg.Intestazione(i) = New Intestazione
                     AggiornaIntestazione(cfg.Intestazione(i), sing)
-                    a = "Riga intestazione: " & sing(1) & " - " & sing(3)
+                    testo = "Riga intestazione: " & sing(1) & " - " & sing(3)
 
                 Case "TR"
                     ' The newer format carries the slot number in field 2. Out-of-range numbers
@@ -42,27 +42,27 @@ Partial Public Class frmMain
                             cfg.Cortesia(i) = New Cortesia
                             AggiornaCortesia(cfg.Cortesia(i), sing)
                         End If
-                        a = "Messaggio di cortesia - " & sing(1)
+                        testo = "Messaggio di cortesia - " & sing(1)
                     Else
                         ' The older format has no slot number, so its message always goes to slot
                         ' 0 and is enabled.
                         cfg.Cortesia(0) = New Cortesia
                         AggiornaCortesia(cfg.Cortesia(0), sing)
                         cfg.Cortesia(0).Abilitata = True
-                        a = "Messaggio di cortesia - " & sing(1)
+                        testo = "Messaggio di cortesia - " & sing(1)
                     End If
 
                 Case "RP"
                     i = Val(sing(1)) - 1
                     cfg.Reparti(i) = New Reparto
                     AggiornaReparto(cfg.Reparti(i), sing)
-                    a = "Reparto: " & sing(1) & " " & sing(2)
+                    testo = "Reparto: " & sing(1) & " " & sing(2)
 
                 Case "CN"
                     i = Val(sing(1)) - 1
                     cfg.Clienti(i) = New Clienti
                     AggiornaClienti(cfg.Clienti(i), sing)
-                    a = "Cliente: " & sing(1) & " " & sing(2)
+                    testo = "Cliente: " & sing(1) & " " & sing(2)
 
                 Case "RS"
                     i = Val(sing(1)) - 1
@@ -70,31 +70,31 @@ Partial Public Class frmMain
                     ' the slot, so data from an earlier CN record for that client is kept.
                     If serialP.txClienti = False Then cfg.Clienti(i) = New Clienti
                     AggiornaClientiRS(cfg.Clienti(i), sing)
-                    a = "Cliente: " & sing(1) & "                "
+                    testo = "Cliente: " & sing(1) & "                "
 
                 Case "MD" 'modificatore
                     i = Val(sing(1)) - 1
                     cfg.Modificatori(i) = New Modificatori
                     AggiornaModificatori(cfg.Modificatori(i), sing)
-                    a = "Modificatore: " & sing(1) & " " & sing(2)
+                    testo = "Modificatore: " & sing(1) & " " & sing(2)
 
                 Case "PG" 'modalità pagamento
                     i = Val(sing(1)) - 1
                     cfg.Pagamenti(i) = New Pagamenti
                     AggiornaPagamenti(cfg.Pagamenti(i), sing)
-                    a = "Pagamento: " & sing(1) & " " & sing(2)
+                    testo = "Pagamento: " & sing(1) & " " & sing(2)
 
                 Case "PL"
                     i = Val(sing(1)) - 1
                     cfg.Articoli(i) = New Articoli
                     AggiornaArticoli(cfg.Articoli(i), sing)
-                    a = "Articolo: " & sing(1) & " " & sing(2)
+                    testo = "Articolo: " & sing(1) & " " & sing(2)
 
                 Case "CS"
                     i = Val(sing(1)) - 1
                     cfg.Cassieri(i) = New Cassieri
                     AggiornaCassieri(cfg.Cassieri(i), sing)
-                    a = "Cassiere: " & sing(1) & " " & sing(2)
+                    testo = "Cassiere: " & sing(1) & " " & sing(2)
 
                 Case "PZ"
                     Try
@@ -105,29 +105,29 @@ Partial Public Class frmMain
                         cfg.OpzioniGenerali(indiceOpzione) = New OpzioniGenerali
                         AggiornaOpzioni(cfg.OpzioniGenerali(indiceOpzione), sing)
                         indiceOpzione += 1
-                        a = "Opzione: " & indiceOpzione.ToString
+                        testo = "Opzione: " & indiceOpzione.ToString
                     Catch
                     End Try
                 Case "IV"
                     i = Val(sing(1)) - 1
                     cfg.Iva(i) = New Iva
                     AggiornaIva(cfg.Iva(i), sing)
-                    a = "Aliquota iva: " & sing(1) & " " & sing(2)
+                    testo = "Aliquota iva: " & sing(1) & " " & sing(2)
 
                 ' This only sets the label. The VR fields are parsed after the keyboard section.
                 Case "VR"
                     i = Val(sing(1)) - 1
-                    a = "Varie: " & sing(1)
+                    testo = "Varie: " & sing(1)
 
                 Case "AU"
                     i = Val(sing(1)) - 1
                     cfg.Autorizzazioni(i) = New Autorizzazioni
-                    a = "Autorizzazione: " & sing(1)
+                    testo = "Autorizzazione: " & sing(1)
                     AggiornaAutorizzazioni(cfg.Autorizzazioni(i), sing)
 
             End Select
 
-            'gestione della configurazione tastiera
+            'gestione dei messaggi pubblicitari
             If ModelloSelezionato.MessaggioPubblicitario AndAlso sing(0) = "MS" Then
                 i = Val(sing(1)) - 1
                 ' Record number 99 does not hold a message. It holds four hour values, and the
@@ -140,7 +140,7 @@ Partial Public Class frmMain
                 Else
                     cfg.MesPub(i) = New MesPub
                     AggiornaMesPub(cfg.MesPub(i), sing)
-                    a = "Messaggio Pubblicitario " & sing(1) & " " & sing(2)
+                    testo = "Messaggio Pubblicitario " & sing(1) & " " & sing(2)
                 End If
             End If
 
@@ -155,7 +155,7 @@ Partial Public Class frmMain
                         tasti(i) = New TipoTasto
                         tasti(i) = ElaboraTastoDaEcr(cfg.Tastiera(i).Tasto)
                         cfg.Tastiera(i).Descrizione = tasti(i).Descrizione 'in descrizione viene passato il nome della funzione
-                        a = "Tasto: " & sing(1) & " " & sing(2) 'funzionalita che deve corrispondere al tasto
+                        testo = "Tasto: " & sing(1) & " " & sing(2) 'funzionalita che deve corrispondere al tasto
                     Case "K2"
                         i = Val(sing(1)) - 1
                         cfg.Tastiera24(i) = New Tastiera
@@ -163,7 +163,7 @@ Partial Public Class frmMain
                         tasti24(i) = New TipoTasto
                         tasti24(i) = ElaboraTastoDaEcr(cfg.Tastiera24(i).Tasto)
                         cfg.Tastiera24(i).Descrizione = tasti24(i).Descrizione 'in descrizione viene passato il nome della funzione
-                        a = "Tasto: " & sing(1) & " " & sing(2) 'funzionalita che deve corrispondere al tasto
+                        testo = "Tasto: " & sing(1) & " " & sing(2) 'funzionalita che deve corrispondere al tasto
                     Case "K6"
                         i = Val(sing(1)) - 1
                         cfg.Tastiera60(i) = New Tastiera
@@ -171,7 +171,7 @@ Partial Public Class frmMain
                         tasti60(i) = New TipoTasto
                         tasti60(i) = ElaboraTastoDaEcr(cfg.Tastiera60(i).Tasto)
                         cfg.Tastiera60(i).Descrizione = tasti60(i).Descrizione 'in descrizione viene passato il nome della funzione
-                        a = "Tasto: " & sing(1) & " " & sing(2) 'funzionalita che deve corrispondere al tasto
+                        testo = "Tasto: " & sing(1) & " " & sing(2) 'funzionalita che deve corrispondere al tasto
                 End Select
             End If
 
@@ -199,7 +199,7 @@ Partial Public Class frmMain
                         End Try
                     End If
                 End If
-                a = "Opzioni Varie: " & sing(1)
+                testo = "Opzioni Varie: " & sing(1)
             End If
 
             If sing(0) = "FR" Then  'opzioni fattura
@@ -230,7 +230,7 @@ Partial Public Class frmMain
                     cfg.ricevuta.fineItem = sing(6)
                     cfg.ricevuta.iniDetIva = sing(7)
                 End If
-                a = "Opzioni Fattura: " & sing(1)
+                testo = "Opzioni Fattura: " & sing(1)
             End If
 
             'aggiorna revisione software
@@ -256,10 +256,10 @@ Partial Public Class frmMain
             End If
             '----------------------------------------------------
 
-            lblUltimoRecord.Text = "Ricezione:  " & a 'ultima vice ricevuta
+            lblUltimoRecord.Text = "Ricezione:  " & testo 'ultima vice ricevuta
 
             'barra di progresso
-            If numMesRx < progressBar1.Maximum Then progressBar1.Value = numMesRx
+            If numMessaggi < progressBar1.Maximum Then progressBar1.Value = numMessaggi
 
         End While '-----------------------------------------------------------------------------
 
@@ -416,8 +416,7 @@ Partial Public Class frmMain
     End Sub
 
     Public Sub Trasmissione()
-        Dim a As Object
-        Dim r As Boolean
+        Dim risposta As MsgBoxResult
         Dim comando As String
 
         ' When no file is selected, the temporary file is sent only if it exists and the user
@@ -427,8 +426,8 @@ Partial Public Class frmMain
                 MsgBox("Il file " & fileTemporaneo & "  non esiste.")
                 Exit Sub
             End If
-            a = MsgBox("Non è stato selezionato alcun file. Trasferire il file 'Configurazione.xml' ?", MsgBoxStyle.YesNo)
-            If a = MsgBoxResult.No Then Exit Sub
+            risposta = MsgBox("Non è stato selezionato alcun file. Trasferire il file 'Configurazione.xml' ?", MsgBoxStyle.YesNo)
+            If risposta = MsgBoxResult.No Then Exit Sub
         End If
 
         ' A True result from ApriConfigurazione means the configuration could not be opened, so
@@ -439,10 +438,9 @@ Partial Public Class frmMain
             '----------------------------------------------------
             'apre la al porta seriale
             progressBar1.Maximum = NumeroRecord(False)
-            numMesRx = 0
+            numMessaggi = 0
 
-            r = OpenCom2(1)
-            If r = False Then Exit Sub
+            If OpenCom2(1) = False Then Exit Sub
             ' Short pause after opening the port, before the first command is sent.
             Threading.Thread.Sleep(200)
 

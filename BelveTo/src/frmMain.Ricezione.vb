@@ -10,17 +10,17 @@ Partial Public Class frmMain
     Public Sub Ricezione()
 
         'Dichiaro le variabili locali
-        Dim myTransmission As String
+        Dim comando As String
 
         'Inizializzo variabili globali
         indiceOpzione = 0
         dgElencoFile.Visible = False
         progressBar1.Maximum = NumeroRecord(True)
-        numMesRx = 0
+        numMessaggi = 0
         'Inizializzo variabili locali
         DatiGlobali.pntMyDatiRx = 1
         DatiGlobali.MyDatiRx.Clear()
-        Dim txArticoli As Object
+        Dim txArticoli As String
 
         'Apro la porta
         If OpenCom2(1) = False Then Exit Sub
@@ -28,8 +28,8 @@ Partial Public Class frmMain
         Timer1.Start()
         System.Threading.Thread.Sleep(200)
 
-        txArticoli = DatiGlobali.ConvTF(DatiGlobali.serialP.txArticoli.ToString())
-        myTransmission = "XD" & DatiGlobali.matricolaCript & "04"
+        txArticoli = DatiGlobali.ConvTF(DatiGlobali.serialP.txArticoli)
+        comando = "XD" & DatiGlobali.matricolaCript & "04"
 
         ' For these models and revisions the articles flag is forced to "0", so articles are never
         ' requested there, whatever the user chose.
@@ -57,21 +57,21 @@ Partial Public Class frmMain
             ' modifiers, payments, VAT, articles, options, authorizations, customers, company
             ' name, advertising message, keyboard, cashiers, invoice, others. Only this branch
             ' also adds the 24- and 60-key keyboard flags.
-            myTransmission = myTransmission & DatiGlobali.ConvTF(DatiGlobali.serialP.txIntestazione.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCortesia.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txReparti.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txModificatori.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txPagamenti.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txIva.ToString()) & txArticoli & DatiGlobali.ConvTF(DatiGlobali.serialP.txOpzioni.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txAutorizzazioni.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txClienti.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txRagioneSociale.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txMesPub.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txTastiera.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCassieri.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txFattura.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txVarie.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txTastiera24.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txTastiera60.ToString())
+            comando = comando & DatiGlobali.ConvTF(DatiGlobali.serialP.txIntestazione) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCortesia) & DatiGlobali.ConvTF(DatiGlobali.serialP.txReparti) & DatiGlobali.ConvTF(DatiGlobali.serialP.txModificatori) & DatiGlobali.ConvTF(DatiGlobali.serialP.txPagamenti) & DatiGlobali.ConvTF(DatiGlobali.serialP.txIva) & txArticoli & DatiGlobali.ConvTF(DatiGlobali.serialP.txOpzioni) & DatiGlobali.ConvTF(DatiGlobali.serialP.txAutorizzazioni) & DatiGlobali.ConvTF(DatiGlobali.serialP.txClienti) & DatiGlobali.ConvTF(DatiGlobali.serialP.txRagioneSociale) & DatiGlobali.ConvTF(DatiGlobali.serialP.txMesPub) & DatiGlobali.ConvTF(DatiGlobali.serialP.txTastiera) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCassieri) & DatiGlobali.ConvTF(DatiGlobali.serialP.txFattura) & DatiGlobali.ConvTF(DatiGlobali.serialP.txVarie) & DatiGlobali.ConvTF(DatiGlobali.serialP.txTastiera24) & DatiGlobali.ConvTF(DatiGlobali.serialP.txTastiera60)
         Else
             ' Without transfer options, only model 1 from revision 191 and model 3 from revision
             ' 117 get section flags. Any other register gets just the "XD" prefix, the serial and
             ' "04". The two conditions need different models, so the flags are never appended
             ' twice.
             If DatiGlobali.revApp >= 191 And DatiGlobali.ModelloSelezionato.Modello = 1 Then
-                myTransmission = myTransmission & DatiGlobali.ConvTF(DatiGlobali.serialP.txIntestazione.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCortesia.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txReparti.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txModificatori.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txPagamenti.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txIva.ToString()) & txArticoli & DatiGlobali.ConvTF(DatiGlobali.serialP.txOpzioni.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txAutorizzazioni.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txClienti.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txRagioneSociale.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txMesPub.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txTastiera.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCassieri.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txFattura.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txVarie.ToString())
+                comando = comando & DatiGlobali.ConvTF(DatiGlobali.serialP.txIntestazione) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCortesia) & DatiGlobali.ConvTF(DatiGlobali.serialP.txReparti) & DatiGlobali.ConvTF(DatiGlobali.serialP.txModificatori) & DatiGlobali.ConvTF(DatiGlobali.serialP.txPagamenti) & DatiGlobali.ConvTF(DatiGlobali.serialP.txIva) & txArticoli & DatiGlobali.ConvTF(DatiGlobali.serialP.txOpzioni) & DatiGlobali.ConvTF(DatiGlobali.serialP.txAutorizzazioni) & DatiGlobali.ConvTF(DatiGlobali.serialP.txClienti) & DatiGlobali.ConvTF(DatiGlobali.serialP.txRagioneSociale) & DatiGlobali.ConvTF(DatiGlobali.serialP.txMesPub) & DatiGlobali.ConvTF(DatiGlobali.serialP.txTastiera) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCassieri) & DatiGlobali.ConvTF(DatiGlobali.serialP.txFattura) & DatiGlobali.ConvTF(DatiGlobali.serialP.txVarie)
             End If
             If DatiGlobali.revApp >= 117 And DatiGlobali.ModelloSelezionato.Modello = 3 Then
-                myTransmission = myTransmission & DatiGlobali.ConvTF(DatiGlobali.serialP.txIntestazione.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCortesia.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txReparti.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txModificatori.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txPagamenti.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txIva.ToString()) & txArticoli & DatiGlobali.ConvTF(DatiGlobali.serialP.txOpzioni.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txAutorizzazioni.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txClienti.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txRagioneSociale.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txMesPub.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txTastiera.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCassieri.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txFattura.ToString()) & DatiGlobali.ConvTF(DatiGlobali.serialP.txVarie.ToString())
+                comando = comando & DatiGlobali.ConvTF(DatiGlobali.serialP.txIntestazione) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCortesia) & DatiGlobali.ConvTF(DatiGlobali.serialP.txReparti) & DatiGlobali.ConvTF(DatiGlobali.serialP.txModificatori) & DatiGlobali.ConvTF(DatiGlobali.serialP.txPagamenti) & DatiGlobali.ConvTF(DatiGlobali.serialP.txIva) & txArticoli & DatiGlobali.ConvTF(DatiGlobali.serialP.txOpzioni) & DatiGlobali.ConvTF(DatiGlobali.serialP.txAutorizzazioni) & DatiGlobali.ConvTF(DatiGlobali.serialP.txClienti) & DatiGlobali.ConvTF(DatiGlobali.serialP.txRagioneSociale) & DatiGlobali.ConvTF(DatiGlobali.serialP.txMesPub) & DatiGlobali.ConvTF(DatiGlobali.serialP.txTastiera) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCassieri) & DatiGlobali.ConvTF(DatiGlobali.serialP.txFattura) & DatiGlobali.ConvTF(DatiGlobali.serialP.txVarie)
             End If
         End If
 
-        If DatiGlobali.com.Trasmetti(myTransmission) Then
+        If DatiGlobali.com.Trasmetti(comando) Then
             If DatiGlobali.com.RiceviCfg() Then
                 '***************************************************************************************
                 progressBar1.Value = 0

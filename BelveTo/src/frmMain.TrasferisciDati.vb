@@ -6,13 +6,12 @@ Partial Public Class frmMain
     ''' firmware checks at the top must run first, because they clear flags the later sections read.
     ''' </summary>
     Private Sub TrasferisciDati()
-        Dim e As Boolean
         Dim i, MaxRcd As Short
-        Dim stringa As String
+        Dim codice As String
         'carica le opzioni nell'array
         Call CaricaArrayOpzioniGenerali()
         'conteggio delle linee da trimettere.....
-        numMesRx = 0
+        numMessaggi = 0
         ' Firmware gates per model. Each model keeps its version number at a different offset
         ' inside revSW, so the Substring start and length differ per block. Val reads the leading
         ' digits, so "109" gives 109. Substring throws if revSW is shorter than start plus length,
@@ -59,7 +58,7 @@ Partial Public Class frmMain
             ' The auto-reset record carries the enabled flag, the mode, the hour and the minute,
             ' in that order.
             buffTX = TxCmd("VR") : buffTX = buffTX + "1;" + CaricaOpzione(cfg.azzeramentoAutomatico.abilitato) + ";" + CStr(cfg.azzeramentoAutomatico.modalità) + ";" + CStr(cfg.azzeramentoAutomatico.ore) + ";" + CStr(cfg.azzeramentoAutomatico.minuti) + ";"
-            e = com.Trasmetti(buffTX)
+            com.Trasmetti(buffTX)
             lblUltimoRecord.Text = "Trasmissione:  Varie: 1"
             ' Lets the form repaint the label between records during the long send.
             Application.DoEvents()
@@ -68,7 +67,7 @@ Partial Public Class frmMain
             If ModelloSelezionato.Modello = 4 Then
                 buffTX = buffTX + ";" + CStr(cfg.spegnimentoAutomatico.illuminazione) + ";" + CStr(cfg.spegnimentoAutomatico.tempo_ill) + ";"
             End If
-            e = com.Trasmetti(buffTX)
+            com.Trasmetti(buffTX)
             lblUltimoRecord.Text = "Trasmissione:  Varie: 2"
             Application.DoEvents()
             ' Models 4 and 5 use only FR record 1, and it is sent here as part of the Varie block.
@@ -77,7 +76,7 @@ Partial Public Class frmMain
                 ' The invoice number goes out as one less than cfg.fattura.numero, so 15 is sent
                 ' as 14.
                 buffTX = TxCmd("FR") : buffTX = buffTX + "1;" + cfg.tipoStampanteEsterna + ";" + CStr(cfg.fattura.numero - 1) + ";" + CStr(cfg.fattura.numAlfa) + ";"
-                e = com.Trasmetti(buffTX)
+                com.Trasmetti(buffTX)
                 lblUltimoRecord.Text = "Trasmissione:  Fattura: 1"
                 Application.DoEvents()
             End If
@@ -87,7 +86,7 @@ Partial Public Class frmMain
         '*************************
         If serialP.txFattura Then
             buffTX = TxCmd("FR") : buffTX = buffTX + "1;" + cfg.tipoStampanteEsterna + ";" + CStr(cfg.fattura.numero - 1) + ";" + CStr(cfg.fattura.numAlfa) + ";"
-            e = com.Trasmetti(buffTX)
+            com.Trasmetti(buffTX)
             lblUltimoRecord.Text = "Trasmissione:  Fattura: 1"
             Application.DoEvents()
             ' Models 4 and 5 only take FR record 1, so records 2 and 3 are sent only to other
@@ -95,12 +94,12 @@ Partial Public Class frmMain
             If Not ModelloSelezionato.Modello = 4 And Not ModelloSelezionato.Modello = 5 Then
                 buffTX = TxCmd("FR") : buffTX = buffTX + "2;" + CaricaOpzione(cfg.fattura.stampaIntestazione) + ";" + CaricaOpzione(cfg.fattura.doppiaCopia) + ";" + CaricaOpzione(cfg.fattura.richiestaFruitore) + ";"
                 buffTX = buffTX + CStr(cfg.fattura.iniHeader) + ";" + CStr(cfg.fattura.iniCliente) + ";" + CStr(cfg.fattura.iniData) + ";" + CStr(cfg.fattura.iniItem) + ";" + CStr(cfg.fattura.fineItem) + ";" + CStr(cfg.fattura.iniDetIva) + ";"
-                e = com.Trasmetti(buffTX)
+                com.Trasmetti(buffTX)
                 lblUltimoRecord.Text = "Trasmissione:  Fattura: 2"
                 Application.DoEvents()
                 buffTX = TxCmd("FR") : buffTX = buffTX + "3;" + CaricaOpzione(cfg.ricevuta.stampaIntestazione) + ";" + CaricaOpzione(cfg.ricevuta.doppiaCopia) + ";" + CStr(cfg.ricevuta.iniHeader)
                 buffTX = buffTX + ";" + CStr(cfg.ricevuta.iniItem) + ";" + CStr(cfg.ricevuta.fineItem) + ";" + CStr(cfg.ricevuta.iniDetIva) + ";"
-                e = com.Trasmetti(buffTX)
+                com.Trasmetti(buffTX)
                 lblUltimoRecord.Text = "Trasmissione:  Fattura: 3"
                 Application.DoEvents()
             End If
@@ -120,8 +119,8 @@ Partial Public Class frmMain
                     ' A failed send leaves the whole routine at once. The later sections, the
                     ' final message and com.FineLD are then skipped.
                     If com.Trasmetti(buffTX) = False Then Exit Sub
-                    numMesRx = numMesRx + 1
-                    ProgressBar1.Value = numMesRx
+                    numMessaggi = numMessaggi + 1
+                    progressBar1.Value = numMessaggi
                     lblUltimoRecord.Text = ("Trasmissione:  Linea intestazione: " + i.ToString + "  " + cfg.Intestazione(i - 1).Descrizione.PadRight(ModelloSelezionato.QuantiCharHeader))
                     Application.DoEvents()
                 Next
@@ -143,18 +142,18 @@ Partial Public Class frmMain
                             ' number and the mode.
                             buffTX = buffTX + cfg.Cortesia(i - 1).Messaggio.PadRight(ModelloSelezionato.QuantiCharHeader) + ";" + i.ToString + ";" + cfg.Cortesia(i - 1).Modalita + ";"
                             If com.Trasmetti(buffTX) = False Then Exit Sub
-                            numMesRx = numMesRx + 1
+                            numMessaggi = numMessaggi + 1
                             lblUltimoRecord.Text = ("Trasmissione:  Messaggio di cortesia - " + cfg.Cortesia(i - 1).Messaggio)
                         Next
                     Else
                         buffTX = TxCmd("TR") : buffTX = buffTX + cfg.Cortesia(0).Messaggio.PadRight(ModelloSelezionato.QuantiCharHeader) + ";"
                         If com.Trasmetti(buffTX) = False Then Exit Sub
-                        numMesRx = numMesRx + 1
+                        numMessaggi = numMessaggi + 1
                         lblUltimoRecord.Text = ("Trasmissione:  Messaggio di cortesia - " + cfg.Cortesia(0).Messaggio)
                     End If
                 End If
                 ' The bar is updated once after all courtesy lines rather than per line.
-                ProgressBar1.Value = numMesRx
+                progressBar1.Value = numMessaggi
             Catch : End Try
             ' Reads arrayOpzioniGenerali, which CaricaArrayOpzioniGenerali fills at the start.
             ' That call must stay before this section. Option 12 always goes with the courtesy
@@ -173,7 +172,7 @@ Partial Public Class frmMain
         If serialP.txReparti Then
             Try
                 ' maxRecord(2) sets how many department slots this model has. Empty slots are not
-                ' sent, and numMesRx counts only records actually transmitted.
+                ' sent, and numMessaggi counts only records actually transmitted.
                 For i = 1 To ModelloSelezionato.maxRecord(2)
                     If cfg.Reparti(i - 1) IsNot Nothing Then
                         buffTX = TxCmd("RP")
@@ -200,11 +199,11 @@ Partial Public Class frmMain
                             buffTX = buffTX + CaricaOpzione(cfg.Reparti(i - 1).DoppiaAltezza) + ";" + CaricaOpzione(cfg.Reparti(i - 1).DoppiaAltezza) + ";"
                         End If
                         If com.Trasmetti(buffTX) = False Then Exit Sub
-                        numMesRx = numMesRx + 1
+                        numMessaggi = numMessaggi + 1
                     End If
-                    ' numMesRx is the bar value, so Maximum must be at least the number of records
+                    ' numMessaggi is the bar value, so Maximum must be at least the number of records
                     ' sent.
-                    ProgressBar1.Value = numMesRx  ' la progress bar sarà messa a 100% 
+                    progressBar1.Value = numMessaggi  ' la progress bar sarà messa a 100% 
                     lblUltimoRecord.Text = ("Trasmissione:  Reparto n: " + i.ToString + "  " + cfg.Reparti(i - 1)?.Descrizione.PadRight(24))
                     Application.DoEvents()
                 Next
@@ -223,9 +222,9 @@ Partial Public Class frmMain
                         buffTX = buffTX + i.ToString + ";" + cfg.Modificatori(i - 1).Descrizione.PadRight(16) + ";" + CaricaOpzione(cfg.Modificatori(i - 1).Autorizzazione) + ";"
                         buffTX = buffTX + PulisciCampo(cfg.Modificatori(i - 1).Valore) + ";" + PulisciCampo(cfg.Modificatori(i - 1).Max) + ";"
                         If com.Trasmetti(buffTX) = False Then Exit Sub
-                        numMesRx = numMesRx + 1
+                        numMessaggi = numMessaggi + 1
                     End If
-                    ProgressBar1.Value = numMesRx  ' la progress bar sarà messa a 100% 
+                    progressBar1.Value = numMessaggi  ' la progress bar sarà messa a 100% 
                     ' A failure while building the label does not stop the modifier loop.
                     Try
                         lblUltimoRecord.Text = ("Trasmissione:  Modificatore n: " + i.ToString + "  " + cfg.Modificatori(i - 1).Descrizione)
@@ -245,9 +244,9 @@ Partial Public Class frmMain
                         buffTX = TxCmd("CS")
                         buffTX = buffTX + i.ToString + ";" + cfg.Cassieri(i - 1).Descrizione.PadRight(16) + ";" + CaricaOpzione(cfg.Cassieri(i - 1).Abilitato) + ";" + cfg.Cassieri(i - 1).Codice + ";"
                         If com.Trasmetti(buffTX) = False Then Exit Sub
-                        numMesRx = numMesRx + 1
+                        numMessaggi = numMessaggi + 1
                     End If
-                    ProgressBar1.Value = numMesRx  ' la progress bar sarà messa a 100% 
+                    progressBar1.Value = numMessaggi  ' la progress bar sarà messa a 100% 
                     lblUltimoRecord.Text = ("Trasmissione:  Cassiere n: " + i.ToString + "  " + cfg.Cassieri(i - 1)?.Descrizione)
                 Next
             Catch
@@ -268,9 +267,9 @@ Partial Public Class frmMain
                         buffTX = buffTX + CStr(cfg.Pagamenti(i - 1).QualeResto) + ";" + CaricaOpzione(cfg.Pagamenti(i - 1).Credito) + ";" + CaricaOpzione(cfg.Pagamenti(i - 1).DivietoResto) + ";"
                         buffTX = buffTX + CaricaOpzione(cfg.Pagamenti(i - 1).BuoniMensa) + ";" + cfg.Pagamenti(i - 1).DescrBuoniMensa.PadRight(22) + ";"
                         If com.Trasmetti(buffTX) = False Then Exit Sub
-                        numMesRx = numMesRx + 1
+                        numMessaggi = numMessaggi + 1
                     End If
-                    ProgressBar1.Value = numMesRx  ' la progress bar sarà messa a 100% 
+                    progressBar1.Value = numMessaggi  ' la progress bar sarà messa a 100% 
                     lblUltimoRecord.Text = ("Trasmissione:  Pagamento n: " + i.ToString + "  " + cfg.Pagamenti(i - 1)?.Descrizione)
                     Application.DoEvents()
                 Next
@@ -306,8 +305,8 @@ Partial Public Class frmMain
                             ' position. The two can differ when entries are missing.
                             buffTX = buffTX + cfg.OpzioniGenerali(i - 1).Indice.ToString + ";" + CaricaOpzione(cfg.OpzioniGenerali(i - 1).Valore) + ";"
                             If com.Trasmetti(buffTX) = False Then Exit Sub
-                            numMesRx = numMesRx + 1
-                            ProgressBar1.Value = numMesRx  ' la progress bar sarà messa a 100% 
+                            numMessaggi = numMessaggi + 1
+                            progressBar1.Value = numMessaggi  ' la progress bar sarà messa a 100% 
                             lblUltimoRecord.Text = ("Trasmissione:  Opzione n: " + i.ToString)
                             Application.DoEvents()
                         End If
@@ -328,9 +327,9 @@ Partial Public Class frmMain
                         buffTX = TxCmd("AU")
                         buffTX = buffTX + i.ToString + ";" + CaricaOpzione(cfg.Autorizzazioni(i - 1).Abilitato) + ";" + cfg.Autorizzazioni(i - 1).Codice + ";"
                         If com.Trasmetti(buffTX) = False Then Exit Sub
-                        numMesRx = numMesRx + 1
+                        numMessaggi = numMessaggi + 1
                     End If
-                    ProgressBar1.Value = numMesRx  ' la progress bar sarà messa a 100% 
+                    progressBar1.Value = numMessaggi  ' la progress bar sarà messa a 100% 
                     lblUltimoRecord.Text = ("Trasmissione:  Autorizzazione n: " + i.ToString)
                     Application.DoEvents()
                 Next
@@ -345,11 +344,10 @@ Partial Public Class frmMain
                 For i = 1 To 6
                     If cfg.Iva(i - 1) IsNot Nothing Then
                         buffTX = TxCmd("IV") : buffTX = buffTX + i.ToString + ";" + cfg.Iva(i - 1).Descrizione.PadRight(24) + ";" + PulisciCampo(cfg.Iva(i - 1).Valore) + ";"
-                        e = com.Trasmetti(buffTX)
-                        If e = False Then Exit Sub
-                        numMesRx = numMesRx + 1
+                        If com.Trasmetti(buffTX) = False Then Exit Sub
+                        numMessaggi = numMessaggi + 1
                     End If
-                    ProgressBar1.Value = numMesRx  ' la progress bar sarà messa a 100% 
+                    progressBar1.Value = numMessaggi  ' la progress bar sarà messa a 100% 
                     lblUltimoRecord.Text = ("Trasmissione:  Aliquota Iva n: " + i.ToString + "  " + cfg.Iva(i - 1)?.Descrizione)
                 Next
 
@@ -371,9 +369,9 @@ Partial Public Class frmMain
                             buffTX = buffTX + i.ToString + ";" + cfg.MesPub(i - 1).Codice.PadRight(16) + ";"
                         End If
                         If com.Trasmetti(buffTX) = False Then Exit Sub
-                        numMesRx = numMesRx + 1
+                        numMessaggi = numMessaggi + 1
                     End If
-                    ProgressBar1.Value = numMesRx  ' la progress bar sarà messa a 100% 
+                    progressBar1.Value = numMessaggi  ' la progress bar sarà messa a 100% 
                     lblUltimoRecord.Text = ("Trasmissione:  Messaggio Pubblicitario n: " + i.ToString + "  " + cfg.MesPub(i - 1)?.Codice)
                     Application.DoEvents()
                 Next
@@ -396,9 +394,9 @@ Partial Public Class frmMain
                     If cfg.Tastiera(i - 1) IsNot Nothing Then
                         buffTX = TxCmd("KB") : buffTX = buffTX + i.ToString + ";" + cfg.Tastiera(i - 1).Tasto + ";"
                         If com.Trasmetti(buffTX) = False Then Exit Sub
-                        numMesRx = numMesRx + 1
+                        numMessaggi = numMessaggi + 1
                     End If
-                    ProgressBar1.Value = numMesRx  ' la progress bar sarà messa a 100% 
+                    progressBar1.Value = numMessaggi  ' la progress bar sarà messa a 100% 
                     lblUltimoRecord.Text = ("Trasmissione:  Tasto n: " + i.ToString + "  " + cfg.Tastiera(i - 1).Tasto)
                     Application.DoEvents()
 
@@ -416,9 +414,9 @@ Partial Public Class frmMain
                     If cfg.Tastiera24(i - 1) IsNot Nothing Then
                         buffTX = TxCmd("K2") : buffTX = buffTX + i.ToString + ";" + cfg.Tastiera24(i - 1).Tasto + ";"
                         If com.Trasmetti(buffTX) = False Then Exit Sub
-                        numMesRx = numMesRx + 1
+                        numMessaggi = numMessaggi + 1
                     End If
-                    ProgressBar1.Value = numMesRx  ' la progress bar sarà messa a 100% 
+                    progressBar1.Value = numMessaggi  ' la progress bar sarà messa a 100% 
                     lblUltimoRecord.Text = ("Trasmissione:  Tasto n: " + i.ToString + "  " + cfg.Tastiera24(i - 1).Tasto)
                 Next
             Catch
@@ -434,9 +432,9 @@ Partial Public Class frmMain
                     If cfg.Tastiera60(i - 1) IsNot Nothing Then
                         buffTX = TxCmd("K6") : buffTX = buffTX + i.ToString + ";" + cfg.Tastiera60(i - 1).Tasto + ";"
                         If com.Trasmetti(buffTX) = False Then Exit Sub
-                        numMesRx = numMesRx + 1
+                        numMessaggi = numMessaggi + 1
                     End If
-                    ProgressBar1.Value = numMesRx  ' la progress bar sarà messa a 100% 
+                    progressBar1.Value = numMessaggi  ' la progress bar sarà messa a 100% 
                     Application.DoEvents()
                     lblUltimoRecord.Text = ("Trasmissione:  Tasto n: " + i.ToString + "  " + cfg.Tastiera60(i - 1).Tasto)
                 Next
@@ -456,32 +454,32 @@ Partial Public Class frmMain
                         buffTX = TxCmd("PL") : buffTX = buffTX + i.ToString + ";" + cfg.Articoli(i - 1).Descrizione.PadRight(16) + ";" + CStr(cfg.Articoli(i - 1).Reparto) + ";" + PulisciCampo(cfg.Articoli(i - 1).Prezzo) + ";"
                         ' A missing Codice gives an empty field rather than 13 spaces.
                         If cfg.Articoli(i - 1).Codice IsNot Nothing Then
-                            stringa = cfg.Articoli(i - 1).Codice.PadRight(13)
+                            codice = cfg.Articoli(i - 1).Codice.PadRight(13)
                         Else
-                            stringa = ""
+                            codice = ""
                         End If
                         ' The code field is sent to model 1 only from revApp 190 and to model 3
                         ' only from 116. Every other model always receives it, empty when Codice
                         ' is Nothing.
                         If ModelloSelezionato.Modello = 1 Or ModelloSelezionato.Modello = 3 Then
                             If revApp >= 190 And ModelloSelezionato.Modello = 1 Then
-                                buffTX = buffTX + stringa + ";"
+                                buffTX = buffTX + codice + ";"
                             ElseIf revApp >= 116 And ModelloSelezionato.Modello = 3 Then
-                                buffTX = buffTX + stringa + ";"
+                                buffTX = buffTX + codice + ";"
                             End If
                         Else
-                            buffTX = buffTX + stringa + ";" '  ARTICOLO1;
+                            buffTX = buffTX + codice + ";" '  ARTICOLO1;
                         End If
                         If ModelloSelezionato.DoppioPrezzo Then
                             buffTX = buffTX + PulisciCampo(cfg.Articoli(i - 1).Prezzo2) + ";" '  ARTICOLO2;
                         End If
                         If com.Trasmetti(buffTX) = False Then Exit Sub
-                        numMesRx = numMesRx + 1
+                        numMessaggi = numMessaggi + 1
                     End If
                     ' ProgressBar.Value throws if the count exceeds Maximum. Wrapping it here
                     ' keeps the item loop going.
                     Try
-                        ProgressBar1.Value = numMesRx  ' la progress bar sarà messa a 100% 
+                        progressBar1.Value = numMessaggi  ' la progress bar sarà messa a 100% 
                     Catch
                     End Try
                     lblUltimoRecord.Text = ("Trasmissione:  Articolo n: " + i.ToString + "  " + cfg.Articoli(i - 1)?.Descrizione)
@@ -503,7 +501,7 @@ Partial Public Class frmMain
                     ' through unchanged.
                     buffTX = buffTX + i.ToString + ";" + cfg.Clienti(i - 1).Descrizione.PadRight(16) + ";" + PulisciCampo(cfg.Clienti(i - 1).Max) + ";" + cfg.Clienti(i - 1).PIva.PadRight(11) + ";" + cfg.Clienti(i - 1).CF.PadRight(16) + ";"
                     If com.Trasmetti(buffTX) = False Then Exit Sub
-                    numMesRx = numMesRx + 1
+                    numMessaggi = numMessaggi + 1
                     lblUltimoRecord.Text = "Trasmissione:  Cliente n: " + i.ToString + "  " + cfg.Clienti(i - 1).Descrizione
                 End If
                 '** stampa ragione sociale
@@ -520,16 +518,16 @@ Partial Public Class frmMain
             Try
                 ' Same guard as for items, so the customer loop keeps running whatever the count
                 ' is.
-                ProgressBar1.Value = numMesRx
+                progressBar1.Value = numMessaggi
             Catch : End Try
             Application.DoEvents()
         Next
-        ' Forces the bar to full whatever numMesRx reached, since skipped records are never
+        ' Forces the bar to full whatever numMessaggi reached, since skipped records are never
         ' counted.
-        ProgressBar1.Value = ProgressBar1.Maximum
+        progressBar1.Value = progressBar1.Maximum
         MsgBox("Fine Trasmissione..... ")
         lblUltimoRecord.Text = ""
-        ProgressBar1.Value = 0
+        progressBar1.Value = 0
         ' Reached only when every section has run. Every Exit Sub above returns without this call.
         com.FineLD()
     End Sub

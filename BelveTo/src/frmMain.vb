@@ -54,7 +54,7 @@ Partial Public Class frmMain
     ''' limit.
     ''' </summary>
     Public tasti60(60) As TipoTasto
-    Dim numMesRx As Integer ' numero messaggi ricevuti
+    Dim numMessaggi As Integer ' numero messaggi trasmessi, valore della barra di progresso
     Dim ErroreConfigurazione As Boolean
 
     '=================================  Gestione Form Principale =====================================
