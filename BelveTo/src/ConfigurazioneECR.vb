@@ -229,24 +229,24 @@ Public Class ConfigurazioneECR
   ''' <summary>
   ''' Array slots start as Nothing and must be created before use.
   ''' </summary>
-  Public Intestazione(7) As Intestazione
-  Public Reparti(39) As Reparto
-  Public Modificatori(12) As Modificatori
-  Public Pagamenti(7) As Pagamenti
-  Public Autorizzazioni(9) As Autorizzazioni
-  Public OpzioniGenerali(39) As OpzioniGenerali
-  Public Iva(5) As Iva
-  Public Cortesia(3) As Cortesia
-  Public MesPub(15) As MesPub
+  Public Intestazione(MAX_LINEE_INTESTAZIONE - 1) As Intestazione
+  Public Reparti(MAX_REPARTI - 1) As Reparto
+  Public Modificatori(MAX_MODIFICATORI - 1) As Modificatori
+  Public Pagamenti(MAX_PAGAMENTI - 1) As Pagamenti
+  Public Autorizzazioni(MAX_AUTORIZZAZIONI - 1) As Autorizzazioni
+  Public OpzioniGenerali(MAX_OPZIONI - 1) As OpzioniGenerali
+  Public Iva(MAX_IVE - 1) As Iva
+  Public Cortesia(MAX_CORTESIA - 1) As Cortesia
+  Public MesPub(MAX_MESPUB - 1) As MesPub
   Public MesPubOre(4) As Short
-  Public Tastiera(55) As Tastiera
-  Public Articoli(129) As Articoli
-  Public Clienti(49) As Clienti
+  Public Tastiera(MAX_TASTI - 1) As Tastiera
+  Public Articoli(MAX_ARTICOLI - 1) As Articoli
+  Public Clienti(MAX_CLIENTI - 1) As Clienti
   ''' <summary>
   ''' Only slots 0 to 12 are filled, one per name below. Slot 13 stays Nothing.
   ''' </summary>
   Public TabDati(13) As TabDati
-  Public Cassieri(15) As Cassieri
+  Public Cassieri(MAX_CASSIERI - 1) As Cassieri
   Public Tastiera24(23) As Tastiera
   Public Tastiera60(59) As Tastiera
   Public tipoStampanteEsterna As String

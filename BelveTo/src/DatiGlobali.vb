@@ -339,9 +339,7 @@ Friend Module DatiGlobali
 
     Public Sub InitListeTasti(ByVal lstReparti As Object, ByVal lstModificatori As Object, ByVal lstPagamenti As Object, ByVal lstTerminatori As Object)
         Dim i As Short
-        ' Indices 2, 3 and 4 have the same values as FILE_REPARTI, FILE_MODIFICATORI and
-        ' FILE_PAGAMENTI.
-        For i = 0 To ModelloSelezionato.maxRecord(2) - 1
+        For i = 0 To ModelloSelezionato.maxRecord(FILE_REPARTI) - 1
             ' Empty slots still get a default label so that list position keeps matching record
             ' position.
             If cfg.Reparti(i) Is Nothing Then
@@ -351,18 +349,18 @@ Friend Module DatiGlobali
             End If
         Next
 
-        For i = 0 To ModelloSelezionato.maxRecord(3) - 1
+        For i = 0 To ModelloSelezionato.maxRecord(FILE_MODIFICATORI) - 1
             If cfg.Modificatori(i) Is Nothing Then
                 lstModificatori.Items.Add("MOD. " & (i + 1).ToString)
             Else
                 lstModificatori.Items.Add(cfg.Modificatori(i).Descrizione)
             End If
         Next
-        ' Added after the maxRecord(3) modifiers, so its index is maxRecord(3). Modificatori_Click
-        ' turns that index into code 98.
+        ' Added after the maxRecord(FILE_MODIFICATORI) modifiers, so its index is
+        ' maxRecord(FILE_MODIFICATORI). Modificatori_Click turns that index into code 98.
         lstModificatori.Items.Add("ANN.SCONTR")
 
-        For i = 0 To ModelloSelezionato.maxRecord(4) - 1
+        For i = 0 To ModelloSelezionato.maxRecord(FILE_PAGAMENTI) - 1
             If cfg.Pagamenti(i) Is Nothing Then
                 lstPagamenti.Items.Add("TEN. " & (i + 1).ToString)
             Else
@@ -419,7 +417,7 @@ Friend Module DatiGlobali
                 TextBox1.Text = ""
             End If
             primoTasto = False
-            If lstModificatori.SelectedIndex >= ModelloSelezionato.maxRecord(3) Then
+            If lstModificatori.SelectedIndex >= ModelloSelezionato.maxRecord(FILE_MODIFICATORI) Then
                 TextBox1.Text = TextBox1.Text + "[98-MOD]"
             Else
                 TextBox1.Text = TextBox1.Text + "[" + lstModificatori.SelectedIndex.ToString + "-MOD]"

@@ -57,7 +57,7 @@ Public Class Progetto
       NewDisegno2 = False
       Sequenza720 = False
       Matricola = ""
-      Tastiera = 1
+      Tastiera = DatiModelli.KEY_5x8
       ArticoliEspansi = False
       Cassieri = False
       ' This goes through the property, but setting False never clears ArticoliEspansi.
@@ -114,7 +114,7 @@ Public Class Progetto
             OpzioniTrasferimento = True
             Matricola = "CT"
             ' The default is 1. Models with Tastiera 2 keep all special key names in file 800.
-            Tastiera = 2 ' I nomi tasimo speciali li mettiamo in memoria tutti nel file 800
+            Tastiera = DatiModelli.KEY_7x8 ' I nomi tasimo speciali li mettiamo in memoria tutti nel file 800
             ' SEVEN-T reuses this same table.
             maxRecord = maxRecordZero7TT
             Cassieri = True
@@ -145,7 +145,7 @@ Public Class Progetto
             ConfigurazioneTastiera = True
             Modello = DatiModelli.ONE_SX ' Per la procedura di download
             Matricola = "EP"
-            Tastiera = 2 ' I nomi tasimo speciali li mettiamo in memoria tutti nel file 800
+            Tastiera = DatiModelli.KEY_7x8 ' I nomi tasimo speciali li mettiamo in memoria tutti nel file 800
             NewDisegno2 = True
             OpzioniTrasferimento = True
             Sequenza720 = True
@@ -162,7 +162,7 @@ Public Class Progetto
             OpzioniTrasferimento = True
             Modello = DatiModelli.SEVEN_T ' Per la procedura di download
             Matricola = "CT"
-            Tastiera = 2 ' I nomi tasimo speciali li mettiamo in memoria tutti nel file 800
+            Tastiera = DatiModelli.KEY_7x8 ' I nomi tasimo speciali li mettiamo in memoria tutti nel file 800
             maxRecord = maxRecordZero7TT
             Cassieri = True
             Grafica = True
@@ -206,7 +206,7 @@ Public Class Progetto
             Matricola = "SF"
             ' SF is the only model with Tastiera 3, spreading the key names over file 800 and the
             ' files after it.
-            Tastiera = 3 ' I nomi tasimo speciali li mettiamo in memoria nei file 800 e sucessivi
+            Tastiera = DatiModelli.KEY_8x5 ' I nomi tasimo speciali li mettiamo in memoria nei file 800 e sucessivi
             NewDisegno2 = True    ' Vecchio Editor finestrella
             Sequenza720 = True
             maxRecord = maxRecordSF

@@ -112,9 +112,9 @@ Public Class Scanner
         End Try
 
         Do While codiceBarreLetto = ""
-            fine = buffer.IndexOf(Chr(13))
+            fine = buffer.IndexOf(CR)
             If fine < 0 Then Exit Do
-            codice = buffer.Substring(0, fine).Replace(Chr(10), "").Trim()
+            codice = buffer.Substring(0, fine).Replace(LF, "").Trim()
             buffer = buffer.Substring(fine + 1)
             If codice <> "" Then codiceBarreLetto = codice
         Loop

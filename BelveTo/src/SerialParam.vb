@@ -69,7 +69,7 @@ Public Class SerialParam
     ''' </summary>
     Public SerialPort As String
     Public Baudrate As String
-    Public Protocollo As Short = 2
+    Public Protocollo As Short = PROT_XON_XOFF
     Public RitardoTx As Boolean = False
 
     Public ScannerAbilitato As Boolean = False

@@ -154,7 +154,7 @@ Public Class comSeriale
         msgRicevuto = False
 
         Try
-            serialPort.Write(Chr(2) + buffer + Chr(4))
+            serialPort.Write(STX + buffer + EOT)
         Catch
             ' Disabling the timeout makes the wait loop below end at once, and the call returns
             ' False.
@@ -264,30 +264,30 @@ Public Class comSeriale
 
         ' Se trova il carattere di EOT elimina i caratteri di controllo dalla stringa
         ' e segnala la ricezione della linea
-        If dataReceived.Contains(Chr(4)) Then
+        If dataReceived.Contains(EOT) Then
             tmrLettura.Enabled = False
             msgRicevuto = True
 
             If TrasmissioneInterrotta = False Then
                 Try
-                    serialPort.Write(Chr(6))
+                    serialPort.Write(ACK)
                 Catch
                     tmrLettura.Enabled = False
                     MsgBox("error")
                 End Try
             End If
 
-            If dataReceived.EndsWith(Chr(4)) Then
+            If dataReceived.EndsWith(EOT) Then
                 dataReceived = dataReceived.Remove(dataReceived.Length - 1, 1)
             End If
 
-            If dataReceived.StartsWith(Chr(2)) Then
+            If dataReceived.StartsWith(STX) Then
                 dataReceived = dataReceived.Remove(0, 1)
             End If
         End If
 
         ' Se arriva l'ACK segnala la trasmissione effettuata
-        If dataReceived.StartsWith(Chr(6)) Then
+        If dataReceived.StartsWith(ACK) Then
             dataReceived = dataReceived.Remove(0, 1)
             ackRicevuto = True
             tmrLettura.Enabled = False

@@ -1,7 +1,7 @@
 Public Class frmAbilitaFunzioni
 
     Private Sub frmAbilitaFunzioni_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        If DatiGlobali.ModelloSelezionato.Modello = 4 Or DatiGlobali.ModelloSelezionato.Modello = 9 Or DatiGlobali.ModelloSelezionato.Modello = 5 Then
+        If DatiGlobali.ModelloSelezionato.Modello = DatiModelli.SMARTY Or DatiGlobali.ModelloSelezionato.Modello = DatiModelli.ZERO Or DatiGlobali.ModelloSelezionato.Modello = DatiModelli.ONE_LE Then
             chkTrasfFattura.Visible = False
         End If
         If DatiGlobali.ModelloSelezionato.ConfigurazioneTastiera = True Then
@@ -13,9 +13,9 @@ Public Class frmAbilitaFunzioni
             chkTrasfMessaggioPubblicitario.Visible = True
         Else : chkTrasfMessaggioPubblicitario.Visible = False
         End If
-        ' The 24- and 60-key boxes appear only for model 7, which also gets the "40 tasti" label
+        ' The 24- and 60-key boxes appear only for SF, which also gets the "40 tasti" label
         ' below.
-        If DatiGlobali.ModelloSelezionato.Modello = 7 Then
+        If DatiGlobali.ModelloSelezionato.Modello = DatiModelli.SF Then
             chkTastiera24.Visible = True : chkTastiera60.Visible = True
 
         End If
@@ -23,16 +23,16 @@ Public Class frmAbilitaFunzioni
 
             chkTrasfCassieri.Visible = True
         End If
-        If DatiGlobali.ModelloSelezionato.Modello = 1 Or DatiGlobali.ModelloSelezionato.Modello = 2 Or DatiGlobali.ModelloSelezionato.Modello = 8 Then
+        If DatiGlobali.ModelloSelezionato.Modello = DatiModelli.ZERO7 Or DatiGlobali.ModelloSelezionato.Modello = DatiModelli.ZERO7_TT Or DatiGlobali.ModelloSelezionato.Modello = DatiModelli.SEVEN_T Then
             cmdTrasmetti.Image = My.Resources.zero7_img_Tx
             chkTrasfTastiera.Text = "Tastiera"
-        ElseIf DatiGlobali.ModelloSelezionato.Modello = 7 Then
+        ElseIf DatiGlobali.ModelloSelezionato.Modello = DatiModelli.SF Then
             cmdTrasmetti.Image = My.Resources.SF_Tx
             chkTrasfTastiera.Text = "Tastiera (40 tasti)"
         Else
             chkTrasfTastiera.Text = "Tastiera"
 
-            If DatiGlobali.ModelloSelezionato.Modello = 4 Then
+            If DatiGlobali.ModelloSelezionato.Modello = DatiModelli.SMARTY Then
                 cmdTrasmetti.Image = My.Resources.Smarty_Tx
             Else
                 cmdTrasmetti.Image = My.Resources.One_Tx

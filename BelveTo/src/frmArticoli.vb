@@ -7,9 +7,9 @@ Public Class frmArticoli
         RepartoBindingSource.DataSource = cfg.Reparti
         'aggiorna dgReparti
         Dim i As Short
-        ' The Num column has no bound property, so department numbers 1 to maxRecord(2) are
-        ' written here; the grid must already hold that many rows.
-        For i = 0 To ModelloSelezionato.maxRecord(2) - 1
+        ' The Num column has no bound property, so department numbers 1 to
+        ' maxRecord(FILE_REPARTI) are written here; the grid must already hold that many rows.
+        For i = 0 To ModelloSelezionato.maxRecord(FILE_REPARTI) - 1
             dgReparti(0, i).Value = (i + 1).ToString
         Next
     End Sub
@@ -31,9 +31,9 @@ Public Class frmArticoli
             dgArticoli(e.ColumnIndex, e.RowIndex).Value = st.ToUpper
         End If
         ' A department outside 1 to the model's maximum is reset to 1.
-        If e.ColumnIndex = 1 AndAlso (Val(dgArticoli(e.ColumnIndex, e.RowIndex).Value) > ModelloSelezionato.maxRecord(2) OrElse Val(dgArticoli(e.ColumnIndex, e.RowIndex).Value) < 1) Then
+        If e.ColumnIndex = 1 AndAlso (Val(dgArticoli(e.ColumnIndex, e.RowIndex).Value) > ModelloSelezionato.maxRecord(FILE_REPARTI) OrElse Val(dgArticoli(e.ColumnIndex, e.RowIndex).Value) < 1) Then
             MsgBox("Il Reparto di riferimento associabile deve essere un valore compreso tra 1 e " _
-                   & ModelloSelezionato.maxRecord(2).ToString & ".")
+                   & ModelloSelezionato.maxRecord(FILE_REPARTI).ToString & ".")
             dgArticoli(e.ColumnIndex, e.RowIndex).Value = 1S
         End If
         If e.ColumnIndex = 3 AndAlso Len(dgArticoli(e.ColumnIndex, e.RowIndex).Value) > 13 Then

@@ -95,7 +95,7 @@ Public Class frmArticoliEsp
             cmdInterrompi.Visible = True
 
             ' No item is sent unless the register accepts the opening command.
-            If com.Trasmetti("XP" & dataCript & "04") Then
+            If com.Trasmetti("XP" & dataCript & REV_BELVETO) Then
                 For Articolo = 1 To ModelloSelezionato.maxArticoliEsp
                     Application.DoEvents()
                     ProgressBar1.Value = Articolo
@@ -120,7 +120,7 @@ Public Class frmArticoliEsp
                                 ' AggiornaArticoli reads the same field order back, so change both
                                 ' together.
                                 buffTX = buffTX & Articolo.ToString & ";" _
-                                        & cfgArt.ArticoliEsp(Articolo - 1).Descrizione.PadRight(16) _
+                                        & cfgArt.ArticoliEsp(Articolo - 1).Descrizione.PadRight(LUNGH_DESCR) _
                                         & ";" & cfgArt.ArticoliEsp(Articolo - 1).Reparto _
                                         & ";" & PulisciCampo(cfgArt.ArticoliEsp(Articolo - 1).Prezzo) & ";"
                                 If cfgArt.ArticoliEsp(Articolo - 1).Codice Is Nothing Then
@@ -192,13 +192,13 @@ Public Class frmArticoliEsp
         Dim qry As String = ""
         ' Only one of the three radio buttons can be checked, so exactly one query is built.
         If chkRxTutto.Checked = True Then
-            qry = "XT" & dataCript & "04;" & CaricaOpzione(chkAzzera.Checked)
+            qry = "XT" & dataCript & REV_BELVETO & ";" & CaricaOpzione(chkAzzera.Checked)
         End If
         If chkRxMovimentati.Checked = True Then
-            qry = "XM" & dataCript & "04;" & CaricaOpzione(chkAzzera.Checked)
+            qry = "XM" & dataCript & REV_BELVETO & ";" & CaricaOpzione(chkAzzera.Checked)
         End If
         If chkRxConfig.Checked = True Then
-            qry = "XD" & dataCript & "04" & "0000001000000000"
+            qry = "XD" & dataCript & REV_BELVETO & "0000001000000000"
         End If
 
         If com.Trasmetti(qry) Then
@@ -452,8 +452,8 @@ Public Class frmArticoliEsp
 
             If e.ColumnIndex = 4 Then
                 ' A value outside 1 to the model's maximum is reset to 1.
-                If Val(dgArticoli.Item(e.ColumnIndex, e.RowIndex).Value) > ModelloSelezionato.maxRecord(2) OrElse Val(dgArticoli.Item(e.ColumnIndex, e.RowIndex).Value) < 1 Then
-                    MsgBox("Il Reparto di riferimento associabile deve essere un valore compreso tra 1 e " & ModelloSelezionato.maxRecord(2).ToString & ".")
+                If Val(dgArticoli.Item(e.ColumnIndex, e.RowIndex).Value) > ModelloSelezionato.maxRecord(FILE_REPARTI) OrElse Val(dgArticoli.Item(e.ColumnIndex, e.RowIndex).Value) < 1 Then
+                    MsgBox("Il Reparto di riferimento associabile deve essere un valore compreso tra 1 e " & ModelloSelezionato.maxRecord(FILE_REPARTI).ToString & ".")
                     dgArticoli.Item(e.ColumnIndex, e.RowIndex).Value = 1S
                 End If
             End If
@@ -614,7 +614,7 @@ Public Class frmArticoliEsp
                 Else
                     ' With InsPosition 1, the position moves forward to the first row with an
                     ' empty code and stops at the last slot.
-                    If scan.InsPosition = 1 Then
+                    If scan.InsPosition = inserimento.INSERISCI_PRIMO_LIBERO Then
                         Do While ArticoliEspBindingSource.Position <= ModelloSelezionato.maxArticoliEsp
                             If dgArticoli.Item(3, ArticoliEspBindingSource.Position).Value = "" Then
                                 Exit Do
@@ -637,10 +637,10 @@ Public Class frmArticoliEsp
                     dgArticoli.Refresh()
                     ' AfterPosition 0 moves one row forward, and AfterPosition 1 moves to the next
                     ' row with an empty code.
-                    If scan.AfterPosition = 0 Then
+                    If scan.AfterPosition = posizione.SPOSTA_SUCCESSIVO Then
                         ArticoliEspBindingSource.MoveNext()
                     End If
-                    If scan.AfterPosition = 1 Then
+                    If scan.AfterPosition = posizione.SPOSTA_PRIMO_LIBERO Then
                         Do While ArticoliEspBindingSource.Position <= ModelloSelezionato.maxArticoliEsp
                             If dgArticoli.Item(3, ArticoliEspBindingSource.Position).Value = "" Then
                                 Exit Do

@@ -9,15 +9,14 @@ Public Class frmCassieri
     Private Sub dgCassieri_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgCassieri.CellEndEdit
         ' Clicks on the column header raise this event with row index -1, so they are skipped.
         If e.RowIndex >= 0 Then
-            Dim appo As String
             Dim dato As String
             If e.ColumnIndex = 0 Then
                 dato = dgCassieri(e.ColumnIndex, e.RowIndex).Value & ""
                 ' Descriptions longer than 16 characters are cut to the first 16 and stored in
                 ' upper case, so a 20-character entry keeps its first 16.
-                If Len(dgCassieri(e.ColumnIndex, e.RowIndex).Value) > 16 Then
+                If Len(dgCassieri(e.ColumnIndex, e.RowIndex).Value) > LUNGH_DESCR Then
                     MsgBox("La descrizione del Reparto non può essere più lunga di 16 caratteri.")
-                    dato = dato.Substring(0, 16)
+                    dato = dato.Substring(0, LUNGH_DESCR)
                 End If
                 dgCassieri(e.ColumnIndex, e.RowIndex).Value = dato.ToUpper
             End If

@@ -14,9 +14,9 @@ Public Class frmClienti
                 Dim d As String
                 d = dgClienti(e.ColumnIndex, e.RowIndex).Value & ""
                 ' Descriptions longer than 16 characters are cut to 16 and then uppercased.
-                If Len(dgClienti(e.ColumnIndex, e.RowIndex).Value) > 16 Then
+                If Len(dgClienti(e.ColumnIndex, e.RowIndex).Value) > LUNGH_DESCR Then
                     MsgBox("La descrizione del Reparto non può essere più lunga di 16 caratteri.")
-                    d = d.Substring(0, 16)
+                    d = d.Substring(0, LUNGH_DESCR)
                 End If
                 dgClienti(e.ColumnIndex, e.RowIndex).Value = d.ToUpper
             End If

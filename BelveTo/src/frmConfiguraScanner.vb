@@ -43,20 +43,20 @@ Public Class frmConfiguraScanner
         End Try
         ' AfterPosition: 0 = next record, 1 = first free record, 2 = stay. Any other value leaves
         ' no button checked.
-        If sc.AfterPosition = 2 Then
+        If sc.AfterPosition = posizione.SPOSTA_POSIZIONE_CORRENTE Then
             rbRimanePosizioneCorrente.Checked = True
         End If
-        If sc.AfterPosition = 0 Then
+        If sc.AfterPosition = posizione.SPOSTA_SUCCESSIVO Then
             rbSpostaRecordSuccessivo.Checked = True
         End If
-        If sc.AfterPosition = 1 Then
+        If sc.AfterPosition = posizione.SPOSTA_PRIMO_LIBERO Then
             rbSpostaPrimoLibero.Checked = True
         End If
         ' InsPosition: 0 = current position, 1 = first free record.
-        If sc.InsPosition = 0 Then
+        If sc.InsPosition = inserimento.INSERISCI_POSIZIONE_CORRENTE Then
             rbLeggiPosizioneCorrente.Checked = True
         End If
-        If sc.InsPosition = 1 Then
+        If sc.InsPosition = inserimento.INSERISCI_PRIMO_LIBERO Then
             rbLeggiPrimoLibero.Checked = True
         End If
     End Sub
@@ -135,31 +135,31 @@ Public Class frmConfiguraScanner
 
     Private Sub rbRimanePosizioneCorrente_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbRimanePosizioneCorrente.CheckedChanged
         If rbRimanePosizioneCorrente.Checked = True Then
-            sc.AfterPosition = 2
+            sc.AfterPosition = posizione.SPOSTA_POSIZIONE_CORRENTE
         End If
     End Sub
 
     Private Sub rbSpostaRecordSuccessivo_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbSpostaRecordSuccessivo.CheckedChanged
         If rbSpostaRecordSuccessivo.Checked = True Then
-            sc.AfterPosition = 0
+            sc.AfterPosition = posizione.SPOSTA_SUCCESSIVO
         End If
     End Sub
 
     Private Sub rbSpostaPrimoLibero_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbSpostaPrimoLibero.CheckedChanged
         If rbSpostaPrimoLibero.Checked = True Then
-            sc.AfterPosition = 1
+            sc.AfterPosition = posizione.SPOSTA_PRIMO_LIBERO
         End If
     End Sub
 
     Private Sub rbLeggiPosizioneCorrente_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbLeggiPosizioneCorrente.CheckedChanged
         If rbLeggiPosizioneCorrente.Checked = True Then
-            sc.InsPosition = 0
+            sc.InsPosition = inserimento.INSERISCI_POSIZIONE_CORRENTE
         End If
     End Sub
 
     Private Sub rbLeggiPrimoLibero_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbLeggiPrimoLibero.CheckedChanged
         If rbLeggiPrimoLibero.Checked = True Then
-            sc.InsPosition = 1
+            sc.InsPosition = inserimento.INSERISCI_PRIMO_LIBERO
         End If
     End Sub
 End Class

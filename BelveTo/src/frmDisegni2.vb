@@ -25,8 +25,8 @@ Public Class frmDisegni2
             RidimensionaImmagine(fileDisegno)
             disegno.Load(fileDisegno)
             QualeDisegno = "0"
-            ' Model 7 takes a wider logo than the others.
-            If ModelloSelezionato.Modello = 7 Then
+            ' SF takes a wider logo than the others.
+            If ModelloSelezionato.Modello = DatiModelli.SF Then
                 Label1.Text = " 640 x 192 pixel"
             Else
                 Label1.Text = " 384 x 160 pixel"

@@ -23,8 +23,8 @@ Public Class frmFattura
         numRicFineItem.Value = cfg.ricevuta.fineItem
         numRicIniDetIva.Value = cfg.ricevuta.iniDetIva
 
-        ' Models 4 and 5 take only FR record 1 (TrasferisciDati).
-        If ModelloSelezionato.Modello = 4 Or ModelloSelezionato.Modello = 5 Then
+        ' SMARTY and ONE_LE take only FR record 1 (TrasferisciDati).
+        If ModelloSelezionato.Modello = DatiModelli.SMARTY Or ModelloSelezionato.Modello = DatiModelli.ONE_LE Then
             grpFattura.Visible = False
             grpRicevuta.Visible = False
         End If

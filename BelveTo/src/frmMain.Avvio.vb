@@ -27,7 +27,7 @@ Partial Public Class frmMain
             Directory.CreateDirectory(DatiGlobali.cartellaLavoro)
         End If
 
-        DatiGlobali.revApp = 183
+        DatiGlobali.revApp = REV_APP_RIFERIMENTO_ZERO7
 
         cmbBaudRate.Items.Add(9600)
         cmbBaudRate.Items.Add(19200)
@@ -77,7 +77,7 @@ Partial Public Class frmMain
 
         ' Protocollo 1 selects ProtSimT; any other value selects Xon/Xoff, and the two items are
         ' always set opposite.
-        If DatiGlobali.serialP.Protocollo = 1 Then
+        If DatiGlobali.serialP.Protocollo = PROT_SIMULAZIONE_TASTIERA Then
             ProtSimT.Checked = True
         Else
             ProtSimT.Checked = Not True
@@ -106,23 +106,23 @@ Partial Public Class frmMain
         TastieraToolStripMenuItem1.Visible = DatiGlobali.ModelloSelezionato.ConfigurazioneTastiera
 
         ' A model number without a match here leaves the previous picture in place.
-        If DatiGlobali.ModelloSelezionato.Modello = 7 Then imgModello.Image = My.Resources.SF
+        If DatiGlobali.ModelloSelezionato.Modello = DatiModelli.SF Then imgModello.Image = My.Resources.SF
 
-        If DatiGlobali.ModelloSelezionato.Modello = 4 Then imgModello.Image = My.Resources.Smarty
+        If DatiGlobali.ModelloSelezionato.Modello = DatiModelli.SMARTY Then imgModello.Image = My.Resources.Smarty
 
-        If DatiGlobali.ModelloSelezionato.Modello = 3 Then imgModello.Image = My.Resources.One
+        If DatiGlobali.ModelloSelezionato.Modello = DatiModelli.ONE Then imgModello.Image = My.Resources.One
 
-        If DatiGlobali.ModelloSelezionato.Modello = 5 Then imgModello.Image = My.Resources.One_LE
+        If DatiGlobali.ModelloSelezionato.Modello = DatiModelli.ONE_LE Then imgModello.Image = My.Resources.One_LE
 
-        If DatiGlobali.ModelloSelezionato.Modello = 6 Then imgModello.Image = My.Resources.One_SX
+        If DatiGlobali.ModelloSelezionato.Modello = DatiModelli.ONE_SX Then imgModello.Image = My.Resources.One_SX
 
-        If DatiGlobali.ModelloSelezionato.Modello = 9 Then imgModello.Image = My.Resources.zero
+        If DatiGlobali.ModelloSelezionato.Modello = DatiModelli.ZERO Then imgModello.Image = My.Resources.zero
 
-        If DatiGlobali.ModelloSelezionato.Modello = 1 Then imgModello.Image = My.Resources.zero7
+        If DatiGlobali.ModelloSelezionato.Modello = DatiModelli.ZERO7 Then imgModello.Image = My.Resources.zero7
 
-        If DatiGlobali.ModelloSelezionato.Modello = 2 Then imgModello.Image = My.Resources.zero7_TT
+        If DatiGlobali.ModelloSelezionato.Modello = DatiModelli.ZERO7_TT Then imgModello.Image = My.Resources.zero7_TT
 
-        If DatiGlobali.ModelloSelezionato.Modello = 8 Then imgModello.Image = My.Resources.Seven_T2
+        If DatiGlobali.ModelloSelezionato.Modello = DatiModelli.SEVEN_T Then imgModello.Image = My.Resources.Seven_T2
 
         ' Cleared on every activation, so values shown for an earlier register do not carry over.
         lblMatricola.Text = ""

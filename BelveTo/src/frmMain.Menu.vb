@@ -17,11 +17,11 @@ Partial Public Class frmMain
 
     End Sub
     Private Sub TastieraToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TastieraToolStripMenuItem1.Click
-        ' Keyboard code 3 opens the 8x5 layout and 2 the 56-key one. Any other value, including 0,
+        ' KEY_8x5 opens the 8x5 layout and KEY_7x8 the 56-key one. Any other value, including 0,
         ' falls through to 5x8.
-        If ModelloSelezionato.Tastiera = 3 Then
+        If ModelloSelezionato.Tastiera = DatiModelli.KEY_8x5 Then
             frmTastiera8x5.Show()
-        ElseIf ModelloSelezionato.Tastiera = 2 Then
+        ElseIf ModelloSelezionato.Tastiera = DatiModelli.KEY_7x8 Then
             frmTastiera56.Show()
         Else
             frmTastiera5x8.Show()
@@ -153,8 +153,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub VarieToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VarieToolStripMenuItem.Click
-        ' Only models 4 and 5 use the Smarty variant of the miscellaneous settings form.
-        If ModelloSelezionato.Modello = 4 Or ModelloSelezionato.Modello = 5 Then
+        ' Only SMARTY and ONE_LE use the Smarty variant of the miscellaneous settings form.
+        If ModelloSelezionato.Modello = DatiModelli.SMARTY Or ModelloSelezionato.Modello = DatiModelli.ONE_LE Then
             frmVarieSmarty.Show()
         Else
             frmVarie.Show()
@@ -192,9 +192,9 @@ Partial Public Class frmMain
     Private Sub ProtXonXoff_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProtXonXoff.CheckedChanged
         ProtSimT.Checked = Not ProtXonXoff.Checked
         If ProtXonXoff.Checked Then
-            serialP.Protocollo = 2
+            serialP.Protocollo = PROT_XON_XOFF
         Else
-            serialP.Protocollo = 1
+            serialP.Protocollo = PROT_SIMULAZIONE_TASTIERA
         End If
     End Sub
 
@@ -206,9 +206,9 @@ Partial Public Class frmMain
     Private Sub ProtSimT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProtSimT.Click
         ProtXonXoff.Checked = Not ProtSimT.Checked
         If ProtSimT.Checked Then
-            serialP.Protocollo = 1
+            serialP.Protocollo = PROT_SIMULAZIONE_TASTIERA
         Else
-            serialP.Protocollo = 2
+            serialP.Protocollo = PROT_XON_XOFF
         End If
     End Sub
 

@@ -188,9 +188,9 @@ Partial Public Class frmMain
                 If i = 2 Then
                     cfg.spegnimentoAutomatico.modalita = sing(2)
                     cfg.spegnimentoAutomatico.tempo = sing(3)
-                    ' Model 4 sends two extra fields. Firmware that omits them throws on the
+                    ' SMARTY sends two extra fields. Firmware that omits them throws on the
                     ' index, which is caught, and the previous values are kept.
-                    If cfg.Modello = 4 Then
+                    If cfg.Modello = DatiModelli.SMARTY Then
                         Try
                             cfg.spegnimentoAutomatico.illuminazione = sing(4)
                             cfg.spegnimentoAutomatico.tempo_ill = sing(5)
@@ -242,7 +242,7 @@ Partial Public Class frmMain
                 ' characters makes Substring throw.
                 revApp = Val(Replace(revSW.Substring(4, 4), "#", "0"))
                 'se il modello è 3 e il software è più vecchio di 213 non esiste il nuovo disegno 2
-                If ModelloSelezionato.Modello = 3 And revApp < 213 Then
+                If ModelloSelezionato.Modello = DatiModelli.ONE And revApp < 213 Then
                     ModelloSelezionato.NewDisegno2 = False
                     ModelloSelezionato.Sequenza720 = False
                 End If
@@ -444,7 +444,7 @@ Partial Public Class frmMain
             ' Short pause after opening the port, before the first command is sent.
             Threading.Thread.Sleep(200)
 
-            comando = "XL" & matricolaCript & "04"
+            comando = "XL" & matricolaCript & REV_BELVETO
             If com.Trasmetti(comando) Then
 
                 '------

@@ -29,25 +29,25 @@ Partial Public Class frmMain
         System.Threading.Thread.Sleep(200)
 
         txArticoli = DatiGlobali.ConvTF(DatiGlobali.serialP.txArticoli)
-        comando = "XD" & DatiGlobali.matricolaCript & "04"
+        comando = "XD" & DatiGlobali.matricolaCript & DatiGlobali.REV_BELVETO
 
         ' For these models and revisions the articles flag is forced to "0", so articles are never
         ' requested there, whatever the user chose.
-        If DatiGlobali.ModelloSelezionato.Modello = 4 And DatiGlobali.revApp >= 112 Then
+        If DatiGlobali.ModelloSelezionato.Modello = DatiModelli.SMARTY And DatiGlobali.revApp >= 112 Then
             txArticoli = "0"
         End If
-        If DatiGlobali.ModelloSelezionato.Modello = 5 And DatiGlobali.revApp >= 109 Then
+        If DatiGlobali.ModelloSelezionato.Modello = DatiModelli.ONE_LE And DatiGlobali.revApp >= 109 Then
             txArticoli = "0"
         End If
-        If DatiGlobali.ModelloSelezionato.Modello = 7 Then
-            txArticoli = "0"
-        End If
-
-        If DatiGlobali.ModelloSelezionato.Modello = 8 And DatiGlobali.oldHW Then
+        If DatiGlobali.ModelloSelezionato.Modello = DatiModelli.SF Then
             txArticoli = "0"
         End If
 
-        If DatiGlobali.ModelloSelezionato.Modello = 3 And DatiGlobali.oldHW Then
+        If DatiGlobali.ModelloSelezionato.Modello = DatiModelli.SEVEN_T And DatiGlobali.oldHW Then
+            txArticoli = "0"
+        End If
+
+        If DatiGlobali.ModelloSelezionato.Modello = DatiModelli.ONE And DatiGlobali.oldHW Then
             txArticoli = "0"
         End If
 
@@ -59,14 +59,14 @@ Partial Public Class frmMain
             ' also adds the 24- and 60-key keyboard flags.
             comando = comando & DatiGlobali.ConvTF(DatiGlobali.serialP.txIntestazione) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCortesia) & DatiGlobali.ConvTF(DatiGlobali.serialP.txReparti) & DatiGlobali.ConvTF(DatiGlobali.serialP.txModificatori) & DatiGlobali.ConvTF(DatiGlobali.serialP.txPagamenti) & DatiGlobali.ConvTF(DatiGlobali.serialP.txIva) & txArticoli & DatiGlobali.ConvTF(DatiGlobali.serialP.txOpzioni) & DatiGlobali.ConvTF(DatiGlobali.serialP.txAutorizzazioni) & DatiGlobali.ConvTF(DatiGlobali.serialP.txClienti) & DatiGlobali.ConvTF(DatiGlobali.serialP.txRagioneSociale) & DatiGlobali.ConvTF(DatiGlobali.serialP.txMesPub) & DatiGlobali.ConvTF(DatiGlobali.serialP.txTastiera) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCassieri) & DatiGlobali.ConvTF(DatiGlobali.serialP.txFattura) & DatiGlobali.ConvTF(DatiGlobali.serialP.txVarie) & DatiGlobali.ConvTF(DatiGlobali.serialP.txTastiera24) & DatiGlobali.ConvTF(DatiGlobali.serialP.txTastiera60)
         Else
-            ' Without transfer options, only model 1 from revision 191 and model 3 from revision
+            ' Without transfer options, only ZERO7 from revision 191 and ONE from revision
             ' 117 get section flags. Any other register gets just the "XD" prefix, the serial and
             ' "04". The two conditions need different models, so the flags are never appended
             ' twice.
-            If DatiGlobali.revApp >= 191 And DatiGlobali.ModelloSelezionato.Modello = 1 Then
+            If DatiGlobali.revApp >= 191 And DatiGlobali.ModelloSelezionato.Modello = DatiModelli.ZERO7 Then
                 comando = comando & DatiGlobali.ConvTF(DatiGlobali.serialP.txIntestazione) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCortesia) & DatiGlobali.ConvTF(DatiGlobali.serialP.txReparti) & DatiGlobali.ConvTF(DatiGlobali.serialP.txModificatori) & DatiGlobali.ConvTF(DatiGlobali.serialP.txPagamenti) & DatiGlobali.ConvTF(DatiGlobali.serialP.txIva) & txArticoli & DatiGlobali.ConvTF(DatiGlobali.serialP.txOpzioni) & DatiGlobali.ConvTF(DatiGlobali.serialP.txAutorizzazioni) & DatiGlobali.ConvTF(DatiGlobali.serialP.txClienti) & DatiGlobali.ConvTF(DatiGlobali.serialP.txRagioneSociale) & DatiGlobali.ConvTF(DatiGlobali.serialP.txMesPub) & DatiGlobali.ConvTF(DatiGlobali.serialP.txTastiera) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCassieri) & DatiGlobali.ConvTF(DatiGlobali.serialP.txFattura) & DatiGlobali.ConvTF(DatiGlobali.serialP.txVarie)
             End If
-            If DatiGlobali.revApp >= 117 And DatiGlobali.ModelloSelezionato.Modello = 3 Then
+            If DatiGlobali.revApp >= 117 And DatiGlobali.ModelloSelezionato.Modello = DatiModelli.ONE Then
                 comando = comando & DatiGlobali.ConvTF(DatiGlobali.serialP.txIntestazione) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCortesia) & DatiGlobali.ConvTF(DatiGlobali.serialP.txReparti) & DatiGlobali.ConvTF(DatiGlobali.serialP.txModificatori) & DatiGlobali.ConvTF(DatiGlobali.serialP.txPagamenti) & DatiGlobali.ConvTF(DatiGlobali.serialP.txIva) & txArticoli & DatiGlobali.ConvTF(DatiGlobali.serialP.txOpzioni) & DatiGlobali.ConvTF(DatiGlobali.serialP.txAutorizzazioni) & DatiGlobali.ConvTF(DatiGlobali.serialP.txClienti) & DatiGlobali.ConvTF(DatiGlobali.serialP.txRagioneSociale) & DatiGlobali.ConvTF(DatiGlobali.serialP.txMesPub) & DatiGlobali.ConvTF(DatiGlobali.serialP.txTastiera) & DatiGlobali.ConvTF(DatiGlobali.serialP.txCassieri) & DatiGlobali.ConvTF(DatiGlobali.serialP.txFattura) & DatiGlobali.ConvTF(DatiGlobali.serialP.txVarie)
             End If
         End If
@@ -80,12 +80,12 @@ Partial Public Class frmMain
                 If DatiGlobali.cfg IsNot Nothing Then
                     If DatiGlobali.ModelloSelezionato.MessaggioPubblicitario = False Then
                         DatiGlobali.cfg.MesPub = Nothing
-                        DatiGlobali.cfg.TabDati(10) = Nothing
+                        DatiGlobali.cfg.TabDati(FILE_MESPUB) = Nothing
                     End If
 
                     If DatiGlobali.ModelloSelezionato.ConfigurazioneTastiera = False Then
                         DatiGlobali.cfg.Tastiera = Nothing
-                        DatiGlobali.cfg.TabDati(11) = Nothing
+                        DatiGlobali.cfg.TabDati(FILE_TASTIERA) = Nothing
                     End If
 
                     If DatiGlobali.ModelloSelezionato.Cassieri = False Then
@@ -93,7 +93,7 @@ Partial Public Class frmMain
                         ' Any error while clearing table 12 is ignored, so the grid is still
                         ' filled and the setup still saved.
                         Try
-                            DatiGlobali.cfg.TabDati(12) = Nothing
+                            DatiGlobali.cfg.TabDati(FILE_CASSIERI) = Nothing
                         Catch
                         End Try
                     End If

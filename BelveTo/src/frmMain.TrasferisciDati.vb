@@ -16,35 +16,35 @@ Partial Public Class frmMain
         ' inside revSW, so the Substring start and length differ per block. Val reads the leading
         ' digits, so "109" gives 109. Substring throws if revSW is shorter than start plus length,
         ' and nothing here catches it.
-        If ModelloSelezionato.Modello = 4 Then
+        If ModelloSelezionato.Modello = DatiModelli.SMARTY Then
             If Val(revSW.Substring(8, 3)) < 109 Then 'versione 1.09  ver.03
                 serialP.txVarie = False
                 serialP.txFattura = False
             End If
-            ' On model 4 from this version on, items are not sent at all.
+            ' On SMARTY from this version on, items are not sent at all.
             If Val(revSW.Substring(7, 4)) >= 112 Then
                 serialP.txArticoli = False
             End If
         End If
-        If ModelloSelezionato.Modello = 5 Then
+        If ModelloSelezionato.Modello = DatiModelli.ONE_LE Then
             If Val(revSW.Substring(7, 4)) < 106 Then 'versione 1.06 b
                 serialP.txVarie = False
                 serialP.txFattura = False
             End If
         End If
-        If ModelloSelezionato.Modello = 3 Then
+        If ModelloSelezionato.Modello = DatiModelli.ONE Then
             If Val(revSW.Substring(4, 4)) < 215 Then
                 serialP.txVarie = False
                 serialP.txFattura = False
             End If
         End If
-        If ModelloSelezionato.Modello = 6 Then
+        If ModelloSelezionato.Modello = DatiModelli.ONE_SX Then
             If Val(revSW.Substring(4, 4)) < 204 Then
                 serialP.txVarie = False
                 serialP.txFattura = False
             End If
         End If
-        If ModelloSelezionato.Modello = 7 Then
+        If ModelloSelezionato.Modello = DatiModelli.SF Then
             If Val(revSW.Substring(4, 4)) < 105 Then
                 serialP.txVarie = False
                 serialP.txFattura = False
@@ -62,17 +62,17 @@ Partial Public Class frmMain
             lblUltimoRecord.Text = "Trasmissione:  Varie: 1"
             ' Lets the form repaint the label between records during the long send.
             Application.DoEvents()
-            ' Model 4 adds the backlight mode and time after the power-off fields.
+            ' SMARTY adds the backlight mode and time after the power-off fields.
             buffTX = TxCmd("VR") : buffTX = buffTX + "2;" + CStr(cfg.spegnimentoAutomatico.modalita) + ";" + CStr(cfg.spegnimentoAutomatico.tempo)
-            If ModelloSelezionato.Modello = 4 Then
+            If ModelloSelezionato.Modello = DatiModelli.SMARTY Then
                 buffTX = buffTX + ";" + CStr(cfg.spegnimentoAutomatico.illuminazione) + ";" + CStr(cfg.spegnimentoAutomatico.tempo_ill) + ";"
             End If
             com.Trasmetti(buffTX)
             lblUltimoRecord.Text = "Trasmissione:  Varie: 2"
             Application.DoEvents()
-            ' Models 4 and 5 use only FR record 1, and it is sent here as part of the Varie block.
+            ' SMARTY and ONE_LE use only FR record 1, and it is sent here as part of the Varie block.
             ' When txFattura is also set, it is sent again in the next block.
-            If ModelloSelezionato.Modello = 4 Or ModelloSelezionato.Modello = 5 Then
+            If ModelloSelezionato.Modello = DatiModelli.SMARTY Or ModelloSelezionato.Modello = DatiModelli.ONE_LE Then
                 ' The invoice number goes out as one less than cfg.fattura.numero, so 15 is sent
                 ' as 14.
                 buffTX = TxCmd("FR") : buffTX = buffTX + "1;" + cfg.tipoStampanteEsterna + ";" + CStr(cfg.fattura.numero - 1) + ";" + CStr(cfg.fattura.numAlfa) + ";"
@@ -89,9 +89,9 @@ Partial Public Class frmMain
             com.Trasmetti(buffTX)
             lblUltimoRecord.Text = "Trasmissione:  Fattura: 1"
             Application.DoEvents()
-            ' Models 4 and 5 only take FR record 1, so records 2 and 3 are sent only to other
+            ' SMARTY and ONE_LE only take FR record 1, so records 2 and 3 are sent only to other
             ' models.
-            If Not ModelloSelezionato.Modello = 4 And Not ModelloSelezionato.Modello = 5 Then
+            If Not ModelloSelezionato.Modello = DatiModelli.SMARTY And Not ModelloSelezionato.Modello = DatiModelli.ONE_LE Then
                 buffTX = TxCmd("FR") : buffTX = buffTX + "2;" + CaricaOpzione(cfg.fattura.stampaIntestazione) + ";" + CaricaOpzione(cfg.fattura.doppiaCopia) + ";" + CaricaOpzione(cfg.fattura.richiestaFruitore) + ";"
                 buffTX = buffTX + CStr(cfg.fattura.iniHeader) + ";" + CStr(cfg.fattura.iniCliente) + ";" + CStr(cfg.fattura.iniData) + ";" + CStr(cfg.fattura.iniItem) + ";" + CStr(cfg.fattura.fineItem) + ";" + CStr(cfg.fattura.iniDetIva) + ";"
                 com.Trasmetti(buffTX)
@@ -111,7 +111,7 @@ Partial Public Class frmMain
             ' An exception in this loop ends the header section without a message, and transfer
             ' continues with the next section.
             Try
-                For i = 1 To 8
+                For i = 1 To MAX_LINEE_INTESTAZIONE
                     ' Record numbers are 1-based while cfg.Intestazione is 0-based. PadRight only
                     ' fills up to the model width and never shortens, so longer text is sent as it
                     ' is.
@@ -171,21 +171,21 @@ Partial Public Class frmMain
         '*****************************
         If serialP.txReparti Then
             Try
-                ' maxRecord(2) sets how many department slots this model has. Empty slots are not
-                ' sent, and numMessaggi counts only records actually transmitted.
-                For i = 1 To ModelloSelezionato.maxRecord(2)
+                ' maxRecord(FILE_REPARTI) sets how many department slots this model has. Empty
+                ' slots are not sent, and numMessaggi counts only records actually transmitted.
+                For i = 1 To ModelloSelezionato.maxRecord(FILE_REPARTI)
                     If cfg.Reparti(i - 1) IsNot Nothing Then
                         buffTX = TxCmd("RP")
                         buffTX = buffTX + i.ToString + ";" + cfg.Reparti(i - 1).Descrizione.PadRight(ModelloSelezionato.LunghDescrRepPlu) + ";" + PulisciCampo(cfg.Reparti(i - 1).Prezzo) + ";" + cfg.Reparti(i - 1).Iva + ";" + CaricaOpzione(cfg.Reparti(i - 1).Singolo) + ";"
                         buffTX = buffTX + txMinMax(cfg.Reparti(i - 1).Min) + ";" + txMinMax(cfg.Reparti(i - 1).Max) + ";"
                         ' When Sconto is Nothing, the discount field and its separator are left
-                        ' out of the record. Models 1 and 2 take it only from revApp 190. All
+                        ' out of the record. ZERO7 and ZERO7_TT take it only from revApp 190. All
                         ' other models always take it.
                         If cfg.Reparti(i - 1).Sconto IsNot Nothing Then
-                            If revApp >= 190 And (ModelloSelezionato.Modello = 1 Or ModelloSelezionato.Modello = 2) Then
+                            If revApp >= 190 And (ModelloSelezionato.Modello = DatiModelli.ZERO7 Or ModelloSelezionato.Modello = DatiModelli.ZERO7_TT) Then
                                 buffTX = buffTX + PulisciCampo(cfg.Reparti(i - 1).Sconto) + ";"
                             End If
-                            If Not ModelloSelezionato.Modello = 1 And Not ModelloSelezionato.Modello = 2 Then
+                            If Not ModelloSelezionato.Modello = DatiModelli.ZERO7 And Not ModelloSelezionato.Modello = DatiModelli.ZERO7_TT Then
                                 buffTX = buffTX + PulisciCampo(cfg.Reparti(i - 1).Sconto) + ";"
                             End If
                         End If
@@ -215,11 +215,11 @@ Partial Public Class frmMain
         '****************************
         If serialP.txModificatori Then
             Try
-                For i = 1 To ModelloSelezionato.maxRecord(3)
+                For i = 1 To ModelloSelezionato.maxRecord(FILE_MODIFICATORI)
                     If cfg.Modificatori(i - 1) IsNot Nothing Then
                         buffTX = TxCmd("MD")
                         ' The modifier description is padded to 16 characters.
-                        buffTX = buffTX + i.ToString + ";" + cfg.Modificatori(i - 1).Descrizione.PadRight(16) + ";" + CaricaOpzione(cfg.Modificatori(i - 1).Autorizzazione) + ";"
+                        buffTX = buffTX + i.ToString + ";" + cfg.Modificatori(i - 1).Descrizione.PadRight(LUNGH_DESCR) + ";" + CaricaOpzione(cfg.Modificatori(i - 1).Autorizzazione) + ";"
                         buffTX = buffTX + PulisciCampo(cfg.Modificatori(i - 1).Valore) + ";" + PulisciCampo(cfg.Modificatori(i - 1).Max) + ";"
                         If com.Trasmetti(buffTX) = False Then Exit Sub
                         numMessaggi = numMessaggi + 1
@@ -239,10 +239,10 @@ Partial Public Class frmMain
         '*************************
         If serialP.txCassieri Then
             Try
-                For i = 1 To ModelloSelezionato.maxRecord(12)
+                For i = 1 To ModelloSelezionato.maxRecord(FILE_CASSIERI)
                     If cfg.Cassieri(i - 1) IsNot Nothing Then
                         buffTX = TxCmd("CS")
-                        buffTX = buffTX + i.ToString + ";" + cfg.Cassieri(i - 1).Descrizione.PadRight(16) + ";" + CaricaOpzione(cfg.Cassieri(i - 1).Abilitato) + ";" + cfg.Cassieri(i - 1).Codice + ";"
+                        buffTX = buffTX + i.ToString + ";" + cfg.Cassieri(i - 1).Descrizione.PadRight(LUNGH_DESCR) + ";" + CaricaOpzione(cfg.Cassieri(i - 1).Abilitato) + ";" + cfg.Cassieri(i - 1).Codice + ";"
                         If com.Trasmetti(buffTX) = False Then Exit Sub
                         numMessaggi = numMessaggi + 1
                     End If
@@ -257,15 +257,15 @@ Partial Public Class frmMain
         '*************************
         If serialP.txPagamenti Then
             Try
-                For i = 1 To ModelloSelezionato.maxRecord(4)
+                For i = 1 To ModelloSelezionato.maxRecord(FILE_PAGAMENTI)
                     If cfg.Pagamenti(i - 1) IsNot Nothing Then
                         buffTX = TxCmd("PG")
                         ' The field order is fixed by the register: description, flags, limits,
                         ' change type, then meal voucher text padded to 22.
-                        buffTX = buffTX + i.ToString + ";" + cfg.Pagamenti(i - 1).Descrizione.PadRight(16) + ";" + CaricaOpzione(cfg.Pagamenti(i - 1).Autorizzazione) + ";" + CaricaOpzione(cfg.Pagamenti(i - 1).VuoleSubt) + ";" + CaricaOpzione(cfg.Pagamenti(i - 1).ApreCassetto) + ";"
+                        buffTX = buffTX + i.ToString + ";" + cfg.Pagamenti(i - 1).Descrizione.PadRight(LUNGH_DESCR) + ";" + CaricaOpzione(cfg.Pagamenti(i - 1).Autorizzazione) + ";" + CaricaOpzione(cfg.Pagamenti(i - 1).VuoleSubt) + ";" + CaricaOpzione(cfg.Pagamenti(i - 1).ApreCassetto) + ";"
                         buffTX = buffTX + txMinMax(cfg.Pagamenti(i - 1).MaxImporto) + ";" + txMinMax(cfg.Pagamenti(i - 1).MaxResto) + ";"
                         buffTX = buffTX + CStr(cfg.Pagamenti(i - 1).QualeResto) + ";" + CaricaOpzione(cfg.Pagamenti(i - 1).Credito) + ";" + CaricaOpzione(cfg.Pagamenti(i - 1).DivietoResto) + ";"
-                        buffTX = buffTX + CaricaOpzione(cfg.Pagamenti(i - 1).BuoniMensa) + ";" + cfg.Pagamenti(i - 1).DescrBuoniMensa.PadRight(22) + ";"
+                        buffTX = buffTX + CaricaOpzione(cfg.Pagamenti(i - 1).BuoniMensa) + ";" + cfg.Pagamenti(i - 1).DescrBuoniMensa.PadRight(LUNGH_DESCR_BUONI_MENSA) + ";"
                         If com.Trasmetti(buffTX) = False Then Exit Sub
                         numMessaggi = numMessaggi + 1
                     End If
@@ -282,19 +282,19 @@ Partial Public Class frmMain
         If serialP.txOpzioni Then
             Try
                 ' Option count depends on model and revApp, and the lower thresholds are checked
-                ' last so they override. Model 1 at revApp 185 gets 13 options, at 180 it gets 12,
-                ' and from 189 on it gets 40. Model 3 follows the same pattern at 113 and 109.
+                ' last so they override. ZERO7 at revApp 185 gets 13 options, at 180 it gets 12,
+                ' and from 189 on it gets 40. ONE follows the same pattern at 113 and 109.
                 MaxRcd = 40
-                If revApp < 189 And ModelloSelezionato.Modello = 1 Then
+                If revApp < 189 And ModelloSelezionato.Modello = DatiModelli.ZERO7 Then
                     MaxRcd = 13
                 End If
-                If revApp < 113 And ModelloSelezionato.Modello = 3 Then
+                If revApp < 113 And ModelloSelezionato.Modello = DatiModelli.ONE Then
                     MaxRcd = 13
                 End If
-                If revApp < 183 And ModelloSelezionato.Modello = 1 Then
+                If revApp < 183 And ModelloSelezionato.Modello = DatiModelli.ZERO7 Then
                     MaxRcd = 12
                 End If
-                If revApp < 109 And ModelloSelezionato.Modello = 3 Then
+                If revApp < 109 And ModelloSelezionato.Modello = DatiModelli.ONE Then
                     MaxRcd = 12
                 End If
                 Try
@@ -341,9 +341,9 @@ Partial Public Class frmMain
         If serialP.txIva Then
             Try
                 ' VAT rates are fixed at 6 slots for every model.
-                For i = 1 To 6
+                For i = 1 To MAX_IVE
                     If cfg.Iva(i - 1) IsNot Nothing Then
-                        buffTX = TxCmd("IV") : buffTX = buffTX + i.ToString + ";" + cfg.Iva(i - 1).Descrizione.PadRight(24) + ";" + PulisciCampo(cfg.Iva(i - 1).Valore) + ";"
+                        buffTX = TxCmd("IV") : buffTX = buffTX + i.ToString + ";" + cfg.Iva(i - 1).Descrizione.PadRight(LUNGH_DESCR_IVA) + ";" + PulisciCampo(cfg.Iva(i - 1).Valore) + ";"
                         If com.Trasmetti(buffTX) = False Then Exit Sub
                         numMessaggi = numMessaggi + 1
                     End If
@@ -358,15 +358,15 @@ Partial Public Class frmMain
         '*****************************
         If serialP.txMesPub Then
             Try
-                For i = 1 To 16
+                For i = 1 To MAX_MESPUB
                     If cfg.MesPub(i - 1) IsNot Nothing Then
                         buffTX = TxCmd("MS")
-                        ' The auto-start flag is added only after revApp 182, or on model 7
+                        ' The auto-start flag is added only after revApp 182, or on SF
                         ' regardless of revApp.
-                        If revApp > 182 Or ModelloSelezionato.Modello = 7 Then
-                            buffTX = buffTX + i.ToString + ";" + cfg.MesPub(i - 1).Codice.PadRight(16) + ";" + CaricaOpzione(cfg.MesPub(i - 1).AvvioAutomatico) + ";"
+                        If revApp > 182 Or ModelloSelezionato.Modello = DatiModelli.SF Then
+                            buffTX = buffTX + i.ToString + ";" + cfg.MesPub(i - 1).Codice.PadRight(LUNGH_DESCR) + ";" + CaricaOpzione(cfg.MesPub(i - 1).AvvioAutomatico) + ";"
                         Else
-                            buffTX = buffTX + i.ToString + ";" + cfg.MesPub(i - 1).Codice.PadRight(16) + ";"
+                            buffTX = buffTX + i.ToString + ";" + cfg.MesPub(i - 1).Codice.PadRight(LUNGH_DESCR) + ";"
                         End If
                         If com.Trasmetti(buffTX) = False Then Exit Sub
                         numMessaggi = numMessaggi + 1
@@ -378,7 +378,7 @@ Partial Public Class frmMain
             Catch : End Try
             ' The schedule record 99 carries the four MesPubOre values. It is sent only when the
             ' model holds more than 4 messages and the fourth message exists.
-            If ModelloSelezionato.maxRecord(10) > 4 And Not cfg.MesPub(3) Is Nothing Then
+            If ModelloSelezionato.maxRecord(FILE_MESPUB) > 4 And Not cfg.MesPub(3) Is Nothing Then
                 Try
                     buffTX = TxCmd("MS") : buffTX = buffTX + "99;" + cfg.MesPubOre(0).ToString + ";" + cfg.MesPubOre(1).ToString + ";" + cfg.MesPubOre(2).ToString + ";" + cfg.MesPubOre(3).ToString
                     If com.Trasmetti(buffTX) = False Then Exit Sub
@@ -390,7 +390,7 @@ Partial Public Class frmMain
         '*************************
         If serialP.txTastiera Then
             Try
-                For i = 1 To ModelloSelezionato.maxRecord(11)
+                For i = 1 To ModelloSelezionato.maxRecord(FILE_TASTIERA)
                     If cfg.Tastiera(i - 1) IsNot Nothing Then
                         buffTX = TxCmd("KB") : buffTX = buffTX + i.ToString + ";" + cfg.Tastiera(i - 1).Tasto + ";"
                         If com.Trasmetti(buffTX) = False Then Exit Sub
@@ -445,26 +445,26 @@ Partial Public Class frmMain
         '**** stampa Articoli
         '*************************
         Try
-            ' oldHW blocks the item section even when txArticoli is set. Model 4 from firmware 112
+            ' oldHW blocks the item section even when txArticoli is set. SMARTY from firmware 112
             ' has already cleared txArticoli above.
             If serialP.txArticoli And oldHW = False Then
                 ' Items are fixed at 130 slots here, not taken from maxRecord.
-                For i = 1 To 130
+                For i = 1 To MAX_ARTICOLI
                     If cfg.Articoli(i - 1) IsNot Nothing Then
-                        buffTX = TxCmd("PL") : buffTX = buffTX + i.ToString + ";" + cfg.Articoli(i - 1).Descrizione.PadRight(16) + ";" + CStr(cfg.Articoli(i - 1).Reparto) + ";" + PulisciCampo(cfg.Articoli(i - 1).Prezzo) + ";"
+                        buffTX = TxCmd("PL") : buffTX = buffTX + i.ToString + ";" + cfg.Articoli(i - 1).Descrizione.PadRight(LUNGH_DESCR) + ";" + CStr(cfg.Articoli(i - 1).Reparto) + ";" + PulisciCampo(cfg.Articoli(i - 1).Prezzo) + ";"
                         ' A missing Codice gives an empty field rather than 13 spaces.
                         If cfg.Articoli(i - 1).Codice IsNot Nothing Then
                             codice = cfg.Articoli(i - 1).Codice.PadRight(13)
                         Else
                             codice = ""
                         End If
-                        ' The code field is sent to model 1 only from revApp 190 and to model 3
+                        ' The code field is sent to ZERO7 only from revApp 190 and to ONE
                         ' only from 116. Every other model always receives it, empty when Codice
                         ' is Nothing.
-                        If ModelloSelezionato.Modello = 1 Or ModelloSelezionato.Modello = 3 Then
-                            If revApp >= 190 And ModelloSelezionato.Modello = 1 Then
+                        If ModelloSelezionato.Modello = DatiModelli.ZERO7 Or ModelloSelezionato.Modello = DatiModelli.ONE Then
+                            If revApp >= 190 And ModelloSelezionato.Modello = DatiModelli.ZERO7 Then
                                 buffTX = buffTX + codice + ";"
-                            ElseIf revApp >= 116 And ModelloSelezionato.Modello = 3 Then
+                            ElseIf revApp >= 116 And ModelloSelezionato.Modello = DatiModelli.ONE Then
                                 buffTX = buffTX + codice + ";"
                             End If
                         Else
@@ -491,7 +491,7 @@ Partial Public Class frmMain
         '************************
         '*** stampa Cliente's ***
         '************************
-        For i = 1 To 50
+        For i = 1 To MAX_CLIENTI
             '**************************
             If cfg.Clienti(i - 1) IsNot Nothing Then
                 '*** stampa descrizione e partita
@@ -499,7 +499,7 @@ Partial Public Class frmMain
                     buffTX = TxCmd("CN")
                     ' PIva is padded to 11 characters and CF to 16. Longer values are passed
                     ' through unchanged.
-                    buffTX = buffTX + i.ToString + ";" + cfg.Clienti(i - 1).Descrizione.PadRight(16) + ";" + PulisciCampo(cfg.Clienti(i - 1).Max) + ";" + cfg.Clienti(i - 1).PIva.PadRight(11) + ";" + cfg.Clienti(i - 1).CF.PadRight(16) + ";"
+                    buffTX = buffTX + i.ToString + ";" + cfg.Clienti(i - 1).Descrizione.PadRight(LUNGH_DESCR) + ";" + PulisciCampo(cfg.Clienti(i - 1).Max) + ";" + cfg.Clienti(i - 1).PIva.PadRight(11) + ";" + cfg.Clienti(i - 1).CF.PadRight(16) + ";"
                     If com.Trasmetti(buffTX) = False Then Exit Sub
                     numMessaggi = numMessaggi + 1
                     lblUltimoRecord.Text = "Trasmissione:  Cliente n: " + i.ToString + "  " + cfg.Clienti(i - 1).Descrizione

@@ -27,13 +27,13 @@ Public Class frmOpzioniTrasferimento
 
         ' The sections the model has, as frmAbilitaFunzioni shows them; one it lacks is not
         ' transferred.
-        If ModelloSelezionato.Modello = 4 Or ModelloSelezionato.Modello = 9 Or ModelloSelezionato.Modello = 5 Then
+        If ModelloSelezionato.Modello = DatiModelli.SMARTY Or ModelloSelezionato.Modello = DatiModelli.ZERO Or ModelloSelezionato.Modello = DatiModelli.ONE_LE Then
             NascondiSezione(chkTrasfFattura)
         End If
         If ModelloSelezionato.ConfigurazioneTastiera = False Then NascondiSezione(chkTrasfTastiera)
         If ModelloSelezionato.MessaggioPubblicitario = False Then NascondiSezione(chkTrasfMessaggioPubblicitario)
         If ModelloSelezionato.Cassieri = False Then NascondiSezione(chkTrasfCassieri)
-        If ModelloSelezionato.Modello = 7 Then
+        If ModelloSelezionato.Modello = DatiModelli.SF Then
             chkTrasfTastiera.Text = "Tastiera (40 tasti)"
         Else
             NascondiSezione(chkTastiera24)
