@@ -419,7 +419,7 @@ Public Class Reparto
   ''' <summary>
   ''' The numeric 0 becomes the text "0", not "0,00" as in ArticoliEsp.
   ''' </summary>
-  Private mPrezzo As String = 0
+  Private mPrezzo As String = "0"
 
   Public Property Prezzo2() As String
     Get
@@ -429,7 +429,7 @@ Public Class Reparto
       mPrezzo2 = value
     End Set
   End Property
-  Private mPrezzo2 As String = 0
+  Private mPrezzo2 As String = "0"
 
   Public Property Sconto() As String
     Get
@@ -439,7 +439,7 @@ Public Class Reparto
       mSconto = value
     End Set
   End Property
-  Private mSconto As String = 0
+  Private mSconto As String = "0"
 
   Public Property TallonSingolo() As Boolean
     Get
@@ -506,7 +506,7 @@ Public Class Articoli
       mPrezzo = value
     End Set
   End Property
-  Private mPrezzo As String = 0
+  Private mPrezzo As String = "0"
 
   Public Property Prezzo2() As String
     Get
@@ -516,7 +516,7 @@ Public Class Articoli
       mPrezzo2 = value
     End Set
   End Property
-  Private mPrezzo2 As String = 0
+  Private mPrezzo2 As String = "0"
 
   Public Property Codice() As String
     Get

@@ -107,14 +107,13 @@ Friend Module DatiGlobali
              "Annullamento Scontrino", _
              "" _
     }
-    Public matricolaECR As String
     Public matricolaCript As String
     Public dataCript As String
     Public dataECR As String
 
     Public QualeDisegno As String
     Public new_tx_disegno = False
-    Public oldHW = False
+    Public oldHW As Boolean = False
     Public revSW As String
     Public fileDisegno, fileSelezionato, fileTemporaneo, fileArticoli As String
     Public titolo As String
@@ -171,15 +170,14 @@ Friend Module DatiGlobali
         Call CaricaArrayOpzioniGenerali()
 
         Try
-            Dim sr As New XmlTextWriter(nomeFile, System.Text.Encoding.UTF8)
-            sr.Formatting = Formatting.Indented
-            sr.Indentation = 4
+            Dim writer As New XmlTextWriter(nomeFile, System.Text.Encoding.UTF8)
+            writer.Formatting = Formatting.Indented
+            writer.Indentation = 4
             Dim xmlSer As New System.Xml.Serialization.XmlSerializer(obj.GetType)
-            xmlSer.Serialize(sr, obj)
-            sr.Close()
+            xmlSer.Serialize(writer, obj)
+            writer.Close()
         Catch
             MsgBox("Errore nel salvataggio della configurazione (1)!")
-            Exit Sub
         End Try
 
     End Sub
@@ -689,7 +687,7 @@ Friend Module DatiGlobali
     ''' Each entry's Indice picks its slot in arrayOpzioniGenerali, so Indice must stay within 0-50.
     ''' </summary>
     Public Sub CaricaArrayOpzioniGenerali()
-        Dim i As Object
+        Dim i As Integer
         For i = 0 To 40
             If i < cfg.OpzioniGenerali.Length AndAlso Not cfg.OpzioniGenerali(i) Is Nothing Then
                 arrayOpzioniGenerali(cfg.OpzioniGenerali(i).Indice) = cfg.OpzioniGenerali(i).Valore
@@ -698,7 +696,7 @@ Friend Module DatiGlobali
     End Sub
 
     Public Sub ScaricaArrayOpzioniGenerali()
-        Dim i As Object
+        Dim i As Integer
         For i = 0 To 39
             If i < cfg.OpzioniGenerali.Length AndAlso Not cfg.OpzioniGenerali(i) Is Nothing Then
                 cfg.OpzioniGenerali(i).Valore = arrayOpzioniGenerali(cfg.OpzioniGenerali(i).Indice)
@@ -715,11 +713,11 @@ Friend Module DatiGlobali
         ' Conversion runs only when the size or the one-bit pixel format differ from
         ' numPixelWidth x numPixelHeight. Otherwise the path is left unchanged.
         If Not img.Size.Height = numPixelHeight Or Not img.Size.Width = numPixelWidth Or Not img.PixelFormat = Imaging.PixelFormat.Format1bppIndexed Then
-            fileConvertito = cartellaLavoro & "\" & "ImgConv.bmp"
+            fileConvertito = cartellaLavoro & "\ImgConv.bmp"
             ' Image.FromFile keeps the source file locked until it is disposed, so the converted
             ' image cannot be saved over it.
             If fileConvertito = fileOriginale Then
-                fileConvertito = cartellaLavoro & "\" & "ImgConv2.bmp"
+                fileConvertito = cartellaLavoro & "\ImgConv2.bmp"
             End If
 
             Dim original As Bitmap = Image.FromFile(fileOriginale)

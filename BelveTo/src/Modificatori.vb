@@ -5,12 +5,8 @@ Public Class Modificatori
 
     Private mDescrizione As String = ""
     Private mAutorizzazione As Boolean = False
-    ''' <summary>
-    ''' The integer 0 is converted to the text "0", so Valore and Max start as "0" rather than
-    ''' empty.
-    ''' </summary>
-    Private mValore As String = 0
-    Private mMax As String = 0
+    Private mValore As String = "0"
+    Private mMax As String = "0"
 
     ''' <summary>
     ''' Descrizione del modificatore

@@ -60,9 +60,6 @@ Public Class ArticoloVendita
 End Class
 
 Public Class SerialParam
-    Public Sub New()
-
-    End Sub
     ''' <summary>
     ''' These stay Nothing until assigned. Both are plain strings, so no port name or rate is
     ''' checked here.

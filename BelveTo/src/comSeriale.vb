@@ -15,7 +15,6 @@ Public Class comSeriale
     Private matricolaECR As String
     Private msgMatricola As String
     Private msgRevisione As String
-    Private msgPLU As String
     Private maxArt As Integer
     Private maxRep As Integer
     Public dataReceived As String

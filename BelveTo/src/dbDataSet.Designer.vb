@@ -1039,12 +1039,4 @@ Public Class dbDataSet
             End Get
         End Property
     End Class
-    
-    Public Class DataTable1DataTable
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub New()
-            MyBase.New
-        End Sub
-    End Class
 End Class

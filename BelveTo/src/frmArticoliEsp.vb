@@ -16,7 +16,6 @@ Public Class frmArticoliEsp
 
     Dim SoloModificati As Boolean
     Dim flagInserimentoCodici As Boolean
-    Dim ElencoArticoli As New List(Of ArticoliEsp)
     Private msgPLU As String
     Dim trasmissioneInterrotta As Boolean
 
@@ -170,7 +169,7 @@ Public Class frmArticoliEsp
 
         ProgressBar1.Maximum = ModelloSelezionato.maxArticoliEsp
         If InizioCollegamento() Then
-            Dim chiudiLD As Integer = RichiestaArticoli()
+            Dim chiudiLD As Boolean = RichiestaArticoli()
             ProgressBar1.Value = ModelloSelezionato.maxArticoliEsp
             If chiudiLD Then
                 com.FineLD()
@@ -187,7 +186,7 @@ Public Class frmArticoliEsp
         cmdInterrompi.Visible = False
     End Sub
 
-    Function RichiestaArticoli() As Integer
+    Function RichiestaArticoli() As Boolean
         Dim conta As Integer
         Dim qry As String = ""
         ' Only one of the three radio buttons can be checked, so exactly one query is built.
@@ -342,12 +341,11 @@ Public Class frmArticoliEsp
     ''' </summary>
     Private Sub NuovoArchivioArticoli()
         fileArticoli = cartellaLavoro & "\Articoli.xml"
-        cfgArt = Nothing
         cfgArt = New ConfigurazioneArticoli
         Dim i As Integer = 0
         For i = 0 To ModelloSelezionato.maxArticoliEsp - 1
             cfgArt.ArticoliEsp.Add(New ArticoliEsp)
-            cfgArt.ArticoliEsp(i).Indice = (i + 1).ToString
+            cfgArt.ArticoliEsp(i).Indice = CShort(i + 1)
         Next
         ArticoliEspBindingSource.DataSource = cfgArt.ArticoliEsp
         Me.Text = "Gestione ARTICOLI  (vuoto)"
@@ -372,7 +370,6 @@ Public Class frmArticoliEsp
     End Sub
 
     Private Sub ApriArchivioArticoli()
-        cfgArt = Nothing
         cfgArt = New ConfigurazioneArticoli
         reader = New XmlTextReader(fileArticoli)
         ' Without a resolver, DTDs and external entities in the file are not fetched.
@@ -401,7 +398,7 @@ Public Class frmArticoliEsp
             ' with 480 items on a 500-slot model gains slots 481..500.
             For i = cfgArt.ArticoliEsp.Count To ModelloSelezionato.maxArticoliEsp - 1
                 cfgArt.ArticoliEsp.Add(New ArticoliEsp)
-                cfgArt.ArticoliEsp(i).Indice = (i + 1).ToString
+                cfgArt.ArticoliEsp(i).Indice = CShort(i + 1)
             Next
         End If
 
@@ -784,10 +781,6 @@ Public Class frmArticoliEsp
     End Sub
 
 #End Region
-
-    Private Sub SegnalaErrore(ByVal messaggio As String)
-        MsgBox(messaggio, MsgBoxStyle.Information, "Attenzione!")
-    End Sub
 
     ''' <summary>
     ''' This is a linear scan over every slot, and an empty code matches any empty slot.

@@ -3,7 +3,6 @@ Imports System.Xml.Serialization
 Public Class frmConfiguraScanner
 
     Public sc As New Scanner
-    Dim CodiceEan As String
     Private Sub frmConfiguraScanner_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Inserisce e seleziona gli elementi disponibili in elenco

@@ -3,7 +3,6 @@ Imports System.Xml
 Imports System.Xml.Serialization
 
 Partial Public Class frmMain
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Prepares the work folder, fills the port and baud lists, then overlays the saved link
@@ -17,7 +16,7 @@ Partial Public Class frmMain
 
         DatiGlobali.fileSelezionato = ""
         DatiGlobali.cartellaLavoro = "C:\BelveTo"
-        DatiGlobali.fileTemporaneo = DatiGlobali.cartellaLavoro & "\" & "Configurazione.xml"
+        DatiGlobali.fileTemporaneo = DatiGlobali.cartellaLavoro & "\Configurazione.xml"
 
 
         ' The folder is created up front so later reads and writes of files under it have a parent
@@ -80,7 +79,7 @@ Partial Public Class frmMain
         If DatiGlobali.serialP.Protocollo = PROT_SIMULAZIONE_TASTIERA Then
             ProtSimT.Checked = True
         Else
-            ProtSimT.Checked = Not True
+            ProtSimT.Checked = False
         End If
         ProtXonXoff.Checked = Not ProtSimT.Checked
 

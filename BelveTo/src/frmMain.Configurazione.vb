@@ -3,7 +3,6 @@ Imports System.Xml
 Imports System.Xml.Serialization
 
 Partial Public Class frmMain
-    Inherits System.Windows.Forms.Form
 
 #Region " Configurazione "
 

@@ -1,11 +1,6 @@
 Option Strict Off
 
 Partial Public Class frmMain
-    Inherits System.Windows.Forms.Form
-
-#Region " Codice generato da Progettazione Windows Form "
-
-#End Region
 
     ''' <summary>
     ''' cfg is replaced with what DeSerial returns for the temporary file before the cashier form

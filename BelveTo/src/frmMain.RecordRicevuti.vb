@@ -1,6 +1,5 @@
 Imports System.IO
 Partial Public Class frmMain
-    Inherits System.Windows.Forms.Form
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Dim i As Short

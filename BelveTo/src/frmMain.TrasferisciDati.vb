@@ -1,5 +1,4 @@
 Partial Public Class frmMain
-    Inherits System.Windows.Forms.Form
 
     ''' <summary>
     ''' Sends each configuration section in a fixed order, each one gated by its serialP flag. The

@@ -24,7 +24,6 @@ Partial Class frmMesPub
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
-        Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Me.dgMesPub = New System.Windows.Forms.DataGridView
         Me.colCodice = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.colAvvioAutomatico = New System.Windows.Forms.DataGridViewCheckBoxColumn
@@ -66,7 +65,6 @@ Partial Class frmMesPub
         Me.dgMesPub.Size = New System.Drawing.Size(276, 413)
         Me.dgMesPub.TabIndex = 1
         '
-        DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         '
         'colCodice
         '
