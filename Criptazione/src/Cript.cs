@@ -1,6 +1,4 @@
 using System;
-using System.Collections.Generic;
-using System.Text;
 
 namespace Criptazione
 {
@@ -10,9 +8,6 @@ namespace Criptazione
         /// Shared by every call, so each result overwrites the previously returned array.
         /// </summary>
         byte[] output = new byte[8];
-
-        public Cript()
-        { }
 
         /// <summary>
         /// inp needs at least 8 bytes, and k 16: four little-endian 32-bit key words.
