@@ -25,8 +25,9 @@ Public Class frmCortesiaN
         If ModelloSelezionato.QuantiCharHeader > 24 Then
             dgCortesia.Columns(0).DefaultCellStyle.Font = New Drawing.Font("Courier New", 10)
         End If
-        ' Rows as tall as their font: Mono draws no text that is taller than its row.
-        dgCortesia.RowTemplate.Height = dgCortesia.Columns(0).InheritedStyle.Font.Height + 4
+        ' Rows as tall as their font and no shorter than the grid's own: Mono draws no text in a
+        ' row shorter than either.
+        dgCortesia.RowTemplate.Height = Math.Max(dgCortesia.RowTemplate.Height, dgCortesia.Columns(0).InheritedStyle.Font.Height + 4)
         CortesiaBindingSource.DataSource = cfg.Cortesia
         CaricaArrayOpzioniGenerali()
         Try

@@ -6,8 +6,9 @@ Public Class frmIntestazione
         If DatiGlobali.ModelloSelezionato.QuantiCharHeader > 24 Then
             dgIntestazione.Columns(0).DefaultCellStyle.Font = New Font("Courier New", 10)
         End If
-        ' Rows as tall as their font: Mono draws no text that is taller than its row.
-        dgIntestazione.RowTemplate.Height = dgIntestazione.Columns(0).InheritedStyle.Font.Height + 4
+        ' Rows as tall as their font and no shorter than the grid's own: Mono draws no text in a
+        ' row shorter than either.
+        dgIntestazione.RowTemplate.Height = Math.Max(dgIntestazione.RowTemplate.Height, dgIntestazione.Columns(0).InheritedStyle.Font.Height + 4)
         For Each riga As DataGridViewRow In dgIntestazione.Rows
             riga.Height = dgIntestazione.RowTemplate.Height
         Next

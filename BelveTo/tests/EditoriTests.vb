@@ -596,20 +596,26 @@ Public Class EditoriTests
         Assert.Equal("GRAZIE E ARRIVEDERCI, A PRESTO D", Leggi(Function() cortesia(0, 0).Value))
     End Sub
 
-    ' The models with 24-character lines keep the header and courtesy grids' Courier New 14.25:
-    ' their rows are as tall as that font, or Mono draws none of their text.
+    ' The models with 24-character lines keep the header and courtesy grids' Courier New 14.25,
+    ' SF-EP80 takes Courier New 10: their rows are as tall as that font and no shorter than the
+    ' grid's own, or Mono draws none of their text.
     <Fact>
     Public Sub LeRigheDiStampaSonoAlteQuantoIlLoroCarattere()
-        AvvioTests.ScegliModello(3)
-        Esegui(Sub()
-                   Forms.frmMain.IntestazioneToolStripMenuItem1.PerformClick()
-                   Forms.frmMain.MessaggioDiCortesiaToolStripMenuItem1.PerformClick()
-                   For Each dg In {Forms.frmIntestazione.dgIntestazione, Forms.frmCortesiaN.dgCortesia}
-                       Dim carattere = dg.Columns(0).InheritedStyle.Font
-                       Assert.Equal(14.25F, carattere.Size)
-                       Assert.True(dg.Rows(0).Height > carattere.Height, dg.Rows(0).Height & " <= " & carattere.Height)
-                   Next
-               End Sub)
+        For Each modello In {3, 7}
+            AvvioTests.ScegliModello(modello)
+            Esegui(Sub()
+                       Forms.frmMain.IntestazioneToolStripMenuItem1.PerformClick()
+                       Forms.frmMain.MessaggioDiCortesiaToolStripMenuItem1.PerformClick()
+                       For Each dg In {Forms.frmIntestazione.dgIntestazione, Forms.frmCortesiaN.dgCortesia}
+                           Dim carattere = dg.Columns(0).InheritedStyle.Font
+                           Assert.Equal(If(modello = 3, 14.25F, 10.0F), carattere.Size)
+                           Assert.True(dg.Rows(0).Height > carattere.Height, dg.Rows(0).Height & " <= " & carattere.Height)
+                           Assert.True(dg.Rows(0).Height >= New DataGridView().RowTemplate.Height, dg.Rows(0).Height & " px")
+                       Next
+                       Forms.frmIntestazione.Close()
+                       Forms.frmCortesiaN.Close()
+                   End Sub)
+        Next
     End Sub
 
     ' A client's description is cut to 16, a VAT number that is not 11 digits or a tax code that
